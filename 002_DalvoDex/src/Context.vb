@@ -1,0 +1,5 @@
+Public Class Context
+    Public TscUser As BrireRa.TscUsersVOSDO
+    Public TmtDepot As BrireRa.TmtDepotsVLSDO
+    Public TmtOwner As BrireRa.TmtOwnerDepotsVLSDO
+End Class

@@ -1,0 +1,120 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class FuntionsMenuFrm
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FuntionsMenuFrm))
+        Me.mainMenu1 = New System.Windows.Forms.MainMenu
+        Me.MIBackForm = New System.Windows.Forms.MenuItem
+        Me.PanelSuperior = New System.Windows.Forms.Panel
+        Me.PictureBox2 = New System.Windows.Forms.PictureBox
+        Me.LblTitle = New System.Windows.Forms.Label
+        Me.LblCurrentUser = New System.Windows.Forms.Label
+        Me.Label9 = New System.Windows.Forms.Label
+        Me.PanelSuperior.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'mainMenu1
+        '
+        Me.mainMenu1.MenuItems.Add(Me.MIBackForm)
+        '
+        'MIBackForm
+        '
+        Me.MIBackForm.Text = "Atras"
+        '
+        'PanelSuperior
+        '
+        Me.PanelSuperior.BackColor = System.Drawing.Color.White
+        Me.PanelSuperior.Controls.Add(Me.PictureBox2)
+        Me.PanelSuperior.Controls.Add(Me.LblTitle)
+        Me.PanelSuperior.Controls.Add(Me.LblCurrentUser)
+        Me.PanelSuperior.Controls.Add(Me.Label9)
+        Me.PanelSuperior.Dock = System.Windows.Forms.DockStyle.Top
+        Me.PanelSuperior.Location = New System.Drawing.Point(0, 0)
+        Me.PanelSuperior.Name = "PanelSuperior"
+        Me.PanelSuperior.Size = New System.Drawing.Size(240, 30)
+        '
+        'PictureBox2
+        '
+        Me.PictureBox2.Image = CType(resources.GetObject("PictureBox2.Image"), System.Drawing.Image)
+        Me.PictureBox2.Location = New System.Drawing.Point(1, 1)
+        Me.PictureBox2.Name = "PictureBox2"
+        Me.PictureBox2.Size = New System.Drawing.Size(85, 15)
+        '
+        'LblTitle
+        '
+        Me.LblTitle.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Bold)
+        Me.LblTitle.ForeColor = System.Drawing.Color.RoyalBlue
+        Me.LblTitle.Location = New System.Drawing.Point(1, 13)
+        Me.LblTitle.Name = "LblTitle"
+        Me.LblTitle.Size = New System.Drawing.Size(238, 12)
+        Me.LblTitle.Text = "Title"
+        '
+        'LblCurrentUser
+        '
+        Me.LblCurrentUser.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Bold)
+        Me.LblCurrentUser.ForeColor = System.Drawing.Color.Gray
+        Me.LblCurrentUser.Location = New System.Drawing.Point(122, 1)
+        Me.LblCurrentUser.Name = "LblCurrentUser"
+        Me.LblCurrentUser.Size = New System.Drawing.Size(115, 12)
+        Me.LblCurrentUser.Text = "User"
+        Me.LblCurrentUser.TextAlign = System.Drawing.ContentAlignment.TopRight
+        '
+        'Label9
+        '
+        Me.Label9.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.Label9.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Bold)
+        Me.Label9.Location = New System.Drawing.Point(0, 14)
+        Me.Label9.Name = "Label9"
+        Me.Label9.Size = New System.Drawing.Size(240, 16)
+        Me.Label9.Text = "__________________________________"
+        Me.Label9.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        '
+        'FuntionsMenuFrm
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(96.0!, 96.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Dpi
+        Me.AutoScroll = True
+        Me.ClientSize = New System.Drawing.Size(240, 268)
+        Me.ControlBox = False
+        Me.Controls.Add(Me.PanelSuperior)
+        Me.KeyPreview = True
+        Me.Menu = Me.mainMenu1
+        Me.Name = "FuntionsMenuFrm"
+        Me.Text = "AppName"
+        Me.PanelSuperior.ResumeLayout(False)
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents MIBackForm As System.Windows.Forms.MenuItem
+    Public WithEvents mainMenu1 As System.Windows.Forms.MainMenu
+    Friend WithEvents PanelSuperior As System.Windows.Forms.Panel
+    Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
+    Friend WithEvents LblTitle As System.Windows.Forms.Label
+    Friend WithEvents LblCurrentUser As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Public WithEvents BtnRelocation As ImageButton
+    Public WithEvents BtnTransfer As ImageButton
+    Public WithEvents BtnPutawayManual As ImageButton
+    Public WithEvents BtnRecepcion As ImageButton
+    Public WithEvents BtnRegulatory As ImageButton
+    Public WithEvents BtnBooking As ImageButton
+    Public WithEvents BtnInboundOrders As ImageButton
+    Public WithEvents BtnPickingOrders As ImageButton
+End Class

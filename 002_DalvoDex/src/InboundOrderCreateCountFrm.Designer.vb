@@ -1,0 +1,152 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class InboundOrderCreateCountFrm
+    Inherits System.Windows.Forms.Form
+
+    'Form reemplaza a Dispose para limpiar la lista de componentes.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Requerido por el Diseñador de Windows Forms
+    Private components As System.ComponentModel.IContainer
+
+    'NOTA: el Diseñador de Windows Forms necesita el siguiente procedimiento
+    'Se puede modificar usando el Diseñador de Windows Forms.  
+    'No lo modifique con el editor de código.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(InboundOrderCreateCountFrm))
+        Me.mainMenu1 = New System.Windows.Forms.MainMenu
+        Me.MitCancelar = New System.Windows.Forms.MenuItem
+        Me.MitAceptar = New System.Windows.Forms.MenuItem
+        Me.PanelSuperior = New System.Windows.Forms.Panel
+        Me.PictureBox1 = New System.Windows.Forms.PictureBox
+        Me.LblTitle = New System.Windows.Forms.Label
+        Me.LblCurrentUser = New System.Windows.Forms.Label
+        Me.Label9 = New System.Windows.Forms.Label
+        Me.PnlDetail = New System.Windows.Forms.Panel
+        Me.txtCantidad = New System.Windows.Forms.TextBox
+        Me.Label1 = New System.Windows.Forms.Label
+        Me.PanelSuperior.SuspendLayout()
+        Me.PnlDetail.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'mainMenu1
+        '
+        Me.mainMenu1.MenuItems.Add(Me.MitCancelar)
+        Me.mainMenu1.MenuItems.Add(Me.MitAceptar)
+        '
+        'MitCancelar
+        '
+        Me.MitCancelar.Text = "Cancelar"
+        '
+        'MitAceptar
+        '
+        Me.MitAceptar.Text = "    Aceptar    "
+        '
+        'PanelSuperior
+        '
+        Me.PanelSuperior.BackColor = System.Drawing.Color.White
+        Me.PanelSuperior.Controls.Add(Me.PictureBox1)
+        Me.PanelSuperior.Controls.Add(Me.LblTitle)
+        Me.PanelSuperior.Controls.Add(Me.LblCurrentUser)
+        Me.PanelSuperior.Controls.Add(Me.Label9)
+        Me.PanelSuperior.Dock = System.Windows.Forms.DockStyle.Top
+        Me.PanelSuperior.Location = New System.Drawing.Point(0, 0)
+        Me.PanelSuperior.Name = "PanelSuperior"
+        Me.PanelSuperior.Size = New System.Drawing.Size(240, 30)
+        '
+        'PictureBox1
+        '
+        Me.PictureBox1.Image = CType(resources.GetObject("PictureBox1.Image"), System.Drawing.Image)
+        Me.PictureBox1.Location = New System.Drawing.Point(1, 1)
+        Me.PictureBox1.Name = "PictureBox1"
+        Me.PictureBox1.Size = New System.Drawing.Size(85, 15)
+        '
+        'LblTitle
+        '
+        Me.LblTitle.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Bold)
+        Me.LblTitle.ForeColor = System.Drawing.Color.RoyalBlue
+        Me.LblTitle.Location = New System.Drawing.Point(1, 13)
+        Me.LblTitle.Name = "LblTitle"
+        Me.LblTitle.Size = New System.Drawing.Size(238, 12)
+        Me.LblTitle.Text = "Title"
+        '
+        'LblCurrentUser
+        '
+        Me.LblCurrentUser.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Bold)
+        Me.LblCurrentUser.ForeColor = System.Drawing.Color.Gray
+        Me.LblCurrentUser.Location = New System.Drawing.Point(122, 1)
+        Me.LblCurrentUser.Name = "LblCurrentUser"
+        Me.LblCurrentUser.Size = New System.Drawing.Size(115, 12)
+        Me.LblCurrentUser.Text = "User"
+        Me.LblCurrentUser.TextAlign = System.Drawing.ContentAlignment.TopRight
+        '
+        'Label9
+        '
+        Me.Label9.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.Label9.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Bold)
+        Me.Label9.Location = New System.Drawing.Point(0, 14)
+        Me.Label9.Name = "Label9"
+        Me.Label9.Size = New System.Drawing.Size(240, 16)
+        Me.Label9.Text = "__________________________________"
+        Me.Label9.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        '
+        'PnlDetail
+        '
+        Me.PnlDetail.AutoScroll = True
+        Me.PnlDetail.Controls.Add(Me.txtCantidad)
+        Me.PnlDetail.Controls.Add(Me.Label1)
+        Me.PnlDetail.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.PnlDetail.Location = New System.Drawing.Point(0, 30)
+        Me.PnlDetail.Name = "PnlDetail"
+        Me.PnlDetail.Size = New System.Drawing.Size(240, 238)
+        '
+        'txtCantidad
+        '
+        Me.txtCantidad.Location = New System.Drawing.Point(4, 23)
+        Me.txtCantidad.Name = "txtCantidad"
+        Me.txtCantidad.Size = New System.Drawing.Size(233, 21)
+        Me.txtCantidad.TabIndex = 4
+        '
+        'Label1
+        '
+        Me.Label1.Location = New System.Drawing.Point(4, 7)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(58, 13)
+        Me.Label1.Text = "Cantidad:"
+        '
+        'InboundOrderCreateCountFrm
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(96.0!, 96.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Dpi
+        Me.AutoScroll = True
+        Me.ClientSize = New System.Drawing.Size(240, 268)
+        Me.ControlBox = False
+        Me.Controls.Add(Me.PnlDetail)
+        Me.Controls.Add(Me.PanelSuperior)
+        Me.Menu = Me.mainMenu1
+        Me.Name = "InboundOrderCreateCountFrm"
+        Me.Text = "AppName"
+        Me.PanelSuperior.ResumeLayout(False)
+        Me.PnlDetail.ResumeLayout(False)
+        Me.ResumeLayout(False)
+
+    End Sub
+
+    Private mainMenu1 As System.Windows.Forms.MainMenu
+    Friend WithEvents PanelSuperior As System.Windows.Forms.Panel
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents LblTitle As System.Windows.Forms.Label
+    Friend WithEvents LblCurrentUser As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents MitAceptar As System.Windows.Forms.MenuItem
+    Friend WithEvents PnlDetail As System.Windows.Forms.Panel
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents txtCantidad As System.Windows.Forms.TextBox
+    Friend WithEvents MitCancelar As System.Windows.Forms.MenuItem
+End Class

@@ -1,0 +1,4 @@
+Partial Public Class InboundOrderLpnCodeFrm
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,4 @@
+Public Class Role
+    Public Shared ADMINISTRADOR As String = "administrador"
+    Public Shared SINCRONIZACION As String = "sync"
+End Class
