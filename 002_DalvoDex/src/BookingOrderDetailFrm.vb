@@ -209,7 +209,7 @@ Public Class BookingOrderDetailFrm
     End Sub
 
     Private Sub InitBW()
-        mBW = New system.componentmodel.backgroundworker(Me)
+        mBW = New system.componentmodel.backgroundworker()
         AddHandler mBW.RunWorkerCompleted, AddressOf mBW_RunWorkerCompleted
         AddHandler mBW.DoWork, AddressOf mBW_DoWork
         mBW.WorkerReportsProgress = True

@@ -343,7 +343,7 @@ Public Class InboundOrderCreateDetailFrm
     ''' DoWork only loads data into fields. All control changes happen in RunWorkerCompleted.
     ''' </summary>
     Private Sub InitBW()
-        mBW = New BackgroundWorker(Me)
+        mBW = New BackgroundWorker()
         AddHandler mBW.RunWorkerCompleted, AddressOf mBW_RunWorkerCompleted
         AddHandler mBW.DoWork, AddressOf mBW_DoWork
         mBW.WorkerReportsProgress = True

@@ -380,7 +380,7 @@ Public Class InboundOrderCreateFrm
 #Region "Funciones para controlar el arranque manual del Back Ground Worker"
     Private Sub InitBW()
         'Se inicializan la variable que se utiliza para controlar el BackGround Worker
-        mBW = New BackgroundWorker(Me)
+        mBW = New BackgroundWorker()
         'Se especifica el manejador que se ejecuta al finalizar el trabajo asincrono
         AddHandler mBW.RunWorkerCompleted, AddressOf mBW_RunWorkerCompleted
         'Se especifica el manejador que indica el trabajo asincrono que se va a realizar

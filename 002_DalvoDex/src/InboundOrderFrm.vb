@@ -316,7 +316,7 @@ Public Class InboundOrderFrm
     Private LpnItemsCount As Long
     Private SkuValue As String
     Private Sub InitBW()
-        mBW = New BackgroundWorker(Me)
+        mBW = New BackgroundWorker()
 
         AddHandler mBW.RunWorkerCompleted, New RunWorkerCompletedEventHandler(AddressOf Me.mBW_RunWorkerCompleted)
         AddHandler mBW.DoWork, New DoWorkEventHandler(AddressOf Me.mBW_DoWork)

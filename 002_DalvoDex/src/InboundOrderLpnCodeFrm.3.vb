@@ -351,7 +351,7 @@ Partial Public Class InboundOrderLpnCodeFrm
     End Sub
 
     Private Sub InitBW()
-        mBW = New BackgroundWorker(Me)
+        mBW = New BackgroundWorker()
         AddHandler mBW.RunWorkerCompleted, AddressOf mBW_RunWorkerCompleted
         AddHandler mBW.DoWork, AddressOf mBW_DoWork
         mBW.WorkerReportsProgress = True

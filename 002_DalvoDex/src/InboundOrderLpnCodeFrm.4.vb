@@ -1,37 +1,9 @@
-#Region "Using"
-
-#If Not MOBILE Then
-
 Imports System
 Imports System.Windows.Forms
 Imports System.ComponentModel
 
-#Else
-
-Imports System.Data.SqlServerCe
-#End If
-#End Region
-
-#If Not MOBILE Then
-
-#Else
-
 Partial Public Class InboundOrderLpnCodeFrm
     Inherits System.Windows.Forms.Form
-
-    Friend WithEvents TxtCodigo As System.Windows.Forms.TextBox
-    Friend WithEvents TxtLpn As System.Windows.Forms.TextBox
-
-    Private Task As BrireRa.VmtTasksVo1SDO
-
-
-    Private CodeLpn As String
-    Private CurrentIndex As Integer
-    Private Lpn As BrireRa.VinLpnsVo6SDO
-    Private LpnItems() As BrireRa.VinLpnItemsVo4SDO
-    Private LpnItemsCount As Long
-
-    Private SkuValue As String
 
     ''' <summary>
     ''' Runs on the background worker thread and only fills fields; the completed handler reads them
@@ -240,4 +212,3 @@ Partial Public Class InboundOrderLpnCodeFrm
 
 End Class
 
-#End If

@@ -1011,7 +1011,7 @@ Public Class InventoryTask4Frm
 
                     ' The form view counts the record at CurrentTaskLineIndex, and the list view
                     ' counts the first selected item.
-                    lvItem = ListView1.Items(CurrentTaskLineIndex)
+                    lvItem = ListView1.Items(CInt(CurrentTaskLineIndex))
 
                 Case ViewTypes.View
 

@@ -33,12 +33,12 @@ Public Class InventoryTaskFrm
 
     Public Sub Initialize(ByVal Task As BrireRa.VmtTasksVo1SDO)
         Try
-            Me.LblCurrentUser.Text = CType(_Definitions.ctx.TscUser, BrireRa.TscUserEntityVo).UsrName
+            Me.LblCurrentUser.Text = CType(_Definitions.ctx.TscUser, BrireRa.TscUsersVOSDO).UsrName
             Me.Task = Task
             Me.LblTitle.Text = My.Resources.MobileLang.InventoryFrmTitleLbl & " [" & Task.TskId & "]"
             Me.LblRangeLpn.Text = String.Empty
             ClearForm()
-            Dim currentTaskLine As String = _Definitions.ServiceMobile.currentInventoryTaskLine(CType(Task.TskRefId, Long), CType(_Definitions.ctx.TscUser, BrireRa.TscUserEntityVo).UsrName)
+            Dim currentTaskLine As String = _Definitions.ServiceMobile.currentInventoryTaskLine(CType(Task.TskRefId, Long), CType(_Definitions.ctx.TscUser, BrireRa.TscUsersVOSDO).UsrName)
             ' With no current line the task is paused and the task list is shown.
             ' SetTaskLocationContent then ignores Nothing, so this form keeps its previous
             ' content.
@@ -128,7 +128,7 @@ Public Class InventoryTaskFrm
         Try
             ' The service returns the new line string. When it returns Nothing, the screen stays
             ' unchanged.
-            SetTaskLocationContent(_Definitions.ServiceMobile.previousInventoryTaskLine(CType(Task.TskRefId, Long), CType(_Definitions.ctx.TscUser, BrireRa.TscUserEntityVo).UsrName))
+            SetTaskLocationContent(_Definitions.ServiceMobile.previousInventoryTaskLine(CType(Task.TskRefId, Long), CType(_Definitions.ctx.TscUser, BrireRa.TscUsersVOSDO).UsrName))
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try
@@ -136,7 +136,7 @@ Public Class InventoryTaskFrm
 
     Private Sub BtnNextLine_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnNextLine.Click
         Try
-            SetTaskLocationContent(_Definitions.ServiceMobile.nextInventoryTaskLine(CType(Task.TskRefId, Long), CType(_Definitions.ctx.TscUser, BrireRa.TscUserEntityVo).UsrName))
+            SetTaskLocationContent(_Definitions.ServiceMobile.nextInventoryTaskLine(CType(Task.TskRefId, Long), CType(_Definitions.ctx.TscUser, BrireRa.TscUsersVOSDO).UsrName))
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try
@@ -192,10 +192,10 @@ Public Class InventoryTaskFrm
 
                     If MessageBox.Show(My.Resources.MobileLang.TinInvcDeleteConfirm, My.Resources.MobileLang.AppMsgBoxConfirmTitle, MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1) = System.Windows.Forms.DialogResult.Yes Then
                         Cursor.Current = Cursors.WaitCursor
-                        _Definitions.ServiceMobile.DeleteInventoryCount(vo.InvcId, CType(_Definitions.ctx.TscUser, BrireRa.TscUserEntityVo).UsrName)
+                        _Definitions.ServiceMobile.DeleteInventoryCount(vo.InvcId, CType(_Definitions.ctx.TscUser, BrireRa.TscUsersVOSDO).UsrName)
                         ' The line is reloaded from the service so the grid and count reflect the
                         ' deletion.
-                        Dim currentTaskLine As String = _Definitions.ServiceMobile.currentInventoryTaskLine(CType(Task.TskRefId, Long), CType(_Definitions.ctx.TscUser, BrireRa.TscUserEntityVo).UsrName)
+                        Dim currentTaskLine As String = _Definitions.ServiceMobile.currentInventoryTaskLine(CType(Task.TskRefId, Long), CType(_Definitions.ctx.TscUser, BrireRa.TscUsersVOSDO).UsrName)
                         SetTaskLocationContent(currentTaskLine)
                         Cursor.Current = Cursors.Default
                         MessageBox.Show(My.Resources.MobileLang.TinInvcDeleteSuccessfully, My.Resources.MobileLang.AppMsgBoxMessageTitle, MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)

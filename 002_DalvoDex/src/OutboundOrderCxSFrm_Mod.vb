@@ -163,7 +163,7 @@ Public Class OutboundOrderCxSFrm_Mod
     Dim mBW As BackgroundWorker
     Private Sub InitBW()
 
-        mBW = New BackgroundWorker(Me)
+        mBW = New BackgroundWorker()
         AddHandler mBW.RunWorkerCompleted, AddressOf mBW_RunWorkerCompleted
         AddHandler mBW.DoWork, AddressOf mBW_DoWork
 

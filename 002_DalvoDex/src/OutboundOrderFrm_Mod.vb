@@ -49,7 +49,7 @@ Public Class OutboundOrderFrm_Mod
             VobOutboundTaskVo1 = _Definitions.ServiceMobile.findVobOutboundTasksVo1CriteriaByTask(_Definitions.ctx.TmtOwner.OwnId, _Definitions.ctx.TmtDepot.DptId, Task.TskId)
             Me.LblTaskQtyEa.Text = VobOutboundTaskVo1.TskProgress & " / " & VobOutboundTaskVo1.TskTotal
             ' TskPercent is a fraction. For example, 0.9725 shows as "97.25 %".
-            Me.LblTaskPercent.Text = Math.Round(VobOutboundTaskVo1.TskPercent * 100, 2) & " %"
+            Me.LblTaskPercent.Text = Math.Round(VobOutboundTaskVo1.TskPercent.Value * 100, 2) & " %"
         Catch ex As Exception
             Throw ex
         End Try
@@ -167,7 +167,7 @@ Public Class OutboundOrderFrm_Mod
 
     Private mBW As BackgroundWorker
     Private Sub InitBW()
-        mBW = New BackgroundWorker(Me)
+        mBW = New BackgroundWorker()
         AddHandler mBW.RunWorkerCompleted, AddressOf mBW_RunWorkerCompleted
         AddHandler mBW.DoWork, AddressOf mBW_DoWork
         mBW.WorkerReportsProgress = True

@@ -154,7 +154,7 @@ Public Class OutboundOrderModifyItemFrm
 #Region " Tareas Sincronas "
 
     Private Sub InitBW()
-        mBW = New BackgroundWorker(Me)
+        mBW = New BackgroundWorker()
         AddHandler mBW.RunWorkerCompleted, AddressOf mBW_RunWorkerCompleted
         AddHandler mBW.DoWork, AddressOf mBW_DoWork
         mBW.WorkerReportsProgress = True

@@ -356,7 +356,7 @@ Public Class PalletOrderFrm
 
 #Region "Threading"
     Private Sub InitBW()
-        Me.mBW = New BackgroundWorker(Me)
+        Me.mBW = New BackgroundWorker()
         AddHandler Me.mBW.RunWorkerCompleted, AddressOf mBW_RunWorkerCompleted
         AddHandler Me.mBW.DoWork, AddressOf mBW_DoWork
 

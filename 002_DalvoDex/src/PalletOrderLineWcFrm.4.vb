@@ -213,7 +213,7 @@ Partial Public Class PalletOrderLineWcFrm
     End Sub
 
     Private Sub InitBW()
-        mBW = New BackgroundWorker(Me)
+        mBW = New BackgroundWorker()
         AddHandler mBW.RunWorkerCompleted, New RunWorkerCompletedEventHandler(AddressOf Me.mBW_RunWorkerCompleted)
         AddHandler mBW.ProgressChanged, New ProgressChangedEventHandler(AddressOf Me.mBW_ProgressChanged)
         AddHandler mBW.DoWork, New DoWorkEventHandler(AddressOf Me.mBW_DoWork)

@@ -172,7 +172,7 @@ Public Class PickSwapLpnItemFrm
 
 #Region "BW"
     Private Sub InitBW()
-        mBW = New BackgroundWorker(Me)
+        mBW = New BackgroundWorker()
         AddHandler mBW.RunWorkerCompleted, AddressOf mBW_RunWorkerCompleted
         AddHandler mBW.DoWork, AddressOf mBW_DoWork
         mBW.WorkerReportsProgress = True

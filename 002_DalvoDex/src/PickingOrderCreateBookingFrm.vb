@@ -298,7 +298,7 @@ Public Class PickingOrderCreateBookingFrm
 
 
     Private Sub InitBW()
-        Me.mBW = New System.ComponentModel.BackgroundWorker(Me)
+        Me.mBW = New System.ComponentModel.BackgroundWorker()
         AddHandler Me.mBW.RunWorkerCompleted, AddressOf Me.mBW_RunWorkerCompleted
         AddHandler Me.mBW.DoWork, AddressOf Me.mBW_DoWork
         Me.mBW.WorkerReportsProgress = True
@@ -398,7 +398,7 @@ Public Class PickingOrderCreateBookingFrm
 
     Private Sub TxtListSkuSearch_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
         Try
-            If e.KeyCode = Keys.Enter Then
+            If e.KeyCode = Windows.Forms.Keys.Enter Then
 
 
             End If
@@ -718,7 +718,7 @@ Public Class PickingOrderCreateBookingFrm
 
     Private Sub txtLpnOrigen_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtLpnOrigen.KeyUp
         Try
-            If e.KeyCode = Keys.Enter Then
+            If e.KeyCode = Windows.Forms.Keys.Enter Then
                 ' Enter skips the destination box when it is not visible. This keeps the scan
                 ' sequence working when Load hides the destination panel.
                 If Me.txtLpnDestino.Visible Then
@@ -735,7 +735,7 @@ Public Class PickingOrderCreateBookingFrm
 
     Private Sub txtLpnDestino_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtLpnDestino.KeyUp
         Try
-            If e.KeyCode = Keys.Enter Then
+            If e.KeyCode = Windows.Forms.Keys.Enter Then
 
                 Me.txtCantidadConfirmada.Focus()
             End If
@@ -747,7 +747,7 @@ Public Class PickingOrderCreateBookingFrm
     Private Sub txtCantidadConfirmada_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtCantidadConfirmada.KeyUp
         Try
 
-            If e.KeyCode = Keys.Enter Then
+            If e.KeyCode = Windows.Forms.Keys.Enter Then
                 ' Enter on the quantity field runs the same save path as the Aceptar menu,
                 ' including its confirmation prompt.
                 Me.Guardar()

@@ -85,7 +85,7 @@ Public Class PickingOrderLineWcAsignLpnFrm
         LblTaskQtyEa.Text = PickingLine.CurrentTaskQtyea & " / " & PickingLine.TaskQtyea
 
         ' TaskComplete is a fraction where 1 means done. For example, 0.97254 shows as "97.25 %".
-        LblTaskPercent.Text = Math.Round(PickingLine.TaskComplete * 100, 2) & " %"
+        LblTaskPercent.Text = Math.Round(PickingLine.TaskComplete.Value * 100, 2) & " %"
 
         If ResetCounter Then RefreshPickingList(0)
 
@@ -330,7 +330,7 @@ Public Class PickingOrderLineWcAsignLpnFrm
 
     Private Sub InitBW()
 
-        mBW = New BackgroundWorker(Me)
+        mBW = New BackgroundWorker()
         AddHandler mBW.RunWorkerCompleted, New RunWorkerCompletedEventHandler(AddressOf mBW_RunWorkerCompleted)
         AddHandler mBW.ProgressChanged, New ProgressChangedEventHandler(AddressOf mBW_ProgressChanged)
         AddHandler mBW.DoWork, New DoWorkEventHandler(AddressOf mBW_DoWork)

@@ -168,7 +168,7 @@ Partial Public Class PickingOrderLineWcFrm3
     End Sub
 
     Private Sub InitBW()
-        mBW = New BackgroundWorker(Me)
+        mBW = New BackgroundWorker()
         AddHandler mBW.RunWorkerCompleted, AddressOf mBW_RunWorkerCompleted
         AddHandler mBW.ProgressChanged, AddressOf mBW_ProgressChanged
         AddHandler mBW.DoWork, AddressOf mBW_DoWork

@@ -294,7 +294,7 @@ Public Class PickingOrderViewListFrm
 
     Private Sub InitBW()
         ' The worker receives the form itself.
-        mBW = New System.ComponentModel.BackgroundWorker(Me)
+        mBW = New System.ComponentModel.BackgroundWorker()
         AddHandler mBW.RunWorkerCompleted, AddressOf mBW_RunWorkerCompleted
         AddHandler mBW.DoWork, AddressOf mBW_DoWork
         mBW.WorkerReportsProgress = True

@@ -315,7 +315,7 @@ Public Class PutawayTaskFrm
 
     Private Sub InitBW()
         ' One worker per form is reused by every refresh.
-        mBW = New System.ComponentModel.BackgroundWorker(Me)
+        mBW = New System.ComponentModel.BackgroundWorker()
         AddHandler mBW.RunWorkerCompleted, AddressOf Me.mBW_RunWorkerCompleted
         AddHandler mBW.DoWork, AddressOf Me.mBW_DoWork
         mBW.WorkerReportsProgress = True

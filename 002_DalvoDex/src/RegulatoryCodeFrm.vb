@@ -380,7 +380,7 @@ Public Class RegulatoryCodeFrm
 
     Private Sub InitBW()
         ' A new instance of background worker.
-        mBW = New System.ComponentModel.BackgroundWorker(Me)
+        mBW = New System.ComponentModel.BackgroundWorker()
 
         ' Setting the events that will be using the Background worker. 
 

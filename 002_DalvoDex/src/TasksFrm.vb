@@ -111,7 +111,7 @@ Public Class TasksFrm
 
     Private Sub InitBW()
 
-        mBW = New BackgroundWorker(Me)
+        mBW = New BackgroundWorker()
 
         AddHandler mBW.RunWorkerCompleted, AddressOf mBW_RunWorkerCompleted
         AddHandler mBW.DoWork, AddressOf mBW_DoWork

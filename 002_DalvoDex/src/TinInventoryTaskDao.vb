@@ -137,7 +137,7 @@ Public Class TinInventoryTaskDao
             ' A Nothing result becomes an empty array, so callers can loop over it without a null
             ' check. The single-row finders return Nothing instead.
             If Result Is Nothing Then
-                Return New System.Collections.Generic.List(Of DalvoDex.BrireRa.VinInventoryCountsVo2SDO).ToArray
+                Return (New System.Collections.Generic.List(Of DalvoDex.BrireRa.VinInventoryCountsVo2SDO)).ToArray
             End If
 
             Return Result
@@ -161,7 +161,7 @@ Public Class TinInventoryTaskDao
             DalvodexAMService.Timeout = _Definitions.WSTimeOutDefault
             Dim Result() As BrireRa.VinInventoryTasklinesVo3SDO = DalvodexAMService.findVinInventoryTasklinesVo3CriteriaVo1(fc, InventoryTaskId, OnlyEmpty, fcr)
             If Result Is Nothing Then
-                Return New System.Collections.Generic.List(Of DalvoDex.BrireRa.VinInventoryTasklinesVo3SDO).ToArray
+                Return (New System.Collections.Generic.List(Of DalvoDex.BrireRa.VinInventoryTasklinesVo3SDO)).ToArray
             End If
             Return Result
         Catch ex As Exception

@@ -21,7 +21,7 @@ Public Class TinLpnItemsDao
             control.retrieveAllTranslations = False
             Dim lpnItems As BrireRa.VinLpnItemsVo4SDO() = DalvodexAMService.findVinLpnItemsVo4ByLpnIdCriteria(criteria, OwnerId, DepotId, LpnCode, Sku, control)
             ' Nothing from the service becomes an empty array, so callers always get an array.
-            If lpnItems Is Nothing Then Return New List(Of BrireRa.VinLpnItemsVo4SDO).ToArray
+            If lpnItems Is Nothing Then Return (New List(Of BrireRa.VinLpnItemsVo4SDO)).ToArray
             Return lpnItems
         Catch ex As Exception
             Debug.WriteLine("Exception on 'TinLpnItemsDao.findVinLpnItemsVo4ByCodeCriteria'" & ControlChars.Lf & ex.Message)

@@ -28,7 +28,7 @@ Public Class TinLpnsDao
             Dim items As BrireRa.VinLpnsVo2SDO() = _
                 DalvodexAMService.findVinLpnsVo2Criteria(criteria, OwnerId, DepotId, Code, control)
 
-            If items Is Nothing Then Return New List(Of BrireRa.VinLpnsVo2SDO).ToArray
+            If items Is Nothing Then Return (New List(Of BrireRa.VinLpnsVo2SDO)).ToArray
             Return items
         Catch ex As Exception
             Debug.WriteLine("Exception on 'TinLpnsDao.findVinLpnsVo2Criteria'" & ControlChars.Lf & ex.Message)
@@ -76,7 +76,7 @@ Public Class TinLpnsDao
             control.retrieveAllTranslations = False
             Dim containers As BrireRa.VinLpnsVo6SDO() = _
                 DalvodexAMService.findVinLpnsVo6CriteriaByLocation(criteria, OwnerId, DepotId, LpnCode, LocationId, LocationType, control)
-            If containers Is Nothing Then Return New List(Of BrireRa.VinLpnsVo6SDO).ToArray
+            If containers Is Nothing Then Return (New List(Of BrireRa.VinLpnsVo6SDO)).ToArray
 
             Return containers
         Catch ex As Exception

@@ -21,7 +21,7 @@ Public Class TmtCasesDao
 
             Dim items As BrireRa.TmtCasesVOSDO() = DalvodexAMService.findTmtCasesVOCriteria(criteria, OwnerId, DepotId, control)
             ' An empty array replaces Nothing so callers can loop without a null check.
-            If items Is Nothing Then Return New List(Of BrireRa.TmtCasesVOSDO).ToArray
+            If items Is Nothing Then Return (New List(Of BrireRa.TmtCasesVOSDO)).ToArray
 
             Return items
         Catch ex As Exception

@@ -20,7 +20,7 @@ Public Class TmtCitiesDao
 
             Dim items As BrireRa.TmtCitiesVLSDO() = DalvodexAMService.findTmtCitiesVL1(criteria, control)
             ' Nothing from the service becomes an empty array, so the result is never Nothing.
-            If items Is Nothing Then Return New List(Of BrireRa.TmtCitiesVLSDO).ToArray
+            If items Is Nothing Then Return (New List(Of BrireRa.TmtCitiesVLSDO)).ToArray
             Return items
         Catch ex As Exception
             Debug.WriteLine("Exception on 'TmtCitiesDao.findTmtCitiesVL1'" & ControlChars.Lf & ex.Message)

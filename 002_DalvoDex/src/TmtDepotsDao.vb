@@ -19,7 +19,7 @@ Public Class TmtDepotsDao
             control.retrieveAllTranslations = False
 
             Dim items As BrireRa.TmtDepotsVLSDO() = DalvodexAMService.findTmtDepotsVL1(criteria, control)
-            If items Is Nothing Then Return New List(Of BrireRa.TmtDepotsVLSDO).ToArray
+            If items Is Nothing Then Return (New List(Of BrireRa.TmtDepotsVLSDO)).ToArray
             Return items
         Catch ex As Exception
             Debug.WriteLine("Exception on 'TmtDepotsDao.findTmtDepotsVL1'" & ControlChars.Lf & ex.Message)

@@ -21,7 +21,7 @@ Public Class TmtItemListValuesDao
 
             Dim itemsValues As BrireRa.TmtItemlistValuesVOSDO() = DalvodexAMService.findTmtItemlistValuesVOCriteriaByList(criteria, ListId, control)
 
-            If itemsValues Is Nothing Then Return New List(Of BrireRa.TmtItemlistValuesVOSDO).ToArray
+            If itemsValues Is Nothing Then Return (New List(Of BrireRa.TmtItemlistValuesVOSDO)).ToArray
             Return itemsValues
         Catch ex As Exception
             Debug.WriteLine("Exception on 'TmtCasesDao.findTmtItemlistValuesVOCriteriaByList'" & ControlChars.Lf & ex.Message)

@@ -44,7 +44,7 @@ Public Class TobPickingTasksDao
             ' A null reply becomes an empty array, so callers can loop over the result without a
             ' null check.
             If mVobPickingTaskVo3SDO Is Nothing Then
-                Return New List(Of VobPickingtask_lpns_vo6SDO).ToArray
+                Return (New List(Of VobPickingtask_lpns_vo6SDO)).ToArray
             Else
                 ' The array is reversed in place, page by page. For example, a page of [A, B, C]
                 ' comes back as [C, B, A]. With FetchStart 10 and FetchSize 10, only those ten

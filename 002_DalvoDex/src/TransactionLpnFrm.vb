@@ -395,7 +395,7 @@ Partial Public Class TransactionLpnFrm
 
 #Region "Source"
   Private Sub InitBWSrc()
-    mBWSrc = New System.ComponentModel.BackgroundWorker(Me)
+    mBWSrc = New System.ComponentModel.BackgroundWorker()
     AddHandler mBWSrc.RunWorkerCompleted, AddressOf mBW_RunWorkerCompletedSrc
     AddHandler mBWSrc.DoWork, AddressOf mBW_DoWorkSrc
     mBWSrc.WorkerReportsProgress = True
@@ -584,7 +584,7 @@ Partial Public Class TransactionLpnFrm
 
 #Region "Destination"
   Private Sub InitBWDst()
-    mBWDst = New System.ComponentModel.BackgroundWorker(Me)
+    mBWDst = New System.ComponentModel.BackgroundWorker()
     AddHandler mBWDst.RunWorkerCompleted, AddressOf mBW_RunWorkerCompleted
     AddHandler mBWDst.DoWork, AddressOf mBW_DoWork
     mBWDst.WorkerReportsProgress = True

@@ -410,7 +410,7 @@ Public Class TransferLpnsFrm
 #Region "BW Destination"
 
     Private Sub InitBWDst()
-        mBWDst = New BackgroundWorker(Me)
+        mBWDst = New BackgroundWorker()
         AddHandler mBWDst.RunWorkerCompleted, AddressOf mBW_RunWorkerCompleted
         AddHandler mBWDst.DoWork, AddressOf mBW_DoWork
         mBWDst.WorkerReportsProgress = True

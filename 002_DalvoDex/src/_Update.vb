@@ -125,12 +125,12 @@ Module _Update
     Public Url As String = ""
     Public NodeName As String = "Cali"
     Public NodeValue As String = "http://node1.logistics.example:9073/Dalvodex2WS-Model-context-root/DalvodexAMService"
-    Private pathTemp As String = "\Temp"
+    Private pathTemp As String = Path.GetTempPath()
     Public cabVersion As String = Assembly.GetExecutingAssembly().GetName().Version.ToString
     Public fileCab As String = "Dalvodex2.CAB"
     Public HTResources As Hashtable = New Hashtable()
     Public NodesInfo As String = "NodesMobile.xml"
-    Public configFile As String = Path.Combine(Path.GetDirectoryName(Assembly.GetExecutingAssembly().GetName().CodeBase), "app.config")
+    Public configFile As String = Path.Combine(Path.GetDirectoryName(Assembly.GetExecutingAssembly().Location), "app.config")
     Public updateDevice As Boolean = False
 
     Public Sub updateFile(ByVal o As InfoUpdate, ByRef ProgressBarParcial As ProgressBar, ByRef label As Label)
@@ -182,10 +182,10 @@ Module _Update
                 Using stream As IO.Stream = response.GetResponseStream()
                     Dim buffer(1024) As Byte
                     Dim readBytes As Int32 = stream.Read(buffer, 0, buffer.Length)
-                    If IO.File.Exists(Path.Combine(Path.GetDirectoryName(Assembly.GetExecutingAssembly().GetName().CodeBase), NodesInfo)) Then
-                        IO.File.Delete(Path.Combine(Path.GetDirectoryName(Assembly.GetExecutingAssembly().GetName().CodeBase), NodesInfo))
+                    If IO.File.Exists(Path.Combine(Path.GetDirectoryName(Assembly.GetExecutingAssembly().Location), NodesInfo)) Then
+                        IO.File.Delete(Path.Combine(Path.GetDirectoryName(Assembly.GetExecutingAssembly().Location), NodesInfo))
                     End If
-                    Dim localStream As New IO.FileStream(Path.Combine(Path.GetDirectoryName(Assembly.GetExecutingAssembly().GetName().CodeBase), NodesInfo), IO.FileMode.CreateNew, IO.FileAccess.ReadWrite, IO.FileShare.ReadWrite)
+                    Dim localStream As New IO.FileStream(Path.Combine(Path.GetDirectoryName(Assembly.GetExecutingAssembly().Location), NodesInfo), IO.FileMode.CreateNew, IO.FileAccess.ReadWrite, IO.FileShare.ReadWrite)
                     Do While (readBytes > 0)
                         localStream.Write(buffer, 0, readBytes)
                         readBytes = stream.Read(buffer, 0, buffer.Length)

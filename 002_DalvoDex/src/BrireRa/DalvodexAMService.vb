@@ -13,9 +13,8 @@ Namespace BrireRa
 
         Public Sub New()
             MyBase.New
-            ' Every instance posts to this fixed address until Url is reassigned. To target
-            ' another server, change Url after construction and before the first call.
-            Me.Url = "http://appnode.service.example:9073/Dalvodex2WS-Model-context-root/DalvodexAMService"
+            ' Every instance posts to the NodeUrl setting of app.config until Url is reassigned.
+            Me.Url = System.Configuration.ConfigurationManager.AppSettings("NodeUrl")
         End Sub
 
         ''' <summary>

@@ -1,0 +1,8 @@
+' Declared with only the members its callers use, so that the build compiles; its job issue
+' fills its behaviour or joins it to an existing form.
+Public Class InboundOrderItemFrm
+    Inherits Form
+
+    Public Sub Initialize(ByVal Task As BrireRa.VmtTasksVo1SDO, ByVal Lpn As BrireRa.VinLpnsVo6SDO)
+    End Sub
+End Class

@@ -1,4 +1,0 @@
-Partial Public Class InboundOrderLpnCodeFrm
-    Inherits System.Windows.Forms.Form
-
-End Class

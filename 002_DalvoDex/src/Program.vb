@@ -1,0 +1,16 @@
+''' <summary>
+''' Start: sets up the globals the screens read, then shows the login.
+''' </summary>
+Module Program
+
+    Sub Main()
+        CurrentDirectory = AppDomain.CurrentDomain.BaseDirectory
+        Device.widthDisplay = 240
+        ServiceMobile = New ServiceRemote
+        _Jobs.serviceRemote.InitApplication()
+        HTParameters = New Hashtable
+        _IndexFrm = New IndexFrm
+        Application.Run(_IndexFrm)
+    End Sub
+
+End Module
