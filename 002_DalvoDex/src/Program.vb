@@ -4,7 +4,7 @@
 Module Program
 
     Sub Main()
-        CurrentDirectory = AppDomain.CurrentDomain.BaseDirectory
+        CurrentDirectory = Application.StartupPath & IO.Path.DirectorySeparatorChar
         Device.widthDisplay = 240
         ServiceMobile = New ServiceRemote
         _Jobs.serviceRemote.InitApplication()

@@ -4,7 +4,7 @@
 Friend Module TestSetup
     ''' <summary>Points the app's globals at the test output folder, as Program.Main does.</summary>
     Sub UseOutputFolder()
-        CurrentDirectory = AppDomain.CurrentDomain.BaseDirectory
+        CurrentDirectory = AppDomain.CurrentDomain.BaseDirectory.TrimEnd(Path.DirectorySeparatorChar) & Path.DirectorySeparatorChar
         Device.widthDisplay = 240
     End Sub
 End Module

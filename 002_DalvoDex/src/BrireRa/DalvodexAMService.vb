@@ -13,8 +13,9 @@ Namespace BrireRa
 
         Public Sub New()
             MyBase.New
-            ' Every instance posts to the NodeUrl setting of app.config until Url is reassigned.
-            Me.Url = System.Configuration.ConfigurationManager.AppSettings("NodeUrl")
+            ' In the app, GetWebRequest (NodeUrl.vb) sends every request to the NodeUrl setting
+            ' of app.config instead of this address.
+            Me.Url = "http://appnode.service.example:9073/Dalvodex2WS-Model-context-root/DalvodexAMService"
         End Sub
 
         ''' <summary>

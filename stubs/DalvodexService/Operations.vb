@@ -1,0 +1,148 @@
+' Stand-in for the back-end SOAP service DalvodexAMService, which can't be had here.
+' One method per operation, with the proxy method's name and parameters; SoapDispatcher calls them by
+' reflection. A fault is an exception whose message starts with the code Excepciones.vb maps.
+Imports System.Data
+Imports System.Globalization
+Imports DalvoDex.BrireRa
+
+Public Class Operations
+    Private Const NotAuthorized As String = "USR-010: Usuario no autorizado!"
+    Private ReadOnly _db As Store
+    Private ReadOnly _port As Integer
+
+    Public Sub New(db As Store, port As Integer)
+        _db = db
+        _port = port
+    End Sub
+
+#Region "Login / users / update"
+
+    Public Function login(uname As String, password As String, depotId As Long, ownerId As Long, terminalUid As String, appVersion As String) As Date
+        Dim now As Date = Date.Now
+        OpenSession(uname, password, depotId, ownerId, terminalUid, appVersion, now)
+        Return now
+    End Function
+
+    ''' <summary>"userId,serverDate" (Structures.LoginValue: 0 UserId, 1 ServerDate as MM/dd/yyyy HH:mm:ss).</summary>
+    Public Function loginService(uname As String, password As String, depotId As Long, ownerId As Long, terminalUid As String, appVersion As String) As String
+        Dim now As Date = Date.Now
+        Dim userId As Long = OpenSession(uname, password, depotId, ownerId, terminalUid, appVersion, now)
+        Return userId & "," & now.ToString("MM/dd/yyyy HH:mm:ss", CultureInfo.InvariantCulture)
+    End Function
+
+    ''' <summary>Checks user, password hash and the owner-depot pair, then records the session.</summary>
+    Private Function OpenSession(uname As String, password As String, depotId As Long, ownerId As Long, terminalUid As String, appVersion As String, now As Date) As Long
+        Dim ids = _db.Query("SELECT usr_id FROM users WHERE usr_name = @p0 AND usr_password = @p1",
+                            Function(r) r.GetInt64(0), uname, password)
+        Dim pairs = _db.Query("SELECT 1 FROM owner_depots WHERE odp_owner_id = @p0 AND odp_depot_id = @p1",
+                              Function(r) r.GetInt64(0), ownerId, depotId)
+        If ids.Count = 0 OrElse pairs.Count = 0 Then Throw New Exception(NotAuthorized)
+        _db.Execute("INSERT INTO sessions (ses_user_id, ses_depot_id, ses_owner_id, ses_terminal_uid, ses_app_version, ses_login_date) " &
+                    "VALUES (@p0, @p1, @p2, @p3, @p4, @p5)", ids(0), depotId, ownerId, terminalUid, appVersion, Stamp(now))
+        Return ids(0)
+    End Function
+
+    ''' <summary>Closes the user's open sessions for that terminal, depot and owner.</summary>
+    Public Sub logout(uname As String, depotId As Long, ownerId As Long, terminalUid As String, appVersion As String)
+        Dim ids = _db.Query("SELECT usr_id FROM users WHERE usr_name = @p0", Function(r) r.GetInt64(0), uname)
+        If ids.Count = 0 Then Throw New Exception(NotAuthorized)
+        _db.Execute("UPDATE sessions SET ses_logout_date = @p0 WHERE ses_user_id = @p1 AND ses_depot_id = @p2 AND ses_owner_id = @p3 " &
+                    "AND ses_terminal_uid IS @p4 AND ses_logout_date IS NULL", Stamp(Date.Now), ids(0), depotId, ownerId, terminalUid)
+    End Sub
+
+    ''' <summary>Both passwords arrive as SHA1Encode hashes; the old one must match the stored one.</summary>
+    Public Sub setUserPassword(userId As Long, oldPassword As String, newPassword As String, username As String)
+        If String.IsNullOrEmpty(newPassword) Then Throw New Exception(NotAuthorized)
+        Dim changed As Integer = _db.Execute("UPDATE users SET usr_password = @p0 WHERE usr_id = @p1 AND usr_password = @p2 " &
+                                             "AND (@p3 IS NULL OR usr_name = @p3)", newPassword, userId, oldPassword, username)
+        If changed = 0 Then Throw New Exception(NotAuthorized)
+    End Sub
+
+    ''' <summary>The user record the login screen keeps in ctx.TscUser; the password hash is not sent back.</summary>
+    Public Function getTscUsersVO1(usrId As Long) As TscUsersVOSDO
+        Return _db.Query("SELECT usr_id, usr_name, usr_description FROM users WHERE usr_id = @p0",
+                         Function(r) New TscUsersVOSDO With {.UsrId = r.GetInt64(0), .UsrName = Store.Str(r, "usr_name"),
+                                                            .UsrDescription = Store.Str(r, "usr_description")}, usrId).FirstOrDefault()
+    End Function
+
+    ''' <summary>Base URL of the update files (NodesMobile.xml, FileInfo.txt, the CAB) this process serves.</summary>
+    Public Function getRepositoryURL(appVersion As String) As String
+        Return "http://127.0.0.1:" & _port & "/update/"
+    End Function
+
+#End Region
+
+#Region "Masters"
+
+    Public Function findTmtCitiesVL1(findCriteria As FindCriteria, findControl As FindControl) As TmtCitiesVLSDO()
+        Return Page("SELECT cit_id, cit_name FROM cities ORDER BY cit_id", findCriteria,
+                    Function(r) New TmtCitiesVLSDO With {.CitId = Store.Lng(r, "cit_id"), .CitName = Store.Str(r, "cit_name")})
+    End Function
+
+    Public Function findTmtPlantsVL1(findCriteria As FindCriteria, findControl As FindControl) As TmtPlantsVLSDO()
+        Return Page("SELECT plt_id, plt_name, plt_city_id FROM plants ORDER BY plt_id", findCriteria,
+                    Function(r) New TmtPlantsVLSDO With {.PltId = Store.Lng(r, "plt_id"), .PltName = Store.Str(r, "plt_name"),
+                                                         .PltCityId = Store.Lng(r, "plt_city_id")})
+    End Function
+
+    Public Function findTmtDepotsVL1(findCriteria As FindCriteria, findControl As FindControl) As TmtDepotsVLSDO()
+        Return Page("SELECT dpt_id, dpt_name, dpt_plant_id FROM depots ORDER BY dpt_id", findCriteria,
+                    Function(r) New TmtDepotsVLSDO With {.DptId = Store.Lng(r, "dpt_id"), .DptName = Store.Str(r, "dpt_name"),
+                                                         .DptPlantId = Store.Lng(r, "dpt_plant_id")})
+    End Function
+
+    ''' <summary>One row per owner and depot.</summary>
+    Public Function findTmtOwnerDepotsVL1(findCriteria As FindCriteria, findControl As FindControl) As TmtOwnerDepotsVLSDO()
+        Return Page("SELECT own_id, own_name, odp_depot_id FROM owner_depots JOIN owners ON own_id = odp_owner_id " &
+                    "ORDER BY odp_depot_id, own_id", findCriteria,
+                    Function(r) New TmtOwnerDepotsVLSDO With {.OwnId = Store.Lng(r, "own_id"), .OwnName = Store.Str(r, "own_name"),
+                                                              .OdpDepotId = Store.Lng(r, "odp_depot_id")})
+    End Function
+
+#End Region
+
+#Region "Items"
+
+    Public Function findVmtItemsVo5CriteriaByOwner(findCriteria As FindCriteria, pOwnerId As Long, findControl As FindControl) As VmtItemsVo5SDO()
+        Return Page("SELECT i.*, itt_description, h.uom_code AS uom_handling_code, p.uom_code AS uom_packing_code " &
+                    "FROM items i LEFT JOIN item_types ON itt_id = mai_itemtype_id " &
+                    "JOIN uoms h ON h.uom_id = mai_uom_handling_id LEFT JOIN uoms p ON p.uom_id = mai_uom_packing_id " &
+                    "WHERE mai_owner_id = @p0 ORDER BY mai_id", findCriteria, AddressOf ItemVo5, pOwnerId)
+    End Function
+
+    Private Shared Function ItemVo5(r As IDataRecord) As VmtItemsVo5SDO
+        Return New VmtItemsVo5SDO With {
+            .MaiId = Store.Lng(r, "mai_id"), .MaiOwnerId = Store.Lng(r, "mai_owner_id"),
+            .MaiSku = Store.Str(r, "mai_sku"), .MaiSku2 = Store.Str(r, "mai_sku2"), .MaiDescription = Store.Str(r, "mai_description"),
+            .MaiItemtypeId = Store.Lng(r, "mai_itemtype_id"), .IttDescription = Store.Str(r, "itt_description"),
+            .MaiUomHandlingId = Store.Lng(r, "mai_uom_handling_id"), .UomHandlingCode = Store.Str(r, "uom_handling_code"),
+            .MaiUomPackingId = Store.Lng(r, "mai_uom_packing_id"), .UomPackingCode = Store.Str(r, "uom_packing_code"),
+            .MaiPackaging = Store.Dec(r, "mai_packaging"), .MaiTolerance = Store.Dec(r, "mai_tolerance"),
+            .MaiLot = Store.Str(r, "mai_lot"), .MaiCreatedDate = Store.Str(r, "mai_created_date"),
+            .MaiExpiryDate = Store.Str(r, "mai_expiry_date"), .MaiSerialNumber = Store.Str(r, "mai_serial_number"),
+            .MaiQaStateDefault = Store.Lng(r, "mai_qa_state_default"), .EanHandling = Store.Str(r, "mai_ean_handling")}
+    End Function
+
+#End Region
+
+#Region "Helpers"
+
+    ''' <summary>
+    ''' Runs a list query with the FindCriteria page: fetchStart = 0-based offset, fetchSize = maximum
+    ''' rows (negative = all). No rows gives Nothing, which the client reads as "no result".
+    ''' </summary>
+    Private Function Page(Of T)(sql As String, fc As FindCriteria, map As Func(Of IDataRecord, T), ParamArray args As Object()) As T()
+        Dim start As Integer = If(fc Is Nothing, 0, Math.Max(fc.fetchStart, 0))
+        Dim size As Integer = If(fc Is Nothing OrElse fc.fetchSize < 0, -1, fc.fetchSize)
+        Dim n As Integer = args.Length
+        Dim all As Object() = args.Concat(New Object() {size, start}).ToArray()
+        Dim rows As List(Of T) = _db.Query(sql & " LIMIT @p" & n & " OFFSET @p" & (n + 1), map, all)
+        Return If(rows.Count = 0, Nothing, rows.ToArray())
+    End Function
+
+    Private Shared Function Stamp(d As Date) As String
+        Return d.ToString("yyyy-MM-dd HH:mm:ss", CultureInfo.InvariantCulture)
+    End Function
+
+#End Region
+End Class

@@ -1,0 +1,57 @@
+' Stand-in for the back-end SOAP service DalvodexAMService, which can't be had here.
+' Its store: an in-memory SQLite database made fresh at each start from schema.sql and seed.sql.
+Imports System.Data
+Imports System.IO
+Imports Mono.Data.Sqlite
+
+Public Class Store
+    Private ReadOnly _cn As SqliteConnection
+
+    Public Sub New(schemaFile As String, seedFile As String)
+        _cn = New SqliteConnection("Data Source=:memory:")
+        _cn.Open()
+        Execute("PRAGMA foreign_keys = ON")
+        Execute(File.ReadAllText(schemaFile))
+        Execute(File.ReadAllText(seedFile))
+    End Sub
+
+    Private Function Command(sql As String, args As Object()) As SqliteCommand
+        Dim cmd As New SqliteCommand(sql, _cn)
+        For i As Integer = 0 To args.Length - 1
+            cmd.Parameters.Add(New SqliteParameter("@p" & i, If(args(i), DBNull.Value)))
+        Next
+        Return cmd
+    End Function
+
+    ''' <summary>Runs a statement (or a script) with parameters @p0, @p1 ...; returns the rows changed.</summary>
+    Public Function Execute(sql As String, ParamArray args As Object()) As Integer
+        Using cmd As SqliteCommand = Command(sql, args)
+            Return cmd.ExecuteNonQuery()
+        End Using
+    End Function
+
+    Public Function Query(Of T)(sql As String, map As Func(Of IDataRecord, T), ParamArray args As Object()) As List(Of T)
+        Dim rows As New List(Of T)
+        Using cmd As SqliteCommand = Command(sql, args), r As IDataReader = cmd.ExecuteReader()
+            While r.Read()
+                rows.Add(map(r))
+            End While
+        End Using
+        Return rows
+    End Function
+
+    Public Shared Function Str(r As IDataRecord, name As String) As String
+        Dim v As Object = r(name)
+        Return If(v Is DBNull.Value, Nothing, Convert.ToString(v))
+    End Function
+
+    Public Shared Function Lng(r As IDataRecord, name As String) As Long?
+        Dim v As Object = r(name)
+        Return If(v Is DBNull.Value, CType(Nothing, Long?), Convert.ToInt64(v))
+    End Function
+
+    Public Shared Function Dec(r As IDataRecord, name As String) As Decimal?
+        Dim v As Object = r(name)
+        Return If(v Is DBNull.Value, CType(Nothing, Decimal?), Convert.ToDecimal(v, Globalization.CultureInfo.InvariantCulture))
+    End Function
+End Class
