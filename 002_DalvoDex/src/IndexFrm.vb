@@ -39,7 +39,6 @@ Public Class IndexFrm
         BtnLogin.SetBounds(82, y + 4, 100, 26)
         BtnLogin.Text = My.Resources.MobileLang.AppOkBtn
         Me.Controls.Add(BtnLogin)
-        Me.AcceptButton = BtnLogin
 
         Dim UidFile As String = CurrentDirectory & My.Resources.UidFile
         Uid = If(File.Exists(UidFile), File.ReadAllText(UidFile).Trim(), Environment.MachineName)
@@ -64,6 +63,11 @@ Public Class IndexFrm
 
     Private Sub CmbDepot_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CmbDepot.SelectedIndexChanged
         If CmbDepot.SelectedItem IsNot Nothing Then CmbOwner.DataSource = Owners(CType(CmbDepot.SelectedItem, TmtDepotsVLSDO).DptId.Value)
+    End Sub
+
+    ' Enter is taken on KeyUp, as the other screens do, so its release does not reach the menu.
+    Private Sub TxtPassword_KeyUp(ByVal sender As Object, ByVal e As KeyEventArgs) Handles TxtPassword.KeyUp
+        If e.KeyCode = Keys.Enter Then BtnLogin.PerformClick()
     End Sub
 
     Private Sub BtnLogin_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnLogin.Click

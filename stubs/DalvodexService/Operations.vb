@@ -58,13 +58,6 @@ Public Class Operations
         If changed = 0 Then Throw New Exception(NotAuthorized)
     End Sub
 
-    ''' <summary>The user record the login screen keeps in ctx.TscUser; the password hash is not sent back.</summary>
-    Public Function getTscUsersVO1(usrId As Long) As TscUsersVOSDO
-        Return _db.Query("SELECT usr_id, usr_name, usr_description FROM users WHERE usr_id = @p0",
-                         Function(r) New TscUsersVOSDO With {.UsrId = r.GetInt64(0), .UsrName = Store.Str(r, "usr_name"),
-                                                            .UsrDescription = Store.Str(r, "usr_description")}, usrId).FirstOrDefault()
-    End Function
-
     ''' <summary>Base URL of the update files (NodesMobile.xml, FileInfo.txt, the CAB) this process serves.</summary>
     Public Function getRepositoryURL(appVersion As String) As String
         Return "http://127.0.0.1:" & _port & "/update/"
