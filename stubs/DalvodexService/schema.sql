@@ -65,7 +65,7 @@ CREATE TABLE items (
     mai_itemtype_id      INTEGER REFERENCES item_types (itt_id),
     mai_uom_handling_id  INTEGER NOT NULL REFERENCES uoms (uom_id),
     mai_uom_packing_id   INTEGER REFERENCES uoms (uom_id),
-    mai_packaging        NUMERIC,            -- handling units per packing unit
+    mai_packaging        NUMERIC NOT NULL,   -- handling units per packing unit (1 without one)
     mai_tolerance        NUMERIC,
     mai_lot              TEXT NOT NULL DEFAULT 'N',   -- 'Y'/'N' flags
     mai_created_date     TEXT NOT NULL DEFAULT 'N',

@@ -22,7 +22,7 @@ INSERT INTO items (mai_id, mai_owner_id, mai_sku, mai_sku2, mai_description, mai
                    mai_lot, mai_created_date, mai_expiry_date, mai_serial_number, mai_qa_state_default, mai_ean_handling) VALUES
     (5001, 1001, 'CA-100', NULL,     'Cuaderno rayado 100 hojas', 1, 1, 2, 24, 0,  'N', 'N', 'N', 'N', NULL, '7701234500011'),
     (5002, 1001, 'CA-200', 'CA200B', 'Cafe molido 500 g',         2, 1, 2, 12, 0,  'Y', 'Y', 'Y', 'N', NULL, '7701234500028'),
-    (5003, 1001, 'CA-300', NULL,     'Azucar a granel',           2, 3, NULL, NULL, 5, 'Y', 'N', 'Y', 'N', NULL, NULL),
+    (5003, 1001, 'CA-300', NULL,     'Azucar a granel',           2, 3, NULL, 1, 5, 'Y', 'N', 'Y', 'N', NULL, NULL),
     (6001, 2001, 'DP-10',  NULL,     'Telefono movil',            1, 1, 2, 10, 0,  'N', 'N', 'N', 'Y', NULL, '7709876500017'),
     (6002, 2001, 'DP-20',  NULL,     'Cable USB 1 m',             1, 1, 2, 50, 0,  'N', 'N', 'N', 'N', NULL, '7709876500024'),
     (6003, 2001, 'DP-30',  NULL,     'Bateria externa',           1, 1, 2, 20, 0,  'Y', 'N', 'N', 'Y', NULL, NULL);
