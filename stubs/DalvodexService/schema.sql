@@ -31,8 +31,7 @@ CREATE TABLE owner_depots (
 CREATE TABLE users (
     usr_id          INTEGER PRIMARY KEY,
     usr_name        TEXT NOT NULL UNIQUE,
-    usr_password    TEXT NOT NULL,
-    usr_description TEXT
+    usr_password    TEXT NOT NULL
 );
 -- One row per sign-in; logout fills ses_logout_date.
 CREATE TABLE sessions (

@@ -9,9 +9,9 @@ INSERT INTO owners (own_id, own_name) VALUES (1001, 'Comercial Andina'), (2001, 
 INSERT INTO owner_depots (odp_owner_id, odp_depot_id) VALUES (1001, 101), (1001, 201), (2001, 201);
 
 -- Passwords as ServiceRemote.SHA1Encode makes them: admin/admin, oper/1234.
-INSERT INTO users (usr_id, usr_name, usr_password, usr_description) VALUES
-    (1, 'admin', 'SHA1:d033e22ae348aeb5660fc2140aec35850c4da997', 'Administrador'),
-    (2, 'oper',  'SHA1:7110eda4d09e062aa5e4a390b0a572ac0d2c0220', 'Operario');
+INSERT INTO users (usr_id, usr_name, usr_password) VALUES
+    (1, 'admin', 'SHA1:d033e22ae348aeb5660fc2140aec35850c4da997'),
+    (2, 'oper',  'SHA1:7110eda4d09e062aa5e4a390b0a572ac0d2c0220');
 
 INSERT INTO uoms (uom_id, uom_code, uom_description) VALUES
     (1, 'UND', 'Unidad'), (2, 'CJA', 'Caja'), (3, 'KG', 'Kilogramo');
