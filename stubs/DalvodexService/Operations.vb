@@ -5,7 +5,7 @@ Imports System.Data
 Imports System.Globalization
 Imports DalvoDex.BrireRa
 
-Public Class Operations
+Partial Public Class Operations
     Private Const NotAuthorized As String = "USR-010: Usuario no autorizado!"
     Private ReadOnly _db As Store
     Private ReadOnly _port As Integer

@@ -9,7 +9,7 @@ Module Program
     Sub Main(args As String())
         Dim port As Integer = If(args.Length > 0, Integer.Parse(args(0)), 9073)
         Dim baseDir As String = AppDomain.CurrentDomain.BaseDirectory
-        Dim store As New Store(Path.Combine(baseDir, "schema.sql"), Path.Combine(baseDir, "seed.sql"))
+        Dim store As New Store(baseDir)
         Dim soap As New SoapDispatcher(New Operations(store, port))
         Dim updateDir As String = Path.Combine(baseDir, "update")
 

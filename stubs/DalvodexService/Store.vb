@@ -1,5 +1,6 @@
 ' Stand-in for the back-end SOAP service DalvodexAMService, which can't be had here.
-' Its store: an in-memory SQLite database made fresh at each start from schema.sql and seed.sql.
+' Its store: an in-memory SQLite database made fresh at each start from schema.sql, seed.sql and each
+' area's schema.<area>.sql and seed.<area>.sql (all schemas first, then seed.sql, then the area seeds).
 Imports System.Data
 Imports System.IO
 Imports Mono.Data.Sqlite
@@ -7,12 +8,16 @@ Imports Mono.Data.Sqlite
 Public Class Store
     Private ReadOnly _cn As SqliteConnection
 
-    Public Sub New(schemaFile As String, seedFile As String)
+    Public Sub New(dir As String)
         _cn = New SqliteConnection("Data Source=:memory:")
         _cn.Open()
         Execute("PRAGMA foreign_keys = ON")
-        Execute(File.ReadAllText(schemaFile))
-        Execute(File.ReadAllText(seedFile))
+        Dim seed As String = Path.Combine(dir, "seed.sql")
+        Dim scripts = Directory.GetFiles(dir, "schema*.sql").OrderBy(Function(f) f, StringComparer.Ordinal).Concat({seed}).
+            Concat(Directory.GetFiles(dir, "seed.*.sql").OrderBy(Function(f) f, StringComparer.Ordinal))
+        For Each script As String In scripts
+            Execute(File.ReadAllText(script))
+        Next
     End Sub
 
     Private Function Command(sql As String, args As Object()) As SqliteCommand
