@@ -140,7 +140,10 @@ Partial Public Class PickingOrderLineWcFrm3
 
                 If PickingLine.TaskComplete.Value = 1 Then
                     MessageBox.Show(My.Resources.MobileLang.PickingOrderLineFrmEndTask, My.Resources.MobileLang.AppMsgBoxMessageTitle, MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
-                    Me.Close()
+                    ' The last line completes the task, as Confirmar does on the pallet screen.
+                    If _TasksFrm.CompleteTask(Task) Then
+                        Me.BackForm_Action(False)
+                    End If
                     ' se aprovecha el campo TaskComplete del vista VobPickingTasklinesVo2SDO para notificar que se puede terminar con la tarea
                 Else
                     ' These flags stay set only while the success message is open; Finally clears
@@ -286,7 +289,7 @@ Partial Public Class PickingOrderLineWcFrm3
 
     End Sub
 
-    Private Sub BtnPrevious_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnPrevious_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPrevious.Click
 
         BtnPrevious.Enabled = False
 
@@ -295,7 +298,7 @@ Partial Public Class PickingOrderLineWcFrm3
 
     End Sub
 
-    Private Sub BtnNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnNext.Click
 
         BtnNext.Enabled = False
 
@@ -304,17 +307,17 @@ Partial Public Class PickingOrderLineWcFrm3
 
     End Sub
 
-    Private Sub BtnRefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnRefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnRefresh.Click
         RefreshPickingList(CurrentIndex)
     End Sub
 
-    Private Sub BtnPreviousRange_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnPreviousRange_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPreviousRange.Click
         ' Enabled only when CurrentIndex > 0, so while pages step by 5 from 0 the start does not
         ' go below 0.
         RefreshPickingList(CurrentIndex - 5)
     End Sub
 
-    Private Sub BtnNextRange_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnNextRange_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnNextRange.Click
         RefreshPickingList(CurrentIndex + 5)
     End Sub
 

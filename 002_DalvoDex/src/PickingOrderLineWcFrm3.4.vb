@@ -173,7 +173,7 @@ Partial Public Class PickingOrderLineWcFrm3
         End Try
     End Sub
 
-    Private Sub TxtPickingListSearch_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub TxtPickingListSearch_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxtPickingListSearch.KeyUp
         Try
             If e.KeyCode = Keys.Enter Then
                 ' Enter on an empty box does not reload the list. The box is cleared after every
@@ -188,7 +188,7 @@ Partial Public Class PickingOrderLineWcFrm3
         End Try
     End Sub
 
-    Private Sub MISelectLine_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MISelectLine_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MISelectLine.Click
         Try
             Dim Mi As MenuItem = sender
             Dim Cmenu As ContextMenu = Mi.Parent
@@ -216,7 +216,7 @@ Partial Public Class PickingOrderLineWcFrm3
         End Try
     End Sub
 
-    Private Sub TabControl1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TabControl1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabControl1.SelectedIndexChanged
         ' Each tab puts focus in its own input: tab 0 in the pack quantity, tab 1 in the list
         ' search.
         Select Case Me.TabControl1.SelectedIndex
@@ -227,7 +227,7 @@ Partial Public Class PickingOrderLineWcFrm3
         End Select
     End Sub
 
-    Private Sub MitLpnChange_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MitLpnChange_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MitLpnChange.Click
 
         Try
             Dim Inputfrm As New InputBoxFrm(My.Resources.MobileLang.QueryLpnFrmTitleLbl, My.Resources.MobileLang.PickingOrderLineFrmChangeLpn, String.Empty)

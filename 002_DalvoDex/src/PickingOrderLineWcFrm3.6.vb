@@ -4,6 +4,40 @@ Partial Public Class PickingOrderLineWcFrm3
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
+    ''' Opens the task from the task list on its current line. Before the first move the service
+    ''' has no current line, so it is asked to advance to the first one. No line leaves the
+    ''' screen as it was.
+    ''' </summary>
+    Public Sub Initialize(ByVal Task As BrireRa.VmtTasksVo1SDO, ByVal PickingTask As BrireRa.VobPickingTaskVo3SDO)
+        Dim PickingLine As BrireRa.VobPickingTasklinesVo2SDO = ServiceMobile.VobPickingTasklinesVo2CurrentLine(PickingTask.TpkId)
+        If PickingLine Is Nothing Then Exit Sub
+        If PickingLine.TpkCurrentlineId Is Nothing Then
+            ServiceMobile.nextPickingOrderLine(PickingTask.TpkId, ctx.TscUser.UsrName)
+        End If
+        Initialize(Task, PickingTask, "", PickingLine, True)
+    End Sub
+
+    Private Sub MIBackForm_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MIBackForm.Click
+        ' The default button is No, so an accidental Enter does not pause the task.
+        If (MessageBox.Show(My.Resources.MobileLang.AppPauseTaskQuestionMessage, My.Resources.MobileLang.AppMsgBoxConfirmTitle, MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = DialogResult.Yes) Then
+            BackForm_Action(True)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Shows the task list again; IsPause pauses the task there.
+    ''' </summary>
+    Private Sub BackForm_Action(ByVal IsPause As Boolean)
+        _TasksFrm.Enabled = False
+        _TasksFrm.Show()
+        _TasksFrm.Enabled = True
+        If IsPause Then
+            _TasksFrm.PauseTask(Me.Task)
+        End If
+        _TasksFrm.BringToFront()
+    End Sub
+
+    ''' <summary>
     ''' Fills the screen from one picking line. Called with ResetCounter True when the line list
     ''' must be reloaded, and after a save, Previous, Next or a line selection with False. An empty
     ''' LpnId becomes 0.

@@ -649,7 +649,7 @@ Public Class TasksFrm
                     Else
 
                         If _PickingOrderFrm Is Nothing Then
-                            _PickingOrderFrm = New PickingOrderWcFrm()
+                            _PickingOrderFrm = New PickingOrderLineWcFrm3()
                         End If
 
                         _PickingOrderFrm.Initialize(Task, PickingOrder)

@@ -18,7 +18,7 @@ Module _Definitions
     Public _QueryViewDetailSkuFrm As QueryViewDetailSkuFrm
     Public _InboundOrderLpnCodeFrm As InboundOrderLpnCodeFrm
     Public _PutawayTaskFrm As PutawayTaskFrm
-    Public _PickingOrderFrm As PickingOrderWcFrm
+    Public _PickingOrderFrm As PickingOrderLineWcFrm3
     Public _PalletOrderLineWcFrm As PalletOrderLineWcFrm
     Public _OutboundOrderFrm As OutboundOrderFrm_Mod
     Public _OutboundOrderCxSFrm_Mod As OutboundOrderCxSFrm_Mod
