@@ -120,17 +120,256 @@ Partial Public Class Operations
                         .MaiEan13 = Store.Str(r, "mai_ean_handling"),
                         .MaiSerialNumber = Store.Str(r, "mai_serial_number"), .LpiSerial = Store.Str(r, "lpi_serial"),
                         .MaiLot = Store.Str(r, "mai_lot"), .LpiLot = Store.Str(r, "lpi_lot"),
-                        .MaiExpiryDate = Store.Str(r, "mai_expiry_date"), .LpiExpiryDate = Day(Store.Str(r, "lpi_expiry_date")),
-                        .MaiCreatedDate = Store.Str(r, "mai_created_date"), .LpiCreatedDate = Day(Store.Str(r, "lpi_created_date")),
+                        .MaiExpiryDate = Store.Str(r, "mai_expiry_date"), .LpiExpiryDate = Day(r, "lpi_expiry_date"),
+                        .MaiCreatedDate = Store.Str(r, "mai_created_date"), .LpiCreatedDate = Day(r, "lpi_created_date"),
                         .MaiWeighing = If(Store.Dec(r, "lpi_weight").HasValue, "Y", "N"), .LpiWeight = Store.Dec(r, "lpi_weight"),
                         .MaiField1 = "N", .MaiField2 = "N", .MaiField3 = "N", .MaiField4 = "N", .MaiField5 = "N",
-                        .LpiCreatedOn = Day(Store.Str(r, "lpi_created_on")), .LpiModifiedOn = Day(Store.Str(r, "lpi_modified_on"))},
+                        .LpiCreatedOn = Day(r, "lpi_created_on"), .LpiModifiedOn = Day(r, "lpi_modified_on")},
                     pLpiId, pDepotId, pOwnerId)
     End Function
 
 #End Region
 
+#Region "LPN interface and labels"
+
+    ''' <summary>Reopens the interface of an LPN closed to it ('CI' becomes 'OI').</summary>
+    Public Sub lpnOpenInterface(lpnId As Long, uName As String)
+        FindUserId(uName)
+        If _db.Execute("UPDATE lpns SET lpn_interface = 'OI' WHERE lpn_id = @p0", lpnId) = 0 Then Throw New Exception(LpnNotFound)
+    End Sub
+
+    ''' <summary>Records a print job of one label per item line of the LPN (the stand-in prints nothing).</summary>
+    Public Sub printLpnLabels(pOwnerId As Long, pDepotId As Long, pLpnId As Long, pUserName As String)
+        FindUserId(pUserName)
+        CheckLpn(pOwnerId, pDepotId, pLpnId)
+        _db.Execute("INSERT INTO label_prints (lbp_lpn_id, lbp_labels, lbp_user) " &
+                    "SELECT @p0, MAX(COUNT(*), 1), @p1 FROM lpn_items WHERE lpi_lpn_id = @p0 AND lpi_qty > 0", pLpnId, pUserName)
+    End Sub
+
+#End Region
+
+#Region "Putaway"
+
+    Private Const PutawayTaskSql As String = "SELECT * FROM putaway_tasks WHERE pwt_id = @p0"
+
+    Public Function findTinPutawayTasksVOCriteriaByKey(findCriteria As FindCriteria, key As Long, findControl As FindControl) As TinPutawayTasksVOSDO()
+        Return Page(PutawayTaskSql, findCriteria,
+                    Function(r) New TinPutawayTasksVOSDO With {
+                        .PwtId = Store.Lng(r, "pwt_id").Value, .PwtTaskId = If(Store.Lng(r, "pwt_task_id"), 0),
+                        .PwtLpnId = Store.Lng(r, "pwt_lpn_id").Value, .PwtLocationType = Store.Str(r, "pwt_location_type"),
+                        .PwtLocationId = Store.Lng(r, "pwt_location_id"), .PwtCreatedBy = Store.Str(r, "pwt_created_by"),
+                        .PwtCreatedOn = Date.Parse(Store.Str(r, "pwt_created_on"), CultureInfo.InvariantCulture),
+                        .PwtModifiedBy = Store.Str(r, "pwt_modified_by"), .PwtDeleted = "N"}, key)
+    End Function
+
+    ''' <summary>
+    ''' The PW task of an LPN for this user: an open one is taken over, else one is made with the first empty rack
+    ''' position of the depot as its destination. Returns the task id.
+    ''' </summary>
+    Public Function reassignPutawayTask(lpnId As Long, ownerId As Long, depotId As Long, uName As String) As Long
+        Dim userId As Long = FindUserId(uName)
+        Dim code As String = CheckLpn(ownerId, depotId, lpnId)
+        Dim open = _db.Query("SELECT tsk_id FROM putaway_tasks JOIN tasks ON tsk_id = pwt_task_id " &
+                             "WHERE pwt_lpn_id = @p0 AND pwt_state = 'P' AND tsk_state <> 'Completada' ORDER BY pwt_id",
+                             Function(r) r.GetInt64(0), lpnId)
+        If open.Count > 0 Then
+            _db.Execute("UPDATE tasks SET tsk_user_id = @p0 WHERE tsk_id = @p1", userId, open(0))
+            Return open(0)
+        End If
+        Dim free = _db.Query("SELECT loc_id, loc_code FROM locations WHERE loc_depot_id = @p0 AND loc_type = 'U' " &
+                             "AND NOT EXISTS (SELECT 1 FROM lpns WHERE lpn_location_id = loc_id) ORDER BY loc_code LIMIT 1",
+                             AddressOf Record, depotId)
+        Dim locId As Object = If(free.Count = 0, Nothing, free(0)("loc_id"))
+        Dim locCode As String = If(free.Count = 0, Nothing, CStr(free(0)("loc_code")))
+        Dim pwtId As Long = NextId("putaway_tasks", "pwt_id")
+        Dim taskId As Long = NextId("tasks", "tsk_id")
+        _db.Execute("INSERT INTO tasks (tsk_id, tsk_owner_id, tsk_depot_id, tsk_task_type, tsk_name, tsk_description, tsk_notes, tsk_order_id, tsk_user_id) " &
+                    "VALUES (@p0, @p1, @p2, 'PW', @p3, @p4, @p5, @p6, @p7)",
+                    taskId, ownerId, depotId, "Almacenamiento " & taskId, "Ubicar " & code & " en " & locCode, locCode, pwtId, userId)
+        _db.Execute("INSERT INTO putaway_tasks (pwt_id, pwt_task_id, pwt_lpn_id, pwt_location_type, pwt_location_id, pwt_created_by) " &
+                    "VALUES (@p0, @p1, @p2, @p3, @p4, @p5)", pwtId, taskId, lpnId, If(locId Is Nothing, Nothing, "U"), locId, uName)
+        Return taskId
+    End Function
+
+    ''' <summary>Sets the destination of a pending putaway task; the task shows it in its notes and description.</summary>
+    Public Sub setTaskLocation(pwtId As Long, ownerId As Long, depotId As Long, locationType As String, locationId As Long, uName As String)
+        FindUserId(uName)
+        Dim code As String = CheckLocation(depotId, locationType, locationId)
+        Dim lpnCode As String = OpenPutaway(pwtId, ownerId, depotId)
+        _db.Execute("UPDATE putaway_tasks SET pwt_location_type = @p0, pwt_location_id = @p1, pwt_modified_by = @p2, " &
+                    "pwt_modified_on = datetime('now', 'localtime') WHERE pwt_id = @p3", locationType, locationId, uName, pwtId)
+        _db.Execute("UPDATE tasks SET tsk_notes = @p0, tsk_description = @p1 WHERE tsk_id = (SELECT pwt_task_id FROM putaway_tasks WHERE pwt_id = @p2)",
+                    code, "Ubicar " & lpnCode & " en " & code, pwtId)
+    End Sub
+
+    Public Sub releaseTaskLocation(pwtId As Long, ownerId As Long, depotId As Long, uName As String)
+        FindUserId(uName)
+        Dim lpnCode As String = OpenPutaway(pwtId, ownerId, depotId)
+        _db.Execute("UPDATE putaway_tasks SET pwt_location_type = NULL, pwt_location_id = NULL, pwt_modified_by = @p0, " &
+                    "pwt_modified_on = datetime('now', 'localtime') WHERE pwt_id = @p1", uName, pwtId)
+        _db.Execute("UPDATE tasks SET tsk_notes = NULL, tsk_description = @p0 WHERE tsk_id = (SELECT pwt_task_id FROM putaway_tasks WHERE pwt_id = @p1)",
+                    "Ubicar " & lpnCode & " en ", pwtId)
+    End Sub
+
+    ''' <summary>Puts the task's LPN at the task's destination and completes the task.</summary>
+    Public Sub confirmPutawayTask(putawayTaskId As Long, lpnId As Long, ownerId As Long, depotId As Long, uName As String)
+        FindUserId(uName)
+        OpenPutaway(putawayTaskId, ownerId, depotId)
+        Dim task = _db.Query(PutawayTaskSql, AddressOf Record, putawayTaskId)(0)
+        If CLng(task("pwt_lpn_id")) <> lpnId Then Throw New Exception(LpnNotFound)
+        If task("pwt_location_id") Is Nothing Then Throw New Exception(LocationNotFound)
+        MoveLpn(lpnId, CLng(task("pwt_location_id")), "PUTAWAY", uName)
+        _db.Execute("UPDATE putaway_tasks SET pwt_state = 'C', pwt_modified_by = @p0, pwt_modified_on = datetime('now', 'localtime') WHERE pwt_id = @p1",
+                    uName, putawayTaskId)
+        _db.Execute("UPDATE tasks SET tsk_state = 'Completada', tsk_completed_date = datetime('now', 'localtime') WHERE tsk_id = @p0",
+                    task("pwt_task_id"))
+    End Sub
+
+    ''' <summary>The LPN code of a pending putaway task of the owner and depot; else the task is not available.</summary>
+    Private Function OpenPutaway(pwtId As Long, ownerId As Long, depotId As Long) As String
+        Dim codes = _db.Query("SELECT lpn_code FROM putaway_tasks JOIN lpns ON lpn_id = pwt_lpn_id " &
+                              "WHERE pwt_id = @p0 AND pwt_state = 'P' AND lpn_owner_id = @p1 AND lpn_depot_id = @p2",
+                              Function(r) r.GetString(0), pwtId, ownerId, depotId)
+        If codes.Count = 0 Then Throw New Exception("Tarea de almacenamiento " & pwtId & " no disponible")
+        Return codes(0)
+    End Function
+
+#End Region
+
+#Region "Relocations and transfers"
+
+    Public Sub relocateLpn(lpnId As Long, ownerId As Long, depotId As Long, locationType As String, locationId As Long, uName As String)
+        FindUserId(uName)
+        CheckLpn(ownerId, depotId, lpnId)
+        CheckLocation(depotId, locationType, locationId)
+        MoveLpn(lpnId, locationId, "RELOCATE", uName)
+    End Sub
+
+    ''' <summary>lpnIds: ','-joined LPN item ids; the LPNs holding them move to the location.</summary>
+    Public Sub relocateLpns(lpnIds As String, ownerId As Long, depotId As Long, locationType As String, locationId As Long, uName As String)
+        FindUserId(uName)
+        CheckLocation(depotId, locationType, locationId)
+        Dim lpns As New List(Of Long)
+        For Each id As String In If(lpnIds, "").Split(","c).Where(Function(x) x.Trim() <> "")
+            Dim found = _db.Query("SELECT lpi_lpn_id FROM lpn_items JOIN lpns ON lpn_id = lpi_lpn_id " &
+                                  "WHERE lpi_id = @p0 AND lpn_owner_id = @p1 AND lpn_depot_id = @p2",
+                                  Function(r) r.GetInt64(0), CLng(id.Trim()), ownerId, depotId)
+            If found.Count = 0 Then Throw New Exception(LpnNotFound)
+            If Not lpns.Contains(found(0)) Then lpns.Add(found(0))
+        Next
+        If lpns.Count = 0 Then Throw New Exception(LpnNotFound)
+        For Each lpn As Long In lpns
+            MoveLpn(lpn, locationId, "RELOCATE", uName)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' data: "lpiId;qty[,lpiId;qty...]" (a decimal comma of the device's culture is read as the decimal point).
+    ''' Moves each quantity from its LPN item into the destination LPN. Nothing moves when one line is refused.
+    ''' </summary>
+    Public Sub transferLpn(ownerId As Long, depotId As Long, data As String, dstLpnId As Long, uName As String)
+        FindUserId(uName)
+        CheckLpn(ownerId, depotId, dstLpnId)
+        Dim lines As New List(Of String)
+        For Each piece As String In If(data, "").Split(","c)
+            If piece.Contains(";") OrElse lines.Count = 0 Then lines.Add(piece) Else lines(lines.Count - 1) &= "." & piece
+        Next
+        Dim moves = lines.Select(Function(l) Tuple.Create(CLng(l.Split(";"c)(0)), Decimal.Parse(l.Split(";"c)(1), CultureInfo.InvariantCulture))).ToList()
+        For Each m In moves
+            CheckQuantity(ownerId, depotId, m.Item1, m.Item2)
+        Next
+        For Each m In moves
+            MoveQuantity(m.Item1, m.Item2, dstLpnId, uName)
+        Next
+    End Sub
+
+    ''' <summary>Puts the destination LPN at the location, then moves the quantity into it.</summary>
+    Public Sub transferAndLocateLpn(ownerId As Long, depotId As Long, srcLpnId As Long, srcLpnitemId As Long, dstLpnId As Long, qty As Decimal, locationType As String, locationId As Long, uName As String)
+        FindUserId(uName)
+        CheckLpn(ownerId, depotId, dstLpnId)
+        CheckLocation(depotId, locationType, locationId)
+        If CheckQuantity(ownerId, depotId, srcLpnitemId, qty) <> srcLpnId Then Throw New Exception(LpnNotFound)
+        MoveLpn(dstLpnId, locationId, "RELOCATE", uName)
+        MoveQuantity(srcLpnitemId, qty, dstLpnId, uName)
+    End Sub
+
+#End Region
+
 #Region "Stock helpers"
+
+    ''' <summary>The code of an LPN of the owner and depot; an unknown one is refused.</summary>
+    Private Function CheckLpn(ownerId As Long, depotId As Long, lpnId As Long) As String
+        Dim codes = _db.Query("SELECT lpn_code FROM lpns WHERE lpn_id = @p0 AND lpn_owner_id = @p1 AND lpn_depot_id = @p2",
+                              Function(r) r.GetString(0), lpnId, ownerId, depotId)
+        If codes.Count = 0 Then Throw New Exception(LpnNotFound)
+        Return codes(0)
+    End Function
+
+    ''' <summary>The code of a location of the depot and type; an unknown one is refused.</summary>
+    Private Function CheckLocation(depotId As Long, locationType As String, locationId As Long) As String
+        Dim codes = _db.Query("SELECT loc_code FROM locations WHERE loc_id = @p0 AND loc_depot_id = @p1 AND loc_type = @p2",
+                              Function(r) r.GetString(0), locationId, depotId, locationType)
+        If codes.Count = 0 Then Throw New Exception(LocationNotFound)
+        Return codes(0)
+    End Function
+
+    ''' <summary>
+    ''' The LPN id of an item line of the owner and depot that holds at least qty free (quantity less booked);
+    ''' else the line or the quantity is refused.
+    ''' </summary>
+    Private Function CheckQuantity(ownerId As Long, depotId As Long, lpiId As Long, qty As Decimal) As Long
+        Dim rows = _db.Query("SELECT lpi_lpn_id, lpi_qty - lpi_qty_booked AS free FROM lpn_items JOIN lpns ON lpn_id = lpi_lpn_id " &
+                             "WHERE lpi_id = @p0 AND lpn_owner_id = @p1 AND lpn_depot_id = @p2", AddressOf Record, lpiId, ownerId, depotId)
+        If rows.Count = 0 Then Throw New Exception(LpnNotFound)
+        Dim free As Decimal = Convert.ToDecimal(rows(0)("free"), CultureInfo.InvariantCulture)
+        If qty <= 0 OrElse qty > free Then
+            Throw New Exception("ENT-018: La cantidad " & qty.ToString(CultureInfo.InvariantCulture) & " supera la cantidad disponible " &
+                                free.ToString(CultureInfo.InvariantCulture) & "!")
+        End If
+        Return CLng(rows(0)("lpi_lpn_id"))
+    End Function
+
+    Private Sub MoveLpn(lpnId As Long, locationId As Long, kind As String, uName As String)
+        _db.Execute("UPDATE lpns SET lpn_location_id = @p0 WHERE lpn_id = @p1", locationId, lpnId)
+        _db.Execute("INSERT INTO stock_movements (stm_kind, stm_lpn_id, stm_location_id, stm_user) VALUES (@p0, @p1, @p2, @p3)",
+                    kind, lpnId, locationId, uName)
+    End Sub
+
+    ''' <summary>
+    ''' Takes qty off an item line and adds it to the destination LPN's line of the same item, lot, dates and
+    ''' quality state (a new line when there is none). Serial numbers go along, the first qty of them.
+    ''' </summary>
+    Private Sub MoveQuantity(lpiId As Long, qty As Decimal, dstLpnId As Long, uName As String)
+        Dim src = _db.Query("SELECT * FROM lpn_items WHERE lpi_id = @p0", AddressOf Record, lpiId)(0)
+        Dim serials As String() = If(src("lpi_serial") Is Nothing, New String() {}, CStr(src("lpi_serial")).Split(","c))
+        Dim moved As Integer = CInt(Math.Min(serials.Length, Math.Floor(qty)))
+        Dim movedSerials As String = If(moved = 0, Nothing, String.Join(",", serials.Take(moved)))
+        Dim leftSerials As String = If(serials.Length - moved = 0, Nothing, String.Join(",", serials.Skip(moved)))
+        _db.Execute("UPDATE lpn_items SET lpi_qty = lpi_qty - @p0, lpi_serial = @p1, lpi_modified_on = datetime('now', 'localtime') WHERE lpi_id = @p2",
+                    qty, leftSerials, lpiId)
+        Dim same = _db.Query("SELECT lpi_id FROM lpn_items WHERE lpi_lpn_id = @p0 AND lpi_item_id = @p1 AND lpi_qa_state_id IS @p2 " &
+                             "AND lpi_lot IS @p3 AND lpi_created_date IS @p4 AND lpi_expiry_date IS @p5 AND lpi_id <> @p6",
+                             Function(r) r.GetInt64(0), dstLpnId, src("lpi_item_id"), src("lpi_qa_state_id"), src("lpi_lot"),
+                             src("lpi_created_date"), src("lpi_expiry_date"), lpiId)
+        If same.Count > 0 Then
+            _db.Execute("UPDATE lpn_items SET lpi_qty = lpi_qty + @p0, lpi_serial = CASE WHEN @p1 IS NULL THEN lpi_serial " &
+                        "WHEN IFNULL(lpi_serial, '') = '' THEN @p1 ELSE lpi_serial || ',' || @p1 END, " &
+                        "lpi_modified_on = datetime('now', 'localtime') WHERE lpi_id = @p2", qty, movedSerials, same(0))
+        Else
+            _db.Execute("INSERT INTO lpn_items (lpi_id, lpi_lpn_id, lpi_item_id, lpi_qty, lpi_qa_state_id, lpi_lot, lpi_created_date, " &
+                        "lpi_expiry_date, lpi_serial, lpi_weight) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8, @p9)",
+                        NextId("lpn_items", "lpi_id"), dstLpnId, src("lpi_item_id"), qty, src("lpi_qa_state_id"), src("lpi_lot"),
+                        src("lpi_created_date"), src("lpi_expiry_date"), movedSerials, src("lpi_weight"))
+        End If
+        _db.Execute("INSERT INTO stock_movements (stm_kind, stm_lpn_id, stm_lpi_id, stm_dst_lpn_id, stm_qty, stm_user) " &
+                    "VALUES ('TRANSFER', @p0, @p1, @p2, @p3, @p4)", src("lpi_lpn_id"), lpiId, dstLpnId, qty, uName)
+    End Sub
+
+    ''' <summary>The next id of a table within this area's range (80000-89999).</summary>
+    Private Function NextId(table As String, column As String) As Long
+        Return _db.Query("SELECT COALESCE(MAX(" & column & "), 80000) + 1 FROM " & table & " WHERE " & column & " BETWEEN 80000 AND 89999",
+                         Function(r) r.GetInt64(0))(0)
+    End Function
 
     ''' <summary>The LPN of that code, owner and depot with its location code and state, or Nothing.</summary>
     Private Function FindLpn(ownerId As Long, depotId As Long, code As String) As Dictionary(Of String, Object)
@@ -183,12 +422,6 @@ Partial Public Class Operations
         Dim result As New List(Of String) From {count.ToString(CultureInfo.InvariantCulture), String.Join("|", titles)}
         result.AddRange(rows)
         Return result
-    End Function
-
-    ''' <summary>A stored 'yyyy-MM-dd[ HH:mm:ss]' text as a date, or Nothing.</summary>
-    Private Shared Function Day(text As String) As Date?
-        If String.IsNullOrEmpty(text) Then Return Nothing
-        Return Date.Parse(text, CultureInfo.InvariantCulture)
     End Function
 
 #End Region
