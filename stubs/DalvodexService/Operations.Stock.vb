@@ -142,7 +142,7 @@ Partial Public Class Operations
     Public Sub printLpnLabels(pOwnerId As Long, pDepotId As Long, pLpnId As Long, pUserName As String)
         FindUserId(pUserName)
         CheckLpn(pOwnerId, pDepotId, pLpnId)
-        _db.Execute("INSERT INTO label_prints (lbp_lpn_id, lbp_labels, lbp_user) " &
+        _db.Execute("INSERT INTO lpn_label_prints (lbp_lpn_id, lbp_labels, lbp_user) " &
                     "SELECT @p0, MAX(COUNT(*), 1), @p1 FROM lpn_items WHERE lpi_lpn_id = @p0 AND lpi_qty > 0", pLpnId, pUserName)
     End Sub
 
