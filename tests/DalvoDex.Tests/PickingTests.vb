@@ -1,0 +1,299 @@
+Imports DalvoDex.BrireRa
+
+''' <summary>
+''' Picking, pallet and dispatch tasks started from the task list (J50-J55), on the picking seed
+''' rows 9002x, through the screens TasksFrm.StartTask opens.
+''' </summary>
+Public Class PickingTests
+
+    Public Sub New()
+        LogIn("admin", "admin")
+        If _TasksFrm Is Nothing Then _TasksFrm = New TasksFrm
+    End Sub
+
+    ''' <summary>Resumes the task and returns it as the task list holds it, as StartTask receives it.</summary>
+    Private Shared Function StartTask(ByVal taskId As Long) As VmtTasksVo1SDO
+        Dim task = ServiceMobile.findVmtTasksVo1CriteriaByKey(taskId, AndinaOwner, CaliDepot, ctx.TscUser.UsrName)
+        ServiceMobile.TmtTasksResume(taskId, ctx.TscUser.UsrName)
+        Return task
+    End Function
+
+    Private Shared Function IsOpen(ByVal taskId As Long) As Boolean
+        Return ServiceMobile.findVmtTasksVo1CriteriaByKey(taskId, AndinaOwner, CaliDepot, ctx.TscUser.UsrName) IsNot Nothing
+    End Function
+
+    ''' <summary>Lets background workers finish and post their results to the form.</summary>
+    Private Shared Sub Pump()
+        For i As Integer = 1 To 20
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Next
+    End Sub
+
+    ''' <summary>Raises KeyUp (Enter) on a control, as a scanner's Enter does.</summary>
+    Private Shared Sub PressEnter(ByVal ctl As Control)
+        GetType(Control).GetMethod("OnKeyUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+            Invoke(ctl, New Object() {New KeyEventArgs(Keys.Enter)})
+    End Sub
+
+    Private Shared Function ScanLocation(ByVal code As String) As Action(Of InputBoxLocationFrm)
+        Return Sub(f)
+                   f.TxtInput.Text = code
+                   PressEnter(f.TxtInput)
+               End Sub
+    End Function
+
+    Private Shared Function StartPicking(ByVal taskId As Long) As PickingOrderLineWcFrm3
+        Dim task = StartTask(taskId)
+        Dim order = ServiceMobile.TobPickingTasksVOCriteriaByKey(task.TskOrderId)
+        Dim frm As New PickingOrderLineWcFrm3
+        frm.Initialize(task, order)
+        Pump()
+        Return frm
+    End Function
+
+    <Fact>
+    Public Sub J50PalletPickingConfirmsAtTheDestinationAndLeavesThePalletThere()
+        Dim task = StartTask(90021)
+        Dim order = ServiceMobile.TobPickingTasksVOCriteriaByKey(task.TskOrderId)
+        Assert.Equal("Y", order.TpkPalletComplete)
+        Dim frm As New PalletOrderLineWcFrm
+        frm.Initialize(task, order)
+        Assert.Equal("LPN0090023", frm.LblLpnValue.Text)
+        Assert.Equal("K2-1-1", frm.LblLocationValue.Text)
+
+        frm.txtLpnConfirm.Text = "LPN0090023"
+        Using d As New Dialogs()
+            d.OnForm(Of InputBoxLocationFrm)(ScanLocation("KD-01"))
+            frm.MitConfirmar.PerformClick()
+        End Using
+
+        Assert.False(IsOpen(90021))
+        Assert.Equal("KD-01", ServiceMobile.VinLpnsVo6GetList(AndinaOwner, CaliDepot, "LPN0090023").LpnLocation)
+        _TasksFrm.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub PalletPickingRefusesAWrongLpnSkuOrDestination()
+        Dim task = StartTask(90027)
+        Dim frm As New PalletOrderLineWcFrm
+        frm.Initialize(task, ServiceMobile.TobPickingTasksVOCriteriaByKey(task.TskOrderId))
+
+        frm.txtLpnConfirm.Text = "LPN0090021"
+        frm.txtSkuConfirm.Text = "CA-200"
+        Using d As New Dialogs()
+            frm.MitConfirmar.PerformClick()
+            Assert.Equal({"El LPN ingresado no es correcto"}, d.Messages)
+        End Using
+        frm.txtLpnConfirm.Text = "LPN0090028"
+        frm.txtSkuConfirm.Text = "NO-SKU"
+        Using d As New Dialogs()
+            frm.MitConfirmar.PerformClick()
+            Assert.Equal("El SKU ingresado no es correcto", d.Messages.Last())
+        End Using
+        frm.txtSkuConfirm.Text = "CA-200"
+        Using d As New Dialogs()
+            d.OnForm(Of InputBoxLocationFrm)(ScanLocation("KD-01"))
+            frm.MitConfirmar.PerformClick()
+            Assert.Equal({"La ubicación destino es incorrecta"}, d.Messages)
+        End Using
+
+        Assert.True(IsOpen(90027))
+        Assert.Equal("K1-2-1", ServiceMobile.VinLpnsVo6GetList(AndinaOwner, CaliDepot, "LPN0090028").LpnLocation)
+    End Sub
+
+    <Fact>
+    Public Sub J51LinePickingSavesEachLineAndTheLastCompletesTheTask()
+        Dim frm = StartPicking(90022)
+        Assert.Equal("LPN0090021", frm.LblLpnValue.Text)
+        Assert.Equal("1 " & DalvoDex.My.Resources.MobileLang.TobPickingOfLbl & " 2", frm.LblCurrentLineNav.Text)
+
+        ' 20 units, with the item confirmed by its box bar code.
+        frm.txtLpnConfirm.Text = "LPN0090021"
+        frm.txtSkuConfirm.Text = "17701234500018"
+        frm.TxtQtyPack.Text = "20"
+        Using d As New Dialogs(DialogResult.Yes)
+            frm.MenuItem4.PerformClick()
+        End Using
+        Pump()
+        Assert.Equal(20D, ServiceMobile.VobPickingTasklinesVo2ByLine(90022, 90022).TplQtySelected)
+        Assert.Equal("LPN0090022", frm.LblLpnValue.Text)
+
+        ' One box of 12 on the second line finishes the task.
+        frm.txtLpnConfirm.Text = "LPN0090022"
+        frm.txtSkuConfirm.Text = "CA-200"
+        frm.CmbUoms.SelectedIndex = 1
+        frm.TxtQtyPack.Text = "1"
+        Using d As New Dialogs(DialogResult.Yes)
+            frm.MenuItem4.PerformClick()
+            Assert.Contains(DalvoDex.My.Resources.MobileLang.PickingOrderLineFrmEndTask, d.Messages)
+        End Using
+        Assert.Equal(12D, ServiceMobile.VobPickingTasklinesVo2ByLine(90022, 90023).TplQtySelected)
+        Assert.Equal(18D, ServiceMobile.VobPickingTasklinesVo2ByLine(90022, 90023).QtyRemaining)
+        Assert.False(IsOpen(90022))
+        _TasksFrm.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub LinePickingRefusesAWrongLpnSkuOrQuantityAndSavesNothing()
+        Dim frm = StartPicking(90026)
+        frm.TxtQtyPack.Text = "4"
+
+        frm.txtLpnConfirm.Text = "LPN0090021"
+        frm.txtSkuConfirm.Text = "CA-100"
+        Using d As New Dialogs()
+            frm.MenuItem4.PerformClick()
+            Assert.Equal({"El LPN ingresado no es correcto"}, d.Messages)
+        End Using
+        frm.txtLpnConfirm.Text = "LPN0090027"
+        frm.txtSkuConfirm.Text = "7709876500017"
+        Using d As New Dialogs()
+            frm.MenuItem4.PerformClick()
+            Assert.Equal("El SKU ingresado no es correcto", d.Messages.Last())
+        End Using
+        frm.txtSkuConfirm.Text = "CA-100"
+        frm.TxtQtyPack.Text = "11"
+        Using d As New Dialogs()
+            frm.MenuItem4.PerformClick()
+            Assert.Equal({DalvoDex.My.Resources.MobileLang.PickingOrderLineFrmQtyExceededAlert}, d.Messages)
+        End Using
+        ' A short pick is saved only with consent.
+        frm.TxtQtyPack.Text = "4"
+        Using d As New Dialogs(DialogResult.No)
+            frm.MenuItem4.PerformClick()
+            Assert.Equal({DalvoDex.My.Resources.MobileLang.PickingOrderLineFrmQtyMinorAlert}, d.Messages)
+        End Using
+
+        Assert.Null(ServiceMobile.VobPickingTasklinesVo2ByLine(90026, 90026).TplQtySelected)
+    End Sub
+
+    <Fact>
+    Public Sub J52PalletMoveTakesTheTasksLpnToItsDestination()
+        Dim task = StartTask(90023)
+        Dim frm As New PalletOrderFrm
+        frm.Initialize(task, ServiceMobile.TobPalletTasksVOGetBytask(task.TskId))
+        frm.Show()
+
+        ' Another LPN is refused and CONFIRM stays off.
+        Using d As New Dialogs()
+            frm.TxtLpnCode.Text = "LPN0090021"
+            PressEnter(frm.TxtLpnCode)
+            Pump()
+            Assert.Equal({DalvoDex.My.Resources.MobileLang.PalletOrderFrmLpnAlertMessage}, d.Messages)
+        End Using
+        Assert.False(frm.BtnConfirmOrder.Enabled)
+
+        Using d As New Dialogs(DialogResult.OK, DialogResult.Yes)
+            frm.TxtLpnCode.Text = "LPN0090024"
+            PressEnter(frm.TxtLpnCode)
+            Pump()
+            ' A location other than the task's is refused, then the task's is taken.
+            d.OnForm(Of InputBoxLocationFrm)(ScanLocation("KD-01"))
+            frm.BtnSelectLocation.PerformClick()
+            Assert.Equal(DalvoDex.My.Resources.MobileLang.PutawayFrmLocationAlertMessage, d.Messages.Last())
+        End Using
+        Using d As New Dialogs(DialogResult.Yes)
+            d.OnForm(Of InputBoxLocationFrm)(ScanLocation("KD-02"))
+            frm.BtnSelectLocation.PerformClick()
+            frm.BtnConfirmOrder.PerformClick()
+        End Using
+
+        Assert.Equal("KD-02", ServiceMobile.VinLpnsVo6GetList(AndinaOwner, CaliDepot, "LPN0090024").LpnLocation)
+        Assert.False(IsOpen(90023))
+        frm.Hide()
+        _TasksFrm.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub J53DispatchByLpnShipsTheEditedUnitsAndTheEmptiedLpnLeavesStock()
+        Dim task = StartTask(90024)
+        Dim frm As New OutboundOrderFrm_Mod
+        frm.Show()
+        frm.Initialize(task)
+        Assert.Equal("0 / 20", frm.LblTaskQtyEa.Text)
+
+        frm.TxtLpnCode.Text = "LPN0090025"
+        PressEnter(frm.TxtLpnCode)
+        Pump()
+        Assert.Equal("15", frm.dsConsulta.Tables("materiales").Rows(0)("Unidades"))
+        Using New Dialogs(DialogResult.Yes)
+            frm.BtnSaveChanges.PerformClick()
+        End Using
+        Assert.Equal("15 / 20", frm.LblTaskQtyEa.Text)
+        Assert.Equal("Despachado", ServiceMobile.VinLpnsVo6GetList(AndinaOwner, CaliDepot, "LPN0090025").LpsDescription)
+
+        ' Only 5 are still needed: an LPN of 8 proposes 5, and 6 is refused.
+        frm.TxtLpnCode.Text = "LPN0090026"
+        PressEnter(frm.TxtLpnCode)
+        Pump()
+        Assert.Equal("5", frm.dsConsulta.Tables("materiales").Rows(0)("Unidades"))
+        frm.dsConsulta.Tables("materiales").Rows(0)("Unidades") = "6"
+        Using d As New Dialogs(DialogResult.Yes)
+            frm.BtnSaveChanges.PerformClick()
+            Assert.StartsWith("ENT-018", d.Messages.Last())
+        End Using
+        Assert.Equal("15 / 20", frm.LblTaskQtyEa.Text)
+
+        Using New Dialogs(DialogResult.Yes)
+            frm.MenuItem1.PerformClick()
+        End Using
+        Assert.False(IsOpen(90024))
+        frm.Hide()
+        _TasksFrm.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub J54DispatchByBoxCountFinishesOnlyWithMatchingCounts()
+        Dim task = StartTask(90025)
+        Dim frm As New OutboundOrderCxSFrm_Mod
+        frm.Initialize(task)
+        ' 100 of CA-100 in boxes of 24 and 30 of CA-200 in boxes of 12: 4 + 2 boxes, 2 leftover boxes.
+        Assert.Equal("3", frm.lblNumeroOrdenes.Text)
+        Assert.Equal("130", frm.lblNumeroUniades.Text)
+
+        frm.txtNumeroCajas.Text = "6"
+        frm.txtNumeroCajasSaldos.Text = "1"
+        Using d As New Dialogs()
+            frm.MitFinalizarTarea.PerformClick()
+            Assert.Equal({"El número de cajas de saldos no es valido"}, d.Messages)
+        End Using
+        Assert.True(IsOpen(90025))
+
+        frm.txtNumeroCajasSaldos.Text = "2"
+        Using New Dialogs(DialogResult.Yes)
+            frm.MitFinalizarTarea.PerformClick()
+        End Using
+        Assert.False(IsOpen(90025))
+        _TasksFrm.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub J55SwapFaultyMaterialPutsGoodUnitsOnTheDispatchLpn()
+        Dim task = StartTask(90028)
+        _OutboundOrderFrm = New OutboundOrderFrm_Mod
+        _OutboundOrderFrm.Initialize(task)
+        _OutboundOrderFrm.TxtLpnCode.Text = "LPN0090012"
+        PressEnter(_OutboundOrderFrm.TxtLpnCode)
+        Pump()
+
+        Dim frm As New OutboundOrderModifyItemFrm
+        frm.Initialize(task, _OutboundOrderFrm.dsConsulta.Tables("materiales").Rows(0), "LPN0090012")
+        Pump()
+        Assert.True(frm.ListView1.Items.Count >= 2)
+        ' Three good units of LPN0090010 replace three faulty ones.
+        Dim good = frm.ListView1.Items.Cast(Of ListViewItem)().First(Function(i) i.SubItems(2).Text = "LPN0090010")
+        good.SubItems(4).Text = "3"
+        good.Checked = True
+        Using New Dialogs(DialogResult.Yes)
+            frm.mitAceptar.PerformClick()
+        End Using
+        Pump()
+
+        Dim items = ServiceMobile.VinLpnItemsVo4GetList(0, 5, AndinaOwner, CaliDepot, "LPN0090012")
+        Assert.Equal({7D, 3D}, items.Select(Function(i) i.LpiQty.Value).Where(Function(q) q > 0))
+        Assert.Equal(37D, ServiceMobile.VinLpnItemsVo4GetList(0, 5, AndinaOwner, CaliDepot, "LPN0090010").First().LpiQty)
+        _OutboundOrderFrm.Hide()
+        _OutboundOrderFrm = Nothing
+    End Sub
+
+End Class
