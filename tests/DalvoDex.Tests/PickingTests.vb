@@ -272,11 +272,13 @@ Public Class PickingTests
         Dim task = StartTask(90028)
         _OutboundOrderFrm = New OutboundOrderFrm_Mod
         _OutboundOrderFrm.Initialize(task)
+        _OutboundOrderFrm.Show()
         _OutboundOrderFrm.TxtLpnCode.Text = "LPN0090012"
         PressEnter(_OutboundOrderFrm.TxtLpnCode)
         Pump()
 
         Dim frm As New OutboundOrderModifyItemFrm
+        frm.Show()
         frm.Initialize(task, _OutboundOrderFrm.dsConsulta.Tables("materiales").Rows(0), "LPN0090012")
         Pump()
         Assert.True(frm.ListView1.Items.Count >= 2)
@@ -292,6 +294,7 @@ Public Class PickingTests
         Dim items = ServiceMobile.VinLpnItemsVo4GetList(0, 5, AndinaOwner, CaliDepot, "LPN0090012")
         Assert.Equal({7D, 3D}, items.Select(Function(i) i.LpiQty.Value).Where(Function(q) q > 0))
         Assert.Equal(37D, ServiceMobile.VinLpnItemsVo4GetList(0, 5, AndinaOwner, CaliDepot, "LPN0090010").First().LpiQty)
+        frm.Hide()
         _OutboundOrderFrm.Hide()
         _OutboundOrderFrm = Nothing
     End Sub
