@@ -116,10 +116,13 @@ Partial Public Class Operations
         Return Page(ItemUomsSql & " WHERE itu_item_id = @p0 ORDER BY itu_each_value", findCriteria, AddressOf ItemUom, pItemId)
     End Function
 
-    ''' <summary>Same SKU's stock elsewhere, to swap the line's material (layout §2.A(6), quantity 4th visible).</summary>
+    ''' <summary>
+    ''' Same SKU's stock elsewhere, to swap the line's material: the screen takes Reserva from
+    ''' Unidades and uses Reserva (4th visible column) as the quantity chosen.
+    ''' </summary>
     Public Function findTinMaterialByCriteriaVO2(pOwnerId As Long, pDepotId As Long, pSku As String, pCriteria As String, pBusinessRules As String, pSortExpression As String, pSkip As Long, pTake As Long) As String()
         Dim filter As String = " AND (@p3 IS NULL OR @p3 = '' OR lpn_code LIKE '%' || @p3 || '%' OR loc_code LIKE '%' || @p3 || '%')"
-        Return StockGrid(filter, pOwnerId, pDepotId, pSku, pCriteria, pBusinessRules, pSkip, pTake)
+        Return StockGrid(filter, pOwnerId, pDepotId, pSku, pCriteria, pBusinessRules, pSkip, pTake, True)
     End Function
 
     ''' <summary>
@@ -477,15 +480,18 @@ Partial Public Class Operations
     ''' Stock of a SKU as "[0] total, [1] titles, [2..] rows" with the hidden LpnItemId; extra is a
     ''' filter on @p3. pBusinessRules "Y" keeps to rack positions ('U').
     ''' </summary>
-    Private Function StockGrid(extra As String, ownerId As Long, depotId As Long, sku As String, text As String, rules As String, skip As Long, take As Long) As String()
-        Dim rows = _db.Query("SELECT lpi_id, lpn_code, IFNULL(loc_code, ''), lpi_qty, IFNULL(lpi_lot, ''), IFNULL(lpi_expiry_date, ''), IFNULL(qst_name, '') " &
+    Private Function StockGrid(extra As String, ownerId As Long, depotId As Long, sku As String, text As String, rules As String, skip As Long, take As Long,
+                               Optional withReserve As Boolean = False) As String()
+        Dim columns As String = If(withReserve, "lpn_code, lpi_qty, lpi_qty_booked, IFNULL(loc_code, '')", "lpn_code, IFNULL(loc_code, ''), lpi_qty")
+        Dim rows = _db.Query("SELECT lpi_id, " & columns & ", IFNULL(lpi_lot, ''), IFNULL(lpi_expiry_date, ''), IFNULL(qst_name, '') " &
                              "FROM lpn_items JOIN lpns ON lpn_id = lpi_lpn_id JOIN items ON mai_id = lpi_item_id " &
                              "LEFT JOIN locations ON loc_id = lpn_location_id LEFT JOIN quality_states ON qst_id = lpi_qa_state_id " &
                              "WHERE lpn_owner_id = @p0 AND lpn_depot_id = @p1 AND mai_sku = @p2 AND lpi_qty > 0 AND lpn_state_id <> 3 " &
                              "AND (@p4 <> 'Y' OR loc_type = 'U')" & extra & " ORDER BY lpi_expiry_date, lpi_id",
                              Function(r) Enumerable.Range(0, r.FieldCount).Select(Function(i) Cell(r(i))).ToArray(),
                              ownerId, depotId, sku, text, If(rules, "N"))
-        Dim result As New List(Of String) From {rows.Count.ToString(), "No.|LpnItemId|LPN|Ubicacion|Unidades|Lote|Vencimiento|Estado"}
+        Dim result As New List(Of String) From {rows.Count.ToString(),
+            If(withReserve, "No.|LpnItemId|LPN|Unidades|Reserva|Ubicacion|Lote|Vencimiento|Estado", "No.|LpnItemId|LPN|Ubicacion|Unidades|Lote|Vencimiento|Estado")}
         Dim n As Long = Math.Max(skip, 1) - 1
         For Each row In rows.Skip(CInt(n)).Take(CInt(If(take > 0, take, Integer.MaxValue)))
             n += 1

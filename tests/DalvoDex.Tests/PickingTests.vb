@@ -168,6 +168,25 @@ Public Class PickingTests
     End Sub
 
     <Fact>
+    Public Sub LinePickingSwapsPartOfALineToAnotherLpn()
+        Dim task = StartTask(90026)
+        Dim frm As New PickSwapLpnItemFrm
+        frm.Show()
+        frm.Initialize(task, ServiceMobile.VobPickingTasklinesVo2ByLine(90026, 90026), Nothing)
+        Pump()
+        Dim other = frm.ListView1.Items.Cast(Of ListViewItem)().First(Function(i) i.SubItems(2).Text = "LPN0090011")
+        Assert.Equal("25", other.SubItems(3).Text)
+        other.SubItems(4).Text = "4"
+        other.Checked = True
+        Using New Dialogs(DialogResult.Yes)
+            frm.mitAceptar.PerformClick()
+        End Using
+
+        Dim lines = ServiceMobile.VobPickingTasklinesVo1ByTask(90026, 0, 5)
+        Assert.Equal({"LPN0090027:6", "LPN0090011:4"}, lines.Select(Function(l) l.LpnCode & ":" & l.TplQty.Value.ToString("0")))
+    End Sub
+
+    <Fact>
     Public Sub J52PalletMoveTakesTheTasksLpnToItsDestination()
         Dim task = StartTask(90023)
         Dim frm As New PalletOrderFrm
