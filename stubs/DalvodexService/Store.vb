@@ -12,13 +12,16 @@ Public Class Store
         _cn = New SqliteConnection("Data Source=:memory:")
         _cn.Open()
         Execute("PRAGMA foreign_keys = ON")
-        Dim seed As String = Path.Combine(dir, "seed.sql")
-        Dim scripts = Directory.GetFiles(dir, "schema*.sql").OrderBy(Function(f) f, StringComparer.Ordinal).Concat({seed}).
-            Concat(Directory.GetFiles(dir, "seed.*.sql").OrderBy(Function(f) f, StringComparer.Ordinal))
+        Dim scripts = {Path.Combine(dir, "schema.sql")}.Concat(AreaFiles(dir, "schema")).
+            Concat({Path.Combine(dir, "seed.sql")}).Concat(AreaFiles(dir, "seed"))
         For Each script As String In scripts
             Execute(File.ReadAllText(script))
         Next
     End Sub
+
+    Private Shared Function AreaFiles(dir As String, kind As String) As IEnumerable(Of String)
+        Return Directory.GetFiles(dir, kind & ".*.sql").OrderBy(Function(f) f, StringComparer.Ordinal)
+    End Function
 
     Private Function Command(sql As String, args As Object()) As SqliteCommand
         Dim cmd As New SqliteCommand(sql, _cn)
