@@ -813,10 +813,6 @@ Public Class PickingOrderViewListFrm
 
                 Next
 
-                ' From here on EstimateRowCount holds the number of rows on this page, not the
-                ' value read from element 0.
-                Me.EstimateRowCount = Me.ListView1.Items.Count
-
                 If Me.Skip = 1 Then
                     ' For example, with Skip 1, Take 20 and 12 rows, this shows "1 al 12 de 12".
                     Me.LblRange.Text = String.Format("{0} al {1} de {2}", Me.Skip, Math.Min(Me.Take, Me.EstimateRowCount), Me.EstimateRowCount)
