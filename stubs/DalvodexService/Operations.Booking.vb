@@ -32,7 +32,7 @@ Partial Public Class Operations
                     " GROUP BY obo_id ORDER BY obo_id", findCriteria,
                     Function(r) New VobOutboundOrdersVo1SDO With {
                         .OboId = Store.Lng(r, "obo_id"), .OboOrder = Store.Str(r, "obo_order"),
-                        .OboOrderDate = AsDate(Store.Str(r, "obo_order_date")), .StrName = Store.Str(r, "obo_store_name"),
+                        .OboOrderDate = Day(r, "obo_order_date"), .StrName = Store.Str(r, "obo_store_name"),
                         .CitName = Store.Str(r, "cit_name"), .OboQty = Store.Dec(r, "qty"),
                         .OboQtyCs = Math.Round(Store.Dec(r, "qty_cs").Value, 2), .OboLines = Store.Lng(r, "lines"),
                         .OosDescription = State(Store.Dec(r, "booked").Value, Store.Dec(r, "qty").Value, "Reservado")},
@@ -48,7 +48,7 @@ Partial Public Class Operations
                         .OolId = Store.Lng(r, "ool_id"), .MaiSku = Store.Str(r, "mai_sku"), .MaiDescription = Store.Str(r, "mai_description"),
                         .UomDescription = Store.Str(r, "uom_description"), .OolQty = Store.Dec(r, "ool_qty"),
                         .OolQtyBooked = Store.Dec(r, "booked"), .OolLot = Store.Str(r, "ool_lot"),
-                        .OolExpiryDate = AsDate(Store.Str(r, "ool_expiry_date")), .OolSerial = Store.Str(r, "ool_serial")},
+                        .OolExpiryDate = Day(r, "ool_expiry_date"), .OolSerial = Store.Str(r, "ool_serial")},
                     pOutorderId)
     End Function
 
@@ -82,7 +82,7 @@ Partial Public Class Operations
         If total = 0 Then Return Nothing
         Dim rows = _db.Query("SELECT *, CASE WHEN picked = 0 THEN 'Pendiente' WHEN picked < qty THEN 'En proceso' ELSE 'Alistado' END AS state " &
                              from & "ORDER BY " & SortOrder(pSortExpression, columns) & "obo_id LIMIT @p3 OFFSET @p4",
-                             Function(r) {Store.Str(r, "obo_id"), Store.Str(r, "obo_order"), AsDate(Store.Str(r, "obo_order_date")).Value.ToString("dd/MM/yyyy"),
+                             Function(r) {Store.Str(r, "obo_id"), Store.Str(r, "obo_order"), DayText(Day(r, "obo_order_date")),
                                           Store.Str(r, "obo_store_name"), Store.Str(r, "cit_name"), Store.Str(r, "lines"),
                                           Num(Store.Dec(r, "qty")), Num(Store.Dec(r, "picked")), Store.Str(r, "state")},
                              pOwnerId, pDepotId, If(pCriteria, ""), pTake, Math.Max(pSkip - 1, 0))
@@ -142,7 +142,7 @@ Partial Public Class Operations
                              Function(r) String.Join("|", {Store.Str(r, "lpi_id"), Store.Str(r, "lpn_code"), Store.Str(r, "loc_code"),
                                                            Store.Str(r, "mai_sku"), Num(Store.Dec(r, "free")), Store.Str(r, "lps_description"),
                                                            Num(Store.Dec(r, "lpi_qty_booked")), Store.Str(r, "mai_description"),
-                                                           DayText(Store.Str(r, "lpi_expiry_date")), DayText(Store.Str(r, "lpi_created_date")),
+                                                           DayText(Day(r, "lpi_expiry_date")), DayText(Day(r, "lpi_created_date")),
                                                            Store.Str(r, "lpi_lot"), Store.Str(r, "qst_name"), Store.Str(r, "lpi_serial")}),
                              args.Concat(New Object() {pTake, Math.Max(pSkip - 1, 0)}).ToArray())
         Dim result As New List(Of String) From {total.ToString(),
@@ -263,7 +263,7 @@ Partial Public Class Operations
                     Function(r) New VobPickingTplOolVo1SDO With {
                         .PkoId = Store.Lng(r, "pko_id"), .PkoOolId = Store.Lng(r, "pko_ool_id"), .ProOwnerId = Store.Lng(r, "obo_owner_id"),
                         .ProDepotId = Store.Lng(r, "obo_depot_id"), .LpnCode = Store.Str(r, "lpn_code"), .LpiLot = Store.Str(r, "lpi_lot"),
-                        .LpiExpiryDate = AsDate(Store.Str(r, "lpi_expiry_date")), .LpiSerial = Store.Str(r, "lpi_serial")},
+                        .LpiExpiryDate = Day(r, "lpi_expiry_date"), .LpiSerial = Store.Str(r, "lpi_serial")},
                     pOolId, pOwnerId, pDepotId)
     End Function
 
@@ -332,16 +332,6 @@ Partial Public Class Operations
             End If
         Next
         Return terms
-    End Function
-
-    ''' <summary>A stored yyyy-MM-dd date.</summary>
-    Private Shared Function AsDate(text As String) As Date?
-        If String.IsNullOrEmpty(text) Then Return Nothing
-        Return Date.ParseExact(text, "yyyy-MM-dd", CultureInfo.InvariantCulture)
-    End Function
-
-    Private Shared Function DayText(text As String) As String
-        Return If(String.IsNullOrEmpty(text), "", AsDate(text).Value.ToString("dd/MM/yyyy"))
     End Function
 
     Private Shared Function Num(value As Decimal?) As String
