@@ -212,27 +212,27 @@ Partial Class PickingOrderViewFrm
         'ColumnSku
         '
         Me.ColumnSku.Text = "Sku"
-        Me.ColumnSku.Width = 60
+        Me.ColumnSku.Width = 50
         '
         'ColumnDescripcion
         '
         Me.ColumnDescripcion.Text = "Descripcion"
-        Me.ColumnDescripcion.Width = 110
+        Me.ColumnDescripcion.Width = 70
         '
         'ColumnUnidades
         '
         Me.ColumnUnidades.Text = "Unidades"
-        Me.ColumnUnidades.Width = 60
+        Me.ColumnUnidades.Width = 50
         '
         'ColumnAlistadas
         '
         Me.ColumnAlistadas.Text = "Alistadas"
-        Me.ColumnAlistadas.Width = 60
+        Me.ColumnAlistadas.Width = 50
         '
         'ColumnUdm
         '
         Me.ColumnUdm.Text = "Udm"
-        Me.ColumnUdm.Width = 60
+        Me.ColumnUdm.Width = 50
         '
         'PickingOrderViewFrm
         '
