@@ -259,7 +259,7 @@ Public Class BookingOrderDetailFrm
 
             ' Both actions act on the grid's current row, but only while the grid has focus. From
             ' the header tab this shows the selection message instead.
-            If dtgResultado.Focused = True Then
+            If dtgResultado.ContainsFocus = True Then
                 _RowOrderLines = CType(CType(bsResultado.Current, DataRowView).Row, ConsultaDataSet.OutboundOrderLinesRow)
                 If Not _RowOrderLines Is Nothing Then
                     ' One BookingOrderFrm instance is kept in _Definitions and reused for every
@@ -314,7 +314,7 @@ Public Class BookingOrderDetailFrm
 
     Private Sub MitDeleteBooking_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MitDeleteBooking.Click
         Try
-            If dtgResultado.Focused = True Then
+            If dtgResultado.ContainsFocus = True Then
                 _RowOrderLines = CType(CType(bsResultado.Current, DataRowView).Row, ConsultaDataSet.OutboundOrderLinesRow)
                 If Not _RowOrderLines Is Nothing Then
                     ' A line counts as booked unless its booked text is exactly "0". And evaluates
@@ -374,7 +374,7 @@ Public Class BookingOrderDetailFrm
     Private Sub MitViewDetail_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MitViewDetail.Click
 
         Try
-            If dtgResultado.Focused = True Then
+            If dtgResultado.ContainsFocus = True Then
                 _RowOrderLines = CType(CType(bsResultado.Current, DataRowView).Row, ConsultaDataSet.OutboundOrderLinesRow)
                 If Not _RowOrderLines Is Nothing Then
                     ' Shown modally. Search runs once the dialog closes so the lines and totals

@@ -363,7 +363,7 @@ Public Class BookingQueryOrderFrm
 
             ' An order opens only when the grid has focus; otherwise the user is told to select
             ' one.
-            If Me.dtgResultado.Focused Then
+            If Me.dtgResultado.ContainsFocus Then
                 ' An empty list leaves no current item to cast; the resulting exception reaches
                 ' the caller's handler.
                 RowOrder = CType(CType(bsResultado.Current, System.Data.DataRowView).Row, DalvoDex.ConsultaDataSet.OutboundOrdersRow)

@@ -16,13 +16,12 @@ Public Class BookingTests
         Return CType(form.GetType().GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(form, Nothing), T)
     End Function
 
-    ''' <summary>Focus as a tap gives it: the grids act only while they have it.</summary>
+    ''' <summary>Focus as a tap on a cell gives it (Mono's grid hands it on to the cell editor).</summary>
     Private Shared Sub Tap(ByVal control As Control)
         control.FindForm().Activate()
         Application.DoEvents()
         control.Focus()
-        ' Mono's DataGrid passes the focus on to its cell editor at once; a tap leaves the grid focused.
-        If Not control.Focused Then GetType(Control).GetField("has_focus", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(control, True)
+        Application.DoEvents()
     End Sub
 
     Private Shared Sub PressEnter(ByVal box As Control)
