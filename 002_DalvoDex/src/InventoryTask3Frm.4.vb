@@ -93,7 +93,7 @@ Partial Public Class InventoryTask3Frm
         End Try
     End Sub
 
-    Private Sub txtAltQty_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub txtAltQty_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtAltQty.KeyPress
         Try
             If e.KeyChar = vbCr Then
                 TxtLote.Focus()
@@ -137,7 +137,7 @@ Partial Public Class InventoryTask3Frm
         End Try
     End Sub
 
-    Private Sub MitScanCodes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MitScanCodes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MitScanCodes.Click
         ScanItemCodes()
     End Sub
 End Class

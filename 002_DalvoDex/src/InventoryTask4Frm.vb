@@ -565,7 +565,7 @@ Public Class InventoryTask4Frm
                 If (row.Length > 0) Then
                     For Param = 0 To row.Length - 1
 
-                        If Not String.IsNullOrEmpty(dtData.Rows(Param).Item(3).ToString) Then
+                        If Not String.IsNullOrEmpty(row(Param).Item(3).ToString) Then
 
                             lvi = New ListViewItem(row(Param).Item(3).ToString) ' en esta posicion se encuentra el Sku
 

@@ -86,7 +86,7 @@ Public Class InventoryTaskLocationsFrm
                 OnlyEmpty = "Y"
             End If
 
-            Dim taskLines = ServiceMobile.VinInventoryTaskLines(Task.TskId, OnlyEmpty)
+            Dim taskLines = ServiceMobile.VinInventoryTaskLines(Task.TskRefId, OnlyEmpty)
 
             '===================SE ESTABLECE EL DATASOURCE Y LAS COLUMNAS=======================
 

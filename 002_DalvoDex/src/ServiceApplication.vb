@@ -205,7 +205,7 @@ Public Class ServiceApplication
 #Region "SendData"
 
     ''' <summary>
-    ''' Marks every pending count with state "S".
+    ''' Sends every pending count to the server, for the signed-in owner and depot, and marks it with state "S".
     ''' </summary>
     Public Sub SendData()
 
@@ -213,11 +213,14 @@ Public Class ServiceApplication
             Dim oLpnID As Long
             'sent counts
             For Each i As TinInventoryCountsEO In ServiceLocal.TinInventoryCountsGetPendingList
+                oLpnID = 0
                 If i.INVC_LPN_ID.HasValue Then
                     oLpnID = i.INVC_LPN_ID.Value
                 End If
-                ' An exception here ends the loop; counts already marked stay "S" and the rest
+                ' An exception here ends the loop; counts already sent stay "S" and the rest
                 ' keep their state until the next call.
+                ServiceRemote.CreateInventoryCount(_Definitions.ctx.TmtOwner.OwnId, _Definitions.ctx.TmtDepot.DptId, i.INVC_TASK_ID, i.INVC_LOCATION_TYPE,
+                    i.INVC_LOCATION_ID, oLpnID, i.INVC_ITEM_ID, i.INVC_QTY, "", "", "", 0, "", 0, "", i.INVC_CREATED_BY, 0)
                 ServiceLocal.InventoryCountChangeState(i.INVC_ID, "S")
             Next
         Catch ex As Exception
