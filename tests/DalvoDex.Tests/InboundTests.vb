@@ -1,0 +1,158 @@
+Imports System.Reflection
+Imports DalvoDex.BrireRa
+
+''' <summary>The task list (J10-J15) and the inbound jobs (J20-J23), through the app's screens.</summary>
+Public Class InboundTests
+
+    Public Sub New()
+        LogIn("admin", "admin")
+    End Sub
+
+    ''' <summary>Opens the task list as the main menu's Tareas button does, once its task types are in.</summary>
+    Private Shared Function OpenTasks() As TasksFrm
+        Dim tasks As New TasksFrm
+        _TasksFrm = tasks
+        tasks.Show()
+        tasks.Initialize()
+        Dim until As Date = Date.Now.AddSeconds(10)
+        While tasks.CmbTaskType.DataSource Is Nothing AndAlso Date.Now < until
+            Application.DoEvents()
+        End While
+        Return tasks
+    End Function
+
+    Private Shared Function Rows(ByVal tasks As TasksFrm) As List(Of Panel)
+        Return tasks.PnlTasks.Controls.OfType(Of Panel)().Where(Function(p) TypeOf p.Tag Is VmtTasksVo1SDO).ToList()
+    End Function
+
+    ''' <summary>The row of a task, paging forward from the first page until it shows.</summary>
+    Private Shared Function RowOf(ByVal tasks As TasksFrm, ByVal taskId As Long) As Panel
+        tasks.CmbTaskType.SelectedValue = "IB"
+        Do
+            Dim row = Rows(tasks).FirstOrDefault(Function(p) CType(p.Tag, VmtTasksVo1SDO).TskId = taskId)
+            If row IsNot Nothing OrElse Not tasks.BtnNextRange.Enabled Then Return row
+            tasks.BtnNextRange.PerformClick()
+        Loop
+    End Function
+
+    ''' <summary>Picks an item of a row's context menu as a tap and hold on the row does.</summary>
+    Private Shared Sub ClickRowMenu(ByVal row As Panel, ByVal text As String)
+        Dim strip As Panel = row.Controls.OfType(Of Panel)().First()
+        Dim menu As ContextMenu = strip.ContextMenu
+        GetType(ContextMenu).GetField("src_control", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(menu, strip)
+        GetType(ContextMenu).GetMethod("OnPopup", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(menu, {EventArgs.Empty})
+        Dim item As MenuItem = menu.MenuItems.Cast(Of MenuItem)().First(Function(m) m.Text = text)
+        Assert.True(item.Enabled, text & " disabled")
+        item.PerformClick()
+    End Sub
+
+    Private Shared Function StateOf(ByVal taskId As Long) As String
+        Dim task = ServiceMobile.findVmtTasksVo1CriteriaByKey(taskId, AndinaOwner, CaliDepot, "admin")
+        Return If(task Is Nothing, Nothing, task.TskState)
+    End Function
+
+    Private Shared Sub PressKeys(ByVal form As Form, ByVal keys As Keys)
+        GetType(Control).GetMethod("OnKeyUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, {New KeyEventArgs(keys)})
+    End Sub
+
+    Private Shared Sub TypeIn(ByVal box As Form, ByVal text As String)
+        box.Controls.OfType(Of TextBox)().First().Text = text
+        CType(box.AcceptButton, Button).PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub TaskListFiltersByTypeAndPagesByFive()
+        Dim tasks = OpenTasks()
+        Assert.Equal(60000, tasks.TimerQueryTask.Interval)
+        Assert.True(tasks.TimerQueryTask.Enabled)
+        Assert.Equal(" - ", CType(tasks.CmbTaskType.Items(0), TmtTaskTypesVOSDO).TttName)
+
+        tasks.CmbTaskType.SelectedValue = "IB"
+        Dim first = Rows(tasks)
+        Assert.Equal(5, first.Count)
+        Assert.All(first, Sub(p) Assert.Equal("IB", CType(p.Tag, VmtTasksVo1SDO).TskTaskType))
+        Dim total As Long = ServiceMobile.getVmTaskVo1RowCount(AndinaOwner, CaliDepot, "admin", "IB")
+        Assert.True(total > 5)
+        Assert.Equal("1 - 5 de " & total, tasks.LblRangeLpn.Text)
+        ' The oper's own task is not in the admin's list.
+        Assert.DoesNotContain(70011L, ServiceMobile.VmtTasksVo1GetList(0, 100, AndinaOwner, CaliDepot, "admin", "IB").Select(Function(t) t.TskId.Value))
+
+        ' A row shows its state, date and notes (the dock).
+        Dim task As VmtTasksVo1SDO = first(0).Tag
+        Dim labels = first(0).Controls.OfType(Of Panel)().SelectMany(Function(p) p.Controls.OfType(Of Label)()).ToDictionary(Function(l) l.Name)
+        Assert.Equal(task.TskState, labels("LblTaskState1").Text)
+        Assert.Equal(task.TskNotes, labels("LblTaskNotes1").Text)
+        Assert.Equal(CStr(task.TskEnabledDate), labels("LblTaskdate1").Text)
+
+        tasks.BtnNextRange.PerformClick()
+        Assert.StartsWith("6 - ", tasks.LblRangeLpn.Text)
+        Assert.Empty(Rows(tasks).Select(Function(p) p.Tag).Intersect(first.Select(Function(p) p.Tag)))
+        tasks.BtnRefresh.PerformClick()
+        Assert.StartsWith("6 - ", tasks.LblRangeLpn.Text)
+        tasks.BtnPreviousRange.PerformClick()
+        Assert.StartsWith("1 - 5 de", tasks.LblRangeLpn.Text)
+        tasks.Close()
+    End Sub
+
+    <Fact>
+    Public Sub StartingAnInboundTaskPutsItInProgressAndOpensTheReceivingScreen()
+        Dim tasks = OpenTasks()
+        ClickRowMenu(RowOf(tasks, 70003), "Iniciar")
+
+        Assert.Equal("En proceso", StateOf(70003))
+        Assert.True(_InboundOrderLpnCodeFrm.Visible)
+        Assert.EndsWith("[70003]", _InboundOrderLpnCodeFrm.LblTitle.Text)
+        Assert.False(tasks.TimerQueryTask.Enabled)
+        _InboundOrderLpnCodeFrm.Hide()
+        tasks.Close()
+    End Sub
+
+    <Fact>
+    Public Sub PausingAndCompletingFromTheRowMenu()
+        Dim tasks = OpenTasks()
+        ClickRowMenu(RowOf(tasks, 70004), "Pausar")
+        Assert.Equal("Pausada", StateOf(70004))
+        Assert.Equal("Pausada", CType(RowOf(tasks, 70004).Tag, VmtTasksVo1SDO).TskState)
+
+        Using d As New Dialogs(DialogResult.No)
+            ClickRowMenu(RowOf(tasks, 70005), "Completar")
+        End Using
+        Assert.Equal("Pausada", StateOf(70005))
+        Using d As New Dialogs(DialogResult.Yes)
+            ClickRowMenu(RowOf(tasks, 70005), "Completar")
+            Assert.Equal({"¿Desea completar la tarea?"}, d.Messages)
+        End Using
+        Assert.Null(StateOf(70005))
+        Assert.Null(RowOf(tasks, 70005))
+        tasks.Close()
+    End Sub
+
+    <Fact>
+    Public Sub TaskIdKeysStartPauseAndCompleteTheTypedTask()
+        Dim tasks = OpenTasks()
+        RowOf(tasks, 70006)
+        Using d = New Dialogs().OnForm(Of InputBoxFrm)(Sub(f) TypeIn(f, "70006"))
+            PressKeys(tasks, Keys.Alt Or Keys.S)
+        End Using
+        Assert.Equal("En proceso", StateOf(70006))
+        _InboundOrderLpnCodeFrm.Hide()
+
+        RowOf(tasks, 70006)
+        Using d = New Dialogs().OnForm(Of InputBoxFrm)(Sub(f) TypeIn(f, "70006"))
+            PressKeys(tasks, Keys.Alt Or Keys.P)
+        End Using
+        Assert.Equal("Pausada", StateOf(70006))
+
+        Using d = New Dialogs().OnForm(Of InputBoxFrm)(Sub(f) TypeIn(f, "70006"))
+            PressKeys(tasks, Keys.Alt Or Keys.C)
+        End Using
+        Assert.Null(StateOf(70006))
+
+        ' Not a task id: the message tells why, and nothing changes.
+        Using d = New Dialogs().OnForm(Of InputBoxFrm)(Sub(f) TypeIn(f, "LPN-1"))
+            PressKeys(tasks, Keys.Alt Or Keys.S)
+            Assert.Single(d.Messages)
+        End Using
+        tasks.Close()
+    End Sub
+End Class
