@@ -350,7 +350,9 @@ Partial Public Class Operations
         End If
         _db.Execute("INSERT OR IGNORE INTO inbound_task_lpns (itl_task_id, itl_lpn_id, itl_username) VALUES (@p0, @p1, @p2)", taskIds(0), lpnId, uName)
 
-        Dim serials As String = Blank(If(serialNumbers, "").Replace("^", ","))
+        ' Each serial arrives as the capture dialog's '"Name":"value"' pairs; the values are kept.
+        Dim serials As String = Blank(String.Join(",", If(serialNumbers, "").Split("^"c).Where(Function(s) s.Trim() <> "").Select(
+            Function(s) If(s.Contains(""""), String.Join("/", s.Split(","c).Select(Function(p) p.Split(":"c).Last().Trim().Trim(""""c))), s.Trim()))))
         _db.Execute("INSERT INTO lpn_items (lpi_lpn_id, lpi_item_id, lpi_qty, lpi_qa_state_id, lpi_lot, lpi_created_date, lpi_expiry_date, lpi_serial, lpi_weight) " &
                     "VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8)",
                     lpnId, itemId, qty, If(qualityStateId = 0, Nothing, CObj(qualityStateId)), Blank(lot), DbDate(createdDate), DbDate(expDate),

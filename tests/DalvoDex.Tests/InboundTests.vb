@@ -155,4 +155,90 @@ Public Class InboundTests
         End Using
         tasks.Close()
     End Sub
+
+    <Fact>
+    Public Sub TaskListShortcutsOpenTheLpnQueryAndManualPutaway()
+        Dim tasks = OpenTasks()
+        tasks.QueryLpn.PerformClick()
+        Assert.True(_QueryLpnFrm.Visible)
+        _QueryLpnFrm.Hide()
+        tasks.FnPutawayManual.PerformClick()
+        Assert.True(_PutawayRsTaskFrm.Visible)
+        _PutawayRsTaskFrm.Hide()
+        tasks.Close()
+    End Sub
+
+    ''' <summary>Starts an IB task from the task list, which opens the receiving screen with it.</summary>
+    Private Shared Function Receive(ByVal taskId As Long) As InboundOrderLpnCodeFrm
+        Dim tasks = OpenTasks()
+        ClickRowMenu(RowOf(tasks, taskId), "Iniciar")
+        Return _InboundOrderLpnCodeFrm
+    End Function
+
+    Private Shared Sub PressEnter(ByVal box As Control)
+        GetType(Control).GetMethod("OnKeyUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(box, {New KeyEventArgs(Keys.Enter)})
+    End Sub
+
+    Private Shared Function Attributes(ByVal frm As InboundOrderLpnCodeFrm) As List(Of LanveTec.ComboBoxControl)
+        Return frm.PnlDetail.Controls.OfType(Of LanveTec.ComboBoxControl)().ToList()
+    End Function
+
+    Private Shared Function LpnItems(ByVal lpnCode As String) As VinLpnItemsVo4SDO()
+        Return ServiceMobile.VinLpnItemsVo4GetList(0, 50, AndinaOwner, CaliDepot, lpnCode, Nothing)
+    End Function
+
+    Private Shared Function Received(ByVal orderId As Long, ByVal sku As String) As Decimal
+        Return ServiceMobile.findVibInboundOrderlinesVo1Criteria(orderId, 1, 100).Where(Function(l) l.MaiSku = sku).Sum(Function(l) l.IolQtyReceived.Value)
+    End Function
+
+    <Fact>
+    Public Sub ReceivingAnItemWithAttributesIntoANewLpnAndClosingItAtADock()
+        Dim frm = Receive(70001)
+        frm.btnCrearSecuenciaLPN.PerformClick()
+        Dim lpn As String = frm.TxtLpn.Text
+        Assert.StartsWith("LPN", lpn)
+
+        frm.TxtCodigo.Text = "7701234570011"
+        PressEnter(frm.TxtCodigo)
+        Assert.Equal("IN-100", frm.LblSku.Text)
+        Assert.Equal("50", frm.txtInboundQty.Text)
+        Dim combos = Attributes(frm)
+        Assert.Equal({"Color", "Talla"}, combos.Select(Function(c) c.Nombre))
+        Assert.Equal({"Rojo", "Azul", "Negro"}, combos(0).Combobox.Items.Cast(Of TmtItemlistValuesVOSDO)().Select(Function(v) v.IlvDescription))
+        combos(0).Combobox.SelectedValue = 70002L
+        combos(1).Combobox.SelectedValue = 70013L
+        frm.txtInboundQty.Text = "12"
+        Using d As New Dialogs(DialogResult.Yes, DialogResult.Yes)
+            frm.MitAceptar.PerformClick()
+            Assert.Equal("Entrada guardada con exito", d.Messages.Last())
+        End Using
+        Assert.Equal(lpn, frm.TxtLpn.Text)
+        Assert.Equal("", frm.TxtCodigo.Text)
+        Assert.Empty(Attributes(frm))
+        Dim item = LpnItems(lpn).Single()
+        Assert.Equal("IN-100", item.MaiSku)
+        Assert.Equal(12D, item.LpiQty)
+        Assert.Equal(12D, Received(70001, "IN-100"))
+
+        Using d = New Dialogs(DialogResult.Yes).OnForm(Of InputBoxLocationFrm)(
+                Sub(f)
+                    f.TxtInput.Text = "IR-02"
+                    PressEnter(f.TxtInput)
+                    f.OK_Button.PerformClick()
+                End Sub)
+            frm.MitCerrarLpn.PerformClick()
+        End Using
+        Dim closed = ServiceMobile.VinLpnsVo6GetList(AndinaOwner, CaliDepot, lpn)
+        Assert.Equal("IR-02", closed.LpnLocation)
+        Assert.Equal("Cerrado", closed.LpsDescription)
+        Assert.Equal("", frm.TxtLpn.Text)
+
+        Using d As New Dialogs(DialogResult.Yes)
+            frm.MitFinalizarTarea.PerformClick()
+        End Using
+        Assert.Null(StateOf(70001))
+        Assert.True(_TasksFrm.Visible)
+        frm.Hide()
+        _TasksFrm.Close()
+    End Sub
 End Class
