@@ -340,11 +340,13 @@ Public Class ConsultaMaterialFrm_Mod
                             columns(1, 0) = "MaiDescription"
                             columns(1, 1) = My.Resources.MobileLang.InboundOrderFrmDescriptionLbl
                             columns(1, 2) = "200"
-                            Dim INFO As New SelectItemFrm(My.Resources.MobileLang.SelectItemFrmTitleLbl, My.Resources.MobileLang.SelectItemFrmTextLbl, Temp.ToArray, columns, "VmtItemsVo4SDO")
+                            Dim INFO As New SelectItemFrm(My.Resources.MobileLang.SelectItemFrmTitleLbl, My.Resources.MobileLang.SelectItemFrmTextLbl, Temp.Skip(1).Select(Function(t) New DalvoDex.BrireRa.VmtItemsVo4SDO With {.MaiId = t.Split("|")(0), .MaiSku = t.Split("|")(1), .MaiDescription = t.Split("|")(3)}).ToArray, columns, "VmtItemsVo4SDO")
                             Item = INFO.ShowDialog
                             If Item Is Nothing Then
                                 Exit Sub
                             End If
+                            ' The chosen item's row is read below as the match.
+                            Temp(1) = Temp.First(Function(t) t.StartsWith(Item.MaiId & "|"))
                     End Select
                     ' Fields of a match: 0 is the id, 1 is the SKU that Search sends to the
                     ' service, 3 is the description.

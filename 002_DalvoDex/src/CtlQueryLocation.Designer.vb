@@ -72,6 +72,7 @@ Partial Class CtlQueryLocation
         'dtgResultado
         '
         Me.dtgResultado.BackgroundColor = System.Drawing.Color.White
+        Me.dtgResultado.ContextMenu = Me.contextMenu1
         Me.dtgResultado.Dock = System.Windows.Forms.DockStyle.Fill
         Me.dtgResultado.Location = New System.Drawing.Point(0, 0)
         Me.dtgResultado.Name = "dtgResultado"

@@ -201,8 +201,8 @@ Partial Public Class TransactionLpnFrm
       ' Sizes and positions are copied from the designer's template controls. They stay valid
       ' after the template panels are cleared from the detail panel.
       PnlItemInfo.Size = ItemInfoPnl.Size
-      ' The panel's Tag holds the DataRow it was built from.
-      PnlItemInfo.Tag = Row
+      ' The panel's Tag holds the item as the detail menu (MitSelect_Click) reads it.
+      PnlItemInfo.Tag = New BrireRa.VinLpnItemsVo4SDO With {.LpiId = Row("LPI_ID"), .LpnCode = LpnCode, .LpnOwnerId = _Definitions.ctx.TmtOwner.OwnId, .LpnDepotId = _Definitions.ctx.TmtDepot.DptId}
 
       
       Select Case Section
@@ -735,14 +735,11 @@ Partial Public Class TransactionLpnFrm
   End Sub
   Private Sub BtnInterfaceDst_Click(sender As Object, e As EventArgs) Handles BtnInterfaceDst.Click
     Try
-      Dim PnlLpnInfo As Panel = DirectCast(Me.ContextMenu.SourceControl, Panel)
-      Dim LpnItemInfo As BrireRa.VinLpnItemsVo4SDO = CType(PnlLpnInfo.Tag, DalvoDex.BrireRa.VinLpnItemsVo4SDO)
-      ' On Yes, the interface is opened and the destination reloads from index 0 with the item's
-      ' plate code.
+      ' On Yes, the destination plate's interface is opened and the destination reloads from index 0.
       If System.Windows.Forms.MessageBox.Show(MobileLang.LpnOIAlert, MobileLang.AppMsgBoxConfirmTitle, MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.Yes Then
         Cursor.Current = Cursors.WaitCursor
-        _Definitions.ServiceMobile.LpnOpenInterface(LpnItemInfo.LpnOwnerId, _Definitions.ctx.TscUser.UsrName)
-        RefreshLpnItemListDst(0, LpnItemInfo.LpnCode)
+        _Definitions.ServiceMobile.LpnOpenInterface(numLpnDstId, _Definitions.ctx.TscUser.UsrName)
+        RefreshLpnItemListDst(0, strLpnDstCode)
         System.Windows.Forms.MessageBox.Show(MobileLang.LpnDoItOIAlert, MobileLang.AppMsgBoxConfirmTitle, MessageBoxButtons.OK, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2)
       Else
         System.Windows.Forms.MessageBox.Show(MobileLang.LpnOINotValidAlert, MobileLang.AppMsgBoxConfirmTitle, MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2)

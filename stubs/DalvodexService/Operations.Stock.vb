@@ -49,9 +49,10 @@ Partial Public Class Operations
     End Function
 
     ''' <summary>
-    ''' Stock of one SKU in the depot: [0] count, [1] titles, [2...] rows, laid out as ConsultaMaterialFrm_Mod
+    ''' Stock of one SKU (or the line holding one serial number, QuerySerialFrm) in the depot: [0] count,
+    ''' [1] titles, [2...] rows, laid out as ConsultaMaterialFrm_Mod
     ''' reads them (Unidades - Reserva = the free quantity). pIncLocations / pIncInbPltf / pIncOubPltf ('Y'/'N')
-    ''' take stock in rack positions / reception docks (MR-) / dispatch docks and traffic areas.
+    ''' take stock in rack positions / reception docks (codes _R-, e.g. MR-01) / other docks and traffic areas.
     ''' </summary>
     Public Function findTinMaterialByCodeVOCriteria(pOwnerId As Long, pDepotId As Long, pCriteria As String, pIncLocations As String, pIncInbPltf As String, pIncOubPltf As String, pSortExpression As String, pSkip As Long, pTake As Long) As String()
         Dim sql As String =
@@ -63,9 +64,10 @@ Partial Public Class Operations
             "FROM lpn_items JOIN lpns ON lpn_id = lpi_lpn_id JOIN items ON mai_id = lpi_item_id " &
             "JOIN locations ON loc_id = lpn_location_id JOIN uoms h ON h.uom_id = mai_uom_handling_id " &
             "LEFT JOIN uoms p ON p.uom_id = mai_uom_packing_id LEFT JOIN quality_states ON qst_id = lpi_qa_state_id " &
-            "WHERE lpn_owner_id = @p0 AND lpn_depot_id = @p1 AND mai_sku = @p2 AND lpi_qty > 0 " &
-            "AND ((loc_type = 'U' AND @p3 = 'Y') OR (loc_type = 'P' AND loc_code LIKE '%R-%' AND @p4 = 'Y') " &
-            "OR (loc_type <> 'U' AND NOT (loc_type = 'P' AND loc_code LIKE '%R-%') AND @p5 = 'Y'))"
+            "WHERE lpn_owner_id = @p0 AND lpn_depot_id = @p1 AND lpi_qty > 0 " &
+            "AND (mai_sku = @p2 OR ',' || IFNULL(lpi_serial, '') || ',' LIKE '%,' || @p2 || ',%') " &
+            "AND ((loc_type = 'U' AND @p3 = 'Y') OR (loc_type = 'P' AND loc_code LIKE '_R-%' AND @p4 = 'Y') " &
+            "OR (loc_type <> 'U' AND NOT (loc_type = 'P' AND loc_code LIKE '_R-%') AND @p5 = 'Y'))"
         Return ResultSet(sql, pSortExpression, pSkip, pTake, pOwnerId, pDepotId, pCriteria, pIncLocations, pIncInbPltf, pIncOubPltf).ToArray()
     End Function
 
