@@ -83,8 +83,8 @@ Partial Public Class Operations
         _db.Execute("INSERT INTO inventory_counts (invc_inv_task_id, invc_task_id, invc_location_type, invc_location_id, invc_lpn_id, invc_lpi_id, " &
                     "invc_item_id, invc_qty, invc_lot, invc_created_date, invc_expiry_date, invc_weight, invc_serial, invc_qa_state_id, invc_fields, invc_created_by) " &
                     "VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8, @p9, @p10, @p11, @p12, @p13, @p14, @p15)",
-                    invTaskId, taskId, locationType, locationId, If(lpnId = 0, Nothing, CObj(lpnId)), lpiId, itemId, qty, Blank(lot), Blank(createdDate),
-                    Blank(expDate), If(wheigh = 0, Nothing, CObj(wheigh)), Blank(serialNumbers), If(qualityStateId = 0, Nothing, CObj(qualityStateId)), Blank(fields), uName)
+                    invTaskId, taskId, locationType, locationId, If(lpnId = 0, Nothing, CObj(lpnId)), lpiId, itemId, qty, NullIfBlank(lot), NullIfBlank(createdDate),
+                    NullIfBlank(expDate), If(wheigh = 0, Nothing, CObj(wheigh)), NullIfBlank(serialNumbers), If(qualityStateId = 0, Nothing, CObj(qualityStateId)), NullIfBlank(fields), uName)
     End Sub
 
     Public Sub deleteInventoryCount(invcId As Long, uName As String)
@@ -316,7 +316,7 @@ Partial Public Class Operations
         Return If(v Is Nothing, "", Convert.ToString(v, CultureInfo.InvariantCulture))
     End Function
 
-    Private Shared Function Blank(v As String) As Object
+    Private Shared Function NullIfBlank(v As String) As Object
         Return If(String.IsNullOrEmpty(v), Nothing, v)
     End Function
 
