@@ -98,9 +98,12 @@ Public Class MainMenuTests
 
     <Fact>
     Public Sub DaemonSendsPendingCountsWhenSendDataOnline()
+        LogIn("admin", "admin")
         Dim local As New ServiceLocal
-        local.CreateInventoryCount(New TinInventoryCountsEO With {.INVC_TASK_ID = 8, .INVC_LOCATION_TYPE = "U", .INVC_LOCATION_CODE = "A-01-02",
-            .INVC_ITEM_SKU = "CA-100", .INVC_ITEM_DESCRIPTION = "Item", .INVC_QTY = 1D, .INVC_CREATED_BY = "admin", .INVC_CREATED_ON = Now, .INVC_STATE = "P"})
+        ' A count of the inventory area's task 110001 (inventory task 110101) at V1-2-1 (location 110003).
+        local.CreateInventoryCount(New TinInventoryCountsEO With {.INVC_TASK_ID = 110001, .INVC_LOCATION_TYPE = "U", .INVC_LOCATION_ID = 110003,
+            .INVC_LOCATION_CODE = "V1-2-1", .INVC_ITEM_ID = 5001, .INVC_ITEM_SKU = "CA-100", .INVC_ITEM_DESCRIPTION = "Item", .INVC_QTY = 1.75D,
+            .INVC_CREATED_BY = "admin", .INVC_CREATED_ON = Now, .INVC_STATE = "P"})
         SendDataOnline = True
         Try
             _Jobs.daemon.Enabled = True
@@ -110,6 +113,7 @@ Public Class MainMenuTests
                 Threading.Thread.Sleep(100)
             End While
             Assert.Empty(local.TinInventoryCountsGetPendingList())
+            Assert.Contains(ServiceMobile.VinInventoryTaskCountsByText(110101, 110003D, "CA-100"), Function(c) c.InvcQty = 1.75D)
         Finally
             SendDataOnline = False
         End Try
