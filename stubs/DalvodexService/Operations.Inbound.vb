@@ -352,7 +352,7 @@ Partial Public Class Operations
 
         ' Each serial arrives as the capture dialog's '"Name":"value"' pairs; the values are kept.
         Dim serials As String = Blank(String.Join(",", If(serialNumbers, "").Split("^"c).Where(Function(s) s.Trim() <> "").Select(
-            Function(s) If(s.Contains(""""), String.Join("/", s.Split(","c).Select(Function(p) p.Split(":"c).Last().Trim().Trim(""""c))), s.Trim()))))
+            Function(s) If(s.Contains(""""), String.Join("/", s.Split(","c).Select(Function(p) p.Split(":"c).Last().Trim().Trim("{"c, "}"c, """"c))), s.Trim()))))
         _db.Execute("INSERT INTO lpn_items (lpi_lpn_id, lpi_item_id, lpi_qty, lpi_qa_state_id, lpi_lot, lpi_created_date, lpi_expiry_date, lpi_serial, lpi_weight) " &
                     "VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8)",
                     lpnId, itemId, qty, If(qualityStateId = 0, Nothing, CObj(qualityStateId)), Blank(lot), DbDate(createdDate), DbDate(expDate),
@@ -408,7 +408,7 @@ Partial Public Class Operations
         Dim items = _db.Query("SELECT mai_id FROM items WHERE mai_owner_id = @p0 AND (mai_sku = @p1 OR mai_sku2 = @p1)",
                               Function(r) r.GetInt64(0), pOwnerId, If(pItemSku, "").Trim())
         If items.Count = 0 Then Throw New Exception(ProductUnknown)
-        _db.Execute("INSERT INTO label_prints (lbp_task_id, lbp_item_id, lbp_qty, lbp_username) VALUES (@p0, @p1, @p2, @p3)",
+        _db.Execute("INSERT INTO inbound_label_prints (ilp_task_id, ilp_item_id, ilp_qty, ilp_username) VALUES (@p0, @p1, @p2, @p3)",
                     pTskId, items(0), pQty, pUserName)
     End Sub
 

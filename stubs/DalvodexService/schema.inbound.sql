@@ -116,11 +116,11 @@ CREATE TABLE inbound_task_lpns (
     PRIMARY KEY (itl_task_id, itl_lpn_id)
 );
 -- Labels sent to the printer (printInboundLabels).
-CREATE TABLE label_prints (
-    lbp_id       INTEGER PRIMARY KEY,
-    lbp_task_id  INTEGER NOT NULL REFERENCES tasks (tsk_id),
-    lbp_item_id  INTEGER NOT NULL REFERENCES items (mai_id),
-    lbp_qty      INTEGER NOT NULL,
-    lbp_username TEXT NOT NULL,
-    lbp_date     TEXT NOT NULL DEFAULT (datetime('now', 'localtime'))
+CREATE TABLE inbound_label_prints (
+    ilp_id       INTEGER PRIMARY KEY,
+    ilp_task_id  INTEGER NOT NULL REFERENCES tasks (tsk_id),
+    ilp_item_id  INTEGER NOT NULL REFERENCES items (mai_id),
+    ilp_qty      INTEGER NOT NULL,
+    ilp_username TEXT NOT NULL,
+    ilp_date     TEXT NOT NULL DEFAULT (datetime('now', 'localtime'))
 );

@@ -100,3 +100,11 @@ INSERT INTO tasks (tsk_id, tsk_owner_id, tsk_depot_id, tsk_task_type, tsk_name, 
     (70011, 1001, 101, 'IB', 'Recepcion OC-IN-0011', 1, 'Activa',     'Recibir OC-IN-0011 de Quimicos del Pacifico', 'IR-02', 70011, 70011, 2,    '2026-12-11 08:00:00', NULL),
     (70012, 1001, 101, 'IB', 'Recepcion OC-IN-0012', 1, 'Activa',     'Recibir OC-IN-0012 de Molinos Unidos',        'IR-03', 70012, 70012, NULL, '2026-12-12 08:00:00', NULL),
     (70021, 2001, 201, 'IB', 'Recepcion OC-IP-0021', 1, 'Activa',     'Recibir OC-IP-0021 de Importadora Pacifico',  'IR-01', 70021, 70021, NULL, '2026-12-05 08:00:00', NULL);
+
+-- Stock received earlier: a closed LPN in the traffic area (its lot's dates feed sp_batch_info).
+INSERT INTO lpns (lpn_id, lpn_code, lpn_owner_id, lpn_depot_id, lpn_state_id, lpn_location_id, lpn_interface) VALUES
+    (70001, 'LPN0070001', 1001, 101, 2, 70004, NULL);
+INSERT INTO lpn_items (lpi_id, lpi_lpn_id, lpi_item_id, lpi_qty, lpi_qa_state_id, lpi_lot, lpi_created_date, lpi_expiry_date, lpi_serial, lpi_weight) VALUES
+    (70001, 70001, 70003, 24, 1, 'AL-77', '2026-10-01', '2028-10-01', NULL, NULL),
+    (70002, 70001, 70001, 30, 1, NULL, NULL, NULL, NULL, NULL);
+INSERT INTO lpn_item_attributes (lia_lpi_id, lia_attribute_id, lia_value_id) VALUES (70002, 70001, 70003), (70002, 70002, 70011);

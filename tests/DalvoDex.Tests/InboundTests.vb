@@ -241,4 +241,97 @@ Public Class InboundTests
         frm.Hide()
         _TasksFrm.Close()
     End Sub
+
+    Private Shared Sub Save(ByVal frm As InboundOrderLpnCodeFrm, ByVal ParamArray expected As String())
+        Using d As New Dialogs(DialogResult.Yes, DialogResult.Yes)
+            frm.MitAceptar.PerformClick()
+            Assert.Equal(expected, d.Messages.Skip(Math.Max(0, d.Messages.Count - expected.Length)))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ReceivingCountsSerialsAndScannedCodes()
+        Dim frm = Receive(70002)
+        frm.TxtLpn.Text = "LPN0079002"
+        frm.TxtCodigo.Text = "IN-200"
+        Using d = New Dialogs().OnForm(Of InboundOrderSerialNumbersFrm)(
+                Sub(f)
+                    For Each serial In {"TB-001", "TB-002"}
+                        f.TxtSerialNumber.Text = serial
+                        PressEnter(f.TxtSerialNumber)
+                    Next
+                    f.BtnOk.PerformClick()
+                End Sub)
+            PressEnter(frm.TxtCodigo)
+        End Using
+        Assert.Equal("2", frm.txtInboundQty.Text)
+        Assert.True(frm.txtInboundQty.ReadOnly)
+        Save(frm, "Entrada guardada con exito")
+        Assert.Equal("", frm.TxtLpn.Text)
+
+        frm.TxtLpn.Text = "LPN0079002"
+        frm.TxtCodigo.Text = "IN-100"
+        PressEnter(frm.TxtCodigo)
+        Using d = New Dialogs().OnForm(Of ScanItemCodesFrm)(
+                Sub(f)
+                    For Each code In {"IN-100", "IN-100", "IN-100"}
+                        f.TxtCodeReader.Text = code
+                        PressEnter(f.TxtCodeReader)
+                    Next
+                    f.BtnOk.PerformClick()
+                End Sub)
+            frm.MenuItem1.PerformClick()
+        End Using
+        Assert.Equal("3", frm.txtInboundQty.Text)
+        Save(frm, "Entrada guardada con exito")
+
+        Dim items = LpnItems("LPN0079002").OrderBy(Function(i) i.MaiSku).ToList()
+        Assert.Equal({"IN-100", "IN-200"}, items.Select(Function(i) i.MaiSku))
+        Assert.Equal({3D, 2D}, items.Select(Function(i) i.LpiQty.Value))
+        Dim detail = ServiceMobile.VinLpnItemsVo3GetById(AndinaOwner, CaliDepot, items(1).LpiId)
+        Assert.Equal("TB-001,TB-002", detail.LpiSerial)
+        frm.Hide()
+        _TasksFrm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub AnItemWithRegulatoryWorksIsReceivedOnlyOnceTheyAreConfirmed()
+        Dim frm = Receive(70007)
+        Dim notices As String = Nothing
+        frm.TxtLpn.Text = "LPN0079007"
+        frm.TxtCodigo.Text = "IN-300"
+        Using d = New Dialogs().OnForm(Of RegulatoryInfoFrm)(Sub(f) f.Cancel_Button.PerformClick())
+            PressEnter(frm.TxtCodigo)
+        End Using
+        Assert.Equal("", frm.LblSku.Text)
+        Assert.Equal("", frm.TxtCodigo.Text)
+
+        frm.TxtCodigo.Text = "IN-300"
+        Using d = New Dialogs().OnForm(Of RegulatoryInfoFrm)(
+                Sub(f)
+                    notices = f.TxtNotices.Text
+                    f.OK_Button.PerformClick()
+                End Sub)
+            PressEnter(frm.TxtCodigo)
+        End Using
+        Assert.Contains("- Verificar registro sanitario INVIMA", notices)
+        Assert.Contains("- Etiquetar con rotulo de producto inflamable", notices)
+        Assert.Equal("IN-300", frm.LblSku.Text)
+        Assert.Equal("AL-78", frm.TxtLote.Text)
+        Assert.True(frm.PnlLote.Visible)
+
+        ' A known lot brings its dates (sp_batch_info).
+        frm.TxtLote.Text = "AL-77"
+        GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm.TxtLote, {New KeyPressEventArgs(ChrW(13))})
+        Assert.Equal("01/10/2026", frm.TxtFechaFabricacion.Text)
+        Assert.Equal("01/10/2028", frm.TxtFechaVencimiento.Text)
+        frm.txtInboundQty.Text = "4"
+        Save(frm, "Entrada guardada con exito")
+        Dim item = LpnItems("LPN0079007").Single()
+        Dim detail = ServiceMobile.VinLpnItemsVo3GetById(AndinaOwner, CaliDepot, item.LpiId)
+        Assert.Equal("AL-77", detail.LpiLot)
+        Assert.Equal(New Date(2028, 10, 1), detail.LpiExpiryDate.Value)
+        frm.Hide()
+        _TasksFrm.Close()
+    End Sub
 End Class
