@@ -312,8 +312,8 @@ Partial Public Class InboundOrderLpnCodeFrm
             If Me.lvItems.SelectedIndices.Count > 0 Then
                 Me.txtQuantiteImprimer.Text = String.Empty
                 Me.txtQuantiteSku.Text = String.Empty
-                Me.txtSkuImprimer.Text = Me.lvItems.Items(Me.lvItems.SelectedIndices(0)).SubItems("3").Text.Trim
-                Me.txtQuantiteSku.Text = Me.lvItems.Items(Me.lvItems.SelectedIndices(0)).SubItems("10").Text.Trim
+                Me.txtSkuImprimer.Text = Me.lvItems.Items(Me.lvItems.SelectedIndices(0)).SubItems(3).Text.Trim
+                Me.txtQuantiteSku.Text = Me.lvItems.Items(Me.lvItems.SelectedIndices(0)).SubItems(11).Text.Trim
 
                 Me.pnlEnregistreQuantite.Visible = True
                 Me.pnlEnregistreQuantite.BringToFront()

@@ -334,4 +334,72 @@ Public Class InboundTests
         frm.Hide()
         _TasksFrm.Close()
     End Sub
+
+    <Fact>
+    Public Sub OrderLinesAreListedPickedAndTheirLabelsReprinted()
+        Dim frm = Receive(70012)
+        frm.btnFindLpnItems.PerformClick()
+        Assert.True(frm.pnlItems.Visible)
+        Dim line = frm.lvItems.Items.Cast(Of ListViewItem)().Single()
+        Assert.Equal("IN-100", line.SubItems(3).Text)
+        line.Selected = True
+
+        frm.btnPrinterLabels.PerformClick()
+        Assert.True(frm.pnlEnregistreQuantite.Visible)
+        Assert.Equal("IN-100", frm.txtSkuImprimer.Text)
+        Assert.Equal("10", frm.txtQuantiteSku.Text)
+        frm.txtQuantiteImprimer.Text = "11"
+        Using d As New Dialogs()
+            frm.btnImprimer.PerformClick()
+            Assert.Equal({"La cantidad ingresada es mayor a la cantidad del sku"}, d.Messages)
+        End Using
+        frm.txtQuantiteImprimer.Text = "3"
+        Using d As New Dialogs(DialogResult.Yes)
+            frm.btnImprimer.PerformClick()
+            Assert.Equal({"Esta seguro que desea Re-imprimir etiquetas"}, d.Messages)
+        End Using
+        Assert.False(frm.pnlEnregistreQuantite.Visible)
+
+        frm.btnSelectItems.PerformClick()
+        Assert.False(frm.pnlItems.Visible)
+        Assert.Equal("IN-100", frm.TxtCodigo.Text)
+        Assert.Equal("IN-100", frm.LblSku.Text)
+        Assert.Equal(2, Attributes(frm).Count)
+        frm.Hide()
+        _TasksFrm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub MistakesInAReceiptAreRefusedAndNothingIsSaved()
+        Dim frm = Receive(70009)
+        frm.TxtCodigo.Text = "XX-999"
+        Using d As New Dialogs()
+            PressEnter(frm.TxtCodigo)
+            Assert.Equal({"El código ingresado no existe"}, d.Messages)
+        End Using
+
+        frm.TxtCodigo.Text = "IN-100"
+        PressEnter(frm.TxtCodigo)
+        Save(frm, "Es necesario ingresar el Lpn")
+
+        frm.TxtLpn.Text = "LPN0079009"
+        frm.txtInboundQty.Text = "41"
+        Save(frm, "ENT-018: La cantidad recibida supera la cantidad total!")
+        Assert.Null(ServiceMobile.VinLpnsVo6GetList(AndinaOwner, CaliDepot, "LPN0079009"))
+
+        ' A closed LPN takes no more stock.
+        frm.TxtLpn.Text = "LPN0070001"
+        frm.txtInboundQty.Text = "5"
+        Save(frm, "ETQ-004: Etiqueta ya existe!")
+        Assert.Equal(2, LpnItems("LPN0070001").Length)
+        Assert.Equal(0D, Received(70009, "IN-100"))
+
+        ' Back pauses the task.
+        Using d As New Dialogs(DialogResult.Yes)
+            frm.MitAtras.PerformClick()
+        End Using
+        Assert.Equal("Pausada", StateOf(70009))
+        frm.Hide()
+        _TasksFrm.Close()
+    End Sub
 End Class
