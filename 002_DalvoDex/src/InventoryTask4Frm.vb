@@ -437,7 +437,7 @@ Public Class InventoryTask4Frm
         End Try
     End Sub
 
-    Private Sub chkLocationEmty_CheckStateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkLocationEmty.CheckStateChanged, chkLocationEmptyFrm.CheckStateChanged
+    Private Sub chkLocationEmty_CheckStateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkLocationEmty.CheckedChanged, chkLocationEmptyFrm.CheckedChanged
         ' actualizando la propiedad LocationEmpty del locator
         ' en el servicio actualmente
         Try

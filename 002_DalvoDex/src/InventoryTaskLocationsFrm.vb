@@ -148,7 +148,7 @@ Public Class InventoryTaskLocationsFrm
     ''' <summary>
     ''' Each toggle queries the service again.
     ''' </summary>
-    Private Sub ChkEmpty_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChkEmpty.CheckStateChanged
+    Private Sub ChkEmpty_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChkEmpty.CheckedChanged
         Try
             Me.QueryTaskLines(String.Empty)
         Catch ex As Exception

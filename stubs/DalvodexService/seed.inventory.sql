@@ -45,6 +45,18 @@ INSERT INTO lpn_items (lpi_id, lpi_lpn_id, lpi_item_id, lpi_qty, lpi_qa_state_id
     (110012, 110008, 110003, 60, 1, 'LV03', '2026-05-01', '2027-05-01', NULL, NULL),
     (110013, 110010, 6002,   100, 4, NULL, NULL, NULL, NULL, NULL);
 
+INSERT INTO tasks (tsk_id, tsk_owner_id, tsk_depot_id, tsk_task_type, tsk_name, tsk_priority, tsk_description, tsk_notes, tsk_order_id, tsk_ref_id) VALUES
+    (110001, 1001, 101, 'WC', 'Inventario V1',        2, 'Conteo de estanterias V1', 'V1-1-1 a V1-2-2', NULL, 110101),
+    (110002, 1001, 101, 'WC', 'Inventario prueba V1', 3, 'Conteo de prueba',          'V1-1-1 a V1-2-2', NULL, 110102),
+    (110003, 1001, 101, 'WC', 'Inventario prueba V2', 3, 'Conteo de prueba',          'V1-2-2 y V2-1-1', NULL, 110103),
+    (110004, 1001, 101, 'WR', 'Reconteo V2-1-1',      2, 'Reconteo LPN0110004',       'V2-1-1', NULL, NULL),
+    (110005, 1001, 101, 'WR', 'Reconteo prueba',      3, 'Reconteo LPN0110004',       'V2-1-1', NULL, NULL),
+    (110006, 1001, 101, 'CC', 'Conteo ciclico V2-1-2', 2, 'Conteo ciclico LPN0110005', 'V2-1-2', NULL, NULL),
+    (110007, 1001, 101, 'CC', 'Conteo ciclico prueba', 3, 'Conteo ciclico LPN0110005', 'V2-1-2', NULL, NULL),
+    (110008, 1001, 101, 'RP', 'Reabastecer V3-1-2',   2, 'Reabastecimiento VI-100',   'V3-1-2', 110401, NULL),
+    (110009, 1001, 101, 'RP', 'Reabastecer prueba',   3, 'Reabastecimiento VI-300',   'V3-1-2', 110402, NULL),
+    (110010, 2001, 201, 'WC', 'Inventario Bogota',    2, 'Conteo Bogota',             'V1-1-1', NULL, 110104);
+
 -- Inventory tasks and their locations: 110101 (task 110001) for a user, 110102 (task 110002) for the count
 -- test, 110103 (task 110003) for the unexpected-count test, 110104 (task 110010) in Bogota.
 INSERT INTO inventory_tasks (int_id, int_owner_id, int_depot_id, int_description) VALUES
@@ -66,15 +78,3 @@ INSERT INTO cycle_counting_tasks (cyct_id, cyct_task_id, cyct_lpi_id) VALUES (11
 INSERT INTO replenish_tasks (trp_id, trp_owner_id, trp_depot_id, trp_lpi_src_id, trp_lpn_dst_id, trp_qty_request) VALUES
     (110401, 1001, 101, 110010, 110007, 20),
     (110402, 1001, 101, 110012, 110009, 15);
-
-INSERT INTO tasks (tsk_id, tsk_owner_id, tsk_depot_id, tsk_task_type, tsk_name, tsk_priority, tsk_description, tsk_notes, tsk_order_id, tsk_ref_id) VALUES
-    (110001, 1001, 101, 'WC', 'Inventario V1',        2, 'Conteo de estanterias V1', 'V1-1-1 a V1-2-2', NULL, 110101),
-    (110002, 1001, 101, 'WC', 'Inventario prueba V1', 3, 'Conteo de prueba',          'V1-1-1 a V1-2-2', NULL, 110102),
-    (110003, 1001, 101, 'WC', 'Inventario prueba V2', 3, 'Conteo de prueba',          'V1-2-2 y V2-1-1', NULL, 110103),
-    (110004, 1001, 101, 'WR', 'Reconteo V2-1-1',      2, 'Reconteo LPN0110004',       'V2-1-1', NULL, NULL),
-    (110005, 1001, 101, 'WR', 'Reconteo prueba',      3, 'Reconteo LPN0110004',       'V2-1-1', NULL, NULL),
-    (110006, 1001, 101, 'CC', 'Conteo ciclico V2-1-2', 2, 'Conteo ciclico LPN0110005', 'V2-1-2', NULL, NULL),
-    (110007, 1001, 101, 'CC', 'Conteo ciclico prueba', 3, 'Conteo ciclico LPN0110005', 'V2-1-2', NULL, NULL),
-    (110008, 1001, 101, 'RP', 'Reabastecer V3-1-2',   2, 'Reabastecimiento VI-100',   'V3-1-2', 110401, NULL),
-    (110009, 1001, 101, 'RP', 'Reabastecer prueba',   3, 'Reabastecimiento VI-300',   'V3-1-2', 110402, NULL),
-    (110010, 2001, 201, 'WC', 'Inventario Bogota',    2, 'Conteo Bogota',             'V1-1-1', NULL, 110104);

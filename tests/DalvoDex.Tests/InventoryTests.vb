@@ -22,8 +22,10 @@ Public Class InventoryTests
         Return ServiceMobile.findVmtTasksVo1CriteriaByKey(taskId, AndinaOwner, CaliDepot, "admin")
     End Function
 
+    ''' <summary>The state of an open task; a completed one leaves the open tasks (Nothing).</summary>
     Private Shared Function StateOf(ByVal taskId As Long) As String
-        Return ServiceMobile.findVmtTasksVo1CriteriaByKey(taskId, AndinaOwner, CaliDepot, "admin").TskState
+        Dim task = ServiceMobile.findVmtTasksVo1CriteriaByKey(taskId, AndinaOwner, CaliDepot, "admin")
+        Return If(task Is Nothing, Nothing, task.TskState)
     End Function
 
     Private Shared Sub Press(ByVal box As Control, ByVal key As Keys)
@@ -186,7 +188,7 @@ Public Class InventoryTests
         Using d As New Dialogs(DialogResult.Yes)
             frm.MitAceptar.PerformClick()
         End Using
-        Assert.Equal("Completada", StateOf(110005))
+        Assert.Null(StateOf(110005))
         frm.Close()
     End Sub
 
@@ -208,7 +210,7 @@ Public Class InventoryTests
         Using d As New Dialogs(DialogResult.Yes)
             frm.MitAceptar.PerformClick()
         End Using
-        Assert.Equal("Completada", StateOf(110007))
+        Assert.Null(StateOf(110007))
         frm.Close()
     End Sub
 
@@ -234,7 +236,7 @@ Public Class InventoryTests
         Using d As New Dialogs(DialogResult.Yes)
             frm.MitAceptar.PerformClick()
         End Using
-        Assert.Equal("Completada", StateOf(110009))
+        Assert.Null(StateOf(110009))
         Assert.Equal(45D, ServiceMobile.VinLpnItemsVo4GetList(0, 10, AndinaOwner, CaliDepot, "LPN0110008").Single().LpiQty)
         Assert.Equal(15D, ServiceMobile.VinLpnItemsVo4GetList(0, 10, AndinaOwner, CaliDepot, "LPN0110009").Single().LpiQty)
 
