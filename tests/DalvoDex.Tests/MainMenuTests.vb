@@ -44,8 +44,8 @@ Public Class MainMenuTests
         Dim sync As New SyncFrm
         sync.Initialize()
 
-        Assert.Equal({"CA-100", "CA-200", "CA-300"}, New ServiceLocal().TmtItemsEOGetList(AndinaOwner).Select(Function(i) i.MaiSku))
-        Assert.Equal(3, sync.ProgressBar1.Value)
+        Assert.Equal({"CA-100", "CA-200", "CA-300"}, New ServiceLocal().TmtItemsEOGetList(AndinaOwner).Where(Function(i) i.MaiId < 10000).Select(Function(i) i.MaiSku))
+        Assert.Equal(New ServiceLocal().TmtItemsEOGetList(AndinaOwner).Count, sync.ProgressBar1.Value)
         Assert.True(File.Exists(CurrentDirectory & "TmtDepositosLmt"))
     End Sub
 

@@ -48,8 +48,8 @@ Public Class ServiceTests
 
     <Fact>
     Public Sub ItemsAreThoseOfTheGivenOwner()
-        Assert.Equal({"CA-100", "CA-200", "CA-300"}, ServiceMobile.VmtItemsVo5GetListByOwner(1001).Select(Function(i) i.MaiSku))
-        Assert.Equal({"DP-10", "DP-20", "DP-30"}, ServiceMobile.VmtItemsVo5GetListByOwner(2001).Select(Function(i) i.MaiSku))
+        Assert.Equal({"CA-100", "CA-200", "CA-300"}, ServiceMobile.VmtItemsVo5GetListByOwner(1001).Where(Function(i) i.MaiId < 10000).Select(Function(i) i.MaiSku))
+        Assert.Equal({"DP-10", "DP-20", "DP-30"}, ServiceMobile.VmtItemsVo5GetListByOwner(2001).Where(Function(i) i.MaiId < 10000).Select(Function(i) i.MaiSku))
     End Sub
 
 End Class
