@@ -66,7 +66,18 @@ Public Class InventoryTests
             Assert.Equal({"Es necesario ingresar la cantidad"}, d.Messages)
         End Using
         Assert.Empty(Counts(110102, 110001D))
-        frm.txtQty.Text = "2"
+        ' Two scans of the row's SKU fill the quantity.
+        Using d As New Dialogs()
+            d.OnForm(Of ScanItemCodesFrm)(Sub(f)
+                                              For Each code As String In {"CA-100", "CA-100"}
+                                                  f.TxtCodeReader.Text = code
+                                                  Press(f.TxtCodeReader, Keys.Enter)
+                                              Next
+                                              f.BtnOk.PerformClick()
+                                          End Sub)
+            frm.MitScanCodes.PerformClick()
+        End Using
+        Assert.Equal("2", frm.txtQty.Text)
         frm.txtAltQty.Text = "5"
         Using d As New Dialogs(DialogResult.Yes)
             frm.MitAceptar.PerformClick()
