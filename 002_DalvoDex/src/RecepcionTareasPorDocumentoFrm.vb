@@ -457,6 +457,9 @@ Public Class RecepcionTareasPorDocumentoFrm
                     task.TskOwnerId = ctx.TmtOwner.OwnId
                     task.TskState = RowRecepcion.TskState
                     task.TskRefId = RowRecepcion.TskRefId
+                    ' The grid row holds no order id; with 0 the receiving screen opens without the
+                    ' order's line list.
+                    task.TskOrderId = 0
 
                     ' The task is resumed on the server before the LPN form opens; if this call
                     ' throws, the form is not shown and the error reaches the menu handler.

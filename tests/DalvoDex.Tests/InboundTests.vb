@@ -1,3 +1,4 @@
+Imports System.Data
 Imports System.Reflection
 Imports DalvoDex.BrireRa
 
@@ -49,6 +50,11 @@ Public Class InboundTests
     Private Shared Function StateOf(ByVal taskId As Long) As String
         Dim task = ServiceMobile.findVmtTasksVo1CriteriaByKey(taskId, AndinaOwner, CaliDepot, "admin")
         Return If(task Is Nothing, Nothing, task.TskState)
+    End Function
+
+    ''' <summary>A control the screen keeps private.</summary>
+    Private Shared Function Field(Of T)(ByVal form As Form, ByVal name As String) As T
+        Return CType(form.GetType().GetField("_" & name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(form), T)
     End Function
 
     Private Shared Sub PressKeys(ByVal form As Form, ByVal keys As Keys)
@@ -401,5 +407,53 @@ Public Class InboundTests
         Assert.Equal("Pausada", StateOf(70009))
         frm.Hide()
         _TasksFrm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ReceivingByDocumentFindsTheTaskOpensItAndCompletesIt()
+        ' As Funciones > Recepcion opens it.
+        Dim doc As New RecepcionTareasPorDocumentoFrm
+        _RecepcionTareasPorDocumentoFrm = doc
+        doc.Show()
+        doc.Refresh()
+        doc.Initialize(False)
+        Dim rows As DataTable = CType(doc.dsConsulta, DataSet).Tables("recepciontareas")
+        Assert.True(rows.Rows.Count >= 5)
+        Assert.All(rows.Rows.Cast(Of DataRow)(), Sub(r) Assert.StartsWith("OC-IN-", CStr(r("IBO_ORDER"))))
+
+        Dim code = Field(Of TextBox)(doc, "txtCodigo")
+        code.Text = "OC-IN-0008"
+        PressEnter(code)
+        Dim row = rows.Rows.Cast(Of DataRow)().Single()
+        Assert.Equal(70008.0, row("TskId"))
+        Assert.Equal("Muelle de recepcion I2", row("PTF_DESCRIPTION "))
+        Assert.Equal("1 al 1 de 1", doc.LblRange.Text)
+
+        doc.Activate()
+        Field(Of DataGrid)(doc, "dtgResultado").Focus()
+        Using d As New Dialogs()
+            doc.MitAbrir.PerformClick()
+            Assert.Empty(d.Messages)
+        End Using
+        Assert.Equal("En proceso", StateOf(70008))
+        Dim frm = _InboundOrderLpnCodeFrm
+        Assert.True(frm.Visible)
+        Assert.EndsWith("[70008]", frm.LblTitle.Text)
+
+        frm.TxtLpn.Text = "LPN0079008"
+        frm.TxtCodigo.Text = "CA-200"
+        PressEnter(frm.TxtCodigo)
+        Assert.Equal("L2311", frm.TxtLote.Text)
+        Assert.Equal("15/11/2026", frm.TxtFechaFabricacion.Text)
+        Save(frm, "Entrada guardada con exito")
+        Assert.Equal(12D, LpnItems("LPN0079008").Single().LpiQty)
+
+        Using d As New Dialogs(DialogResult.Yes)
+            frm.MitFinalizarTarea.PerformClick()
+        End Using
+        Assert.Null(StateOf(70008))
+        Assert.Equal(0, rows.Rows.Count)
+        frm.Hide()
+        doc.Close()
     End Sub
 End Class
