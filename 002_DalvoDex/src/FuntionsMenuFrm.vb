@@ -395,7 +395,7 @@ Public Class FuntionsMenuFrm
     Private Sub BtnRegulatory_Action()
 
         If _RegulatoryFrm Is Nothing Then
-            _RegulatoryFrm = New RegulatoryTaskFrm
+            _RegulatoryFrm = New RegulatoryCodeFrm
         End If
         _RegulatoryFrm.Show()
         _RegulatoryFrm.Refresh()

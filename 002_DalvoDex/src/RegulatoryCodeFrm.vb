@@ -62,6 +62,7 @@ Public Class RegulatoryCodeFrm
     Private LpnItems() As VinLpnItemsVo4SDO
     Private LpnItemsCount As Long
     Private SkuValue As String
+    Private WorkLines() As VibInboundworkTasklinesVo2SDO
 
 #End Region
 
@@ -89,9 +90,15 @@ Public Class RegulatoryCodeFrm
 
     ''' <summary>
     ''' Needs ctx.TscUser to be set. It also clears the sample code the designer leaves in
-    ''' TxtCodigo.
+    ''' TxtCodigo. The first code read is then the LPN, whose work lines give the task.
     ''' </summary>
-    Public Sub Initialize()
+    Public Sub Initialize(ByVal Task As VmtTasksVo1SDO, ByVal FrmPadre As Form, ByVal Code As String)
+        Me.Task = Task
+        Me._FrmPadre = FrmPadre
+        Me.Lpn = Nothing
+        ClearForm()
+        Me.LblTaskId.Text = ""
+        Me.LblTaskNavigator.Text = ""
         Me.LblCurrentUser.Text = ctx.TscUser.UsrName
         Me.TxtCodigo.Text = ""
     End Sub
@@ -194,30 +201,35 @@ Public Class RegulatoryCodeFrm
 
             ItemInfoPnl.Dock = DockStyle.Top
             ItemInfoPnl.Location = New Drawing.Point(0, 0)
+            ItemInfoPnl.Height = 40
             ItemInfoPnl.Name = "ItemInfoPnl"
             ' The item row is kept on the panel so handlers can recover it from the panel itself.
             ItemInfoPnl.Tag = o
-            ItemInfoPnl.Parent = PnlDetail
+            ItemInfoPnl.Parent = pnlRegulatory
 
             'ItemInfoCodeLblValue
             ItemInfoCodeLblValue.Font = New Drawing.Font("Tahoma", 8.0!, Drawing.FontStyle.Bold)
             ItemInfoCodeLblValue.ForeColor = System.Drawing.Color.DarkBlue
             ItemInfoCodeLblValue.Name = "ItemInfoCodeLblValue"
+            ItemInfoCodeLblValue.Bounds = New Rectangle(2, 0, 80, 14)
             ItemInfoCodeLblValue.Text = o.MaiSku
 
             'ItemInfoDescriptionLblValue
             ItemInfoDescriptionLblValue.ForeColor = System.Drawing.Color.Black
             ItemInfoDescriptionLblValue.Name = "ItemInfoDescriptionLblValue"
+            ItemInfoDescriptionLblValue.Bounds = New Rectangle(82, 0, 156, 14)
             ItemInfoDescriptionLblValue.Text = o.MaiDescription
 
             'ItemInfoQtyLblValue
             ItemInfoQtyLblValue.ForeColor = System.Drawing.Color.Black
             ItemInfoQtyLblValue.Name = "ItemInfoQtyLblValue"
+            ItemInfoQtyLblValue.Bounds = New Rectangle(2, 14, 80, 14)
             ItemInfoQtyLblValue.Text = o.LpiQty
 
             'ItemInfoUomLblValue
             ItemInfoUomLblValue.ForeColor = System.Drawing.Color.Black
             ItemInfoUomLblValue.Name = "ItemInfoUomLblValue"
+            ItemInfoUomLblValue.Bounds = New Rectangle(82, 14, 156, 14)
             ItemInfoUomLblValue.Text = o.UomDescription
 
             'ItemInfoLineLbl
@@ -225,6 +237,7 @@ Public Class RegulatoryCodeFrm
             ItemInfoLineLbl.Font = New Drawing.Font("Tahoma", 8, Drawing.FontStyle.Bold)
             ItemInfoLineLbl.ForeColor = System.Drawing.Color.DarkGray
             ItemInfoLineLbl.Name = "ItemInfoLineLbl"
+            ItemInfoLineLbl.Height = 12
             ItemInfoLineLbl.Text = "__________________________________"
             ItemInfoLineLbl.TextAlign = ContentAlignment.TopCenter
 
@@ -258,7 +271,7 @@ Public Class RegulatoryCodeFrm
         End If
         ' Panel keys restart at zero for the next load.
         CountPanel = 0
-        Me.TxtCodigo.Text = ""
+        Me.pnlRegulatory.Controls.Clear()
         Me.TxtCodigo.Focus()
         PnlDetail.Visible = True
     End Sub
@@ -372,6 +385,7 @@ Public Class RegulatoryCodeFrm
     ''' The form is hidden, not closed, so its fields and controls survive until it is shown again.
     ''' </summary>
     Private Sub BackForm_Action(ByVal IsPause As Boolean)
+        If IsPause AndAlso Task IsNot Nothing Then ServiceMobile.TmtTasksPause(Task.TskId, ctx.TscUser.UsrName)
         _Definitions._FuntionsMenuFrm.Show()
 
         Me.Hide()
@@ -405,7 +419,7 @@ Public Class RegulatoryCodeFrm
         Windows.Forms.Cursor.Current = Cursors.WaitCursor
 
         'SOLO EL CONTENEDOR obtiene los elementos del contenedor sin filtrar por producto
-        PnlDetail.Controls.Clear()
+        pnlRegulatory.Controls.Clear()
         HPanels.Clear()
 
         CodeLpn = LpnCode
@@ -438,6 +452,11 @@ Public Class RegulatoryCodeFrm
             ' matches the rows being paged.
             LpnItemsCount = ServiceMobile.VinLpnItemsVo4RowCount(ctx.TmtOwner.OwnId, ctx.TmtDepot.DptId, CodeLpn, SkuValue)
 
+            ' The LPN's work lines, and the regulatory task they belong to.
+            If Lpn IsNot Nothing Then
+                WorkLines = ServiceMobile.findVibVibInboundworkTasklinesVo2Criteria(Lpn.LpnId, ctx.TmtOwner.OwnId, ctx.TmtDepot.DptId, ctx.TscUser.UsrName)
+                If WorkLines IsNot Nothing Then Task = ServiceMobile.findVmtTasksVo1CriteriaByKey(WorkLines(0).IwtTaskId, ctx.TmtOwner.OwnId, ctx.TmtDepot.DptId, ctx.TscUser.UsrName)
+            End If
 
         Catch ex As Exception
             Throw ex
@@ -462,6 +481,9 @@ Public Class RegulatoryCodeFrm
             ' For example, CurrentIndex 0 with 3 rows returned gives 3; with a full page of 5 it
             ' gives 5.
             Dim nextIndex As Integer = (CurrentIndex + (Math.Min(FetchSize, count)))
+            LblTaskId.Text = Lpn.LpnCode
+            LblTaskNavigator.Text = String.Format("{0} - {1} de {2}", CurrentIndex + 1, nextIndex, LpnItemsCount)
+            TxtCodigo.Text = ""
 
 
         Catch ex As Exception
@@ -473,6 +495,7 @@ Public Class RegulatoryCodeFrm
     End Sub
 
     Private Sub ClearCodigo()
+        Me.Lpn = Nothing
         Me.TxtCodigo.Text = ""
         Me.TxtCodigo.Focus()
     End Sub
@@ -497,9 +520,22 @@ Public Class RegulatoryCodeFrm
 
     End Sub
 
+    ''' <summary>
+    ''' Sends the ticks shown as "lineId:Y|N" pairs joined by ',', then reloads the LPN's work lines
+    ''' so that the next code shows them.
+    ''' </summary>
     Private Sub Guardar()
         Try
-
+            Dim data As String = String.Empty
+            For Each ctrl As Control In Me.pnlRegulatory.Controls
+                If TypeOf ctrl Is CheckBoxControl Then
+                    data &= CType(ctrl, CheckBoxControl).Id & ":" & IIf(CType(ctrl, CheckBoxControl).Checked, Yes, No) & ","
+                End If
+            Next
+            ServiceMobile.updateInboundWorkTaskLines(data, ctx.TscUser.UsrName)
+            WorkLines = ServiceMobile.findVibVibInboundworkTasklinesVo2Criteria(Lpn.LpnId, ctx.TmtOwner.OwnId, ctx.TmtDepot.DptId, ctx.TscUser.UsrName)
+            ClearForm()
+            Me.TxtCodigo.Text = ""
         Catch ex As Exception
             Throw ex
         Finally
@@ -588,6 +624,11 @@ Public Class RegulatoryCodeFrm
         Try
             Windows.Forms.Cursor.Current = Cursors.WaitCursor
 
+            If Lpn Is Nothing Then
+                RefreshLpnItemList(FetchStart, TxtCodigo.Text)
+                Return
+            End If
+
             Dim ItemArray() As String
             Dim characterToRemove As String = "|"
             Dim characterNewStart As String = ","
@@ -600,12 +641,13 @@ Public Class RegulatoryCodeFrm
 
                 Dim chkRegulatorio As CheckBoxControl = Nothing
 
-                ' Eight regulatory check boxes are added per found code.
-                For pos As Integer = 1 To 8
+                ' One check box per work line of the LPN for the found item (field 2, the SKU).
+                For Each line As VibInboundworkTasklinesVo2SDO In WorkLines
+                    If line.MaiSku <> ItemArray(1).Split(characterToRemove)(2) Then Continue For
                     chkRegulatorio = New CheckBoxControl
-                    chkRegulatorio.Id = pos
-                    chkRegulatorio.NameCheck = "Regulatorio " & pos
-                    chkRegulatorio.Checked = IIf(pos Mod 1 <> 0, True, False)
+                    chkRegulatorio.Id = line.IwlId
+                    chkRegulatorio.NameCheck = line.IwkName
+                    chkRegulatorio.Checked = line.IwlWorked = Yes
                     chkRegulatorio.Dock = DockStyle.Top
                     Me.pnlRegulatory.Controls.Add(chkRegulatorio)
                 Next

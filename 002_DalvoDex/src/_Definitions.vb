@@ -54,7 +54,7 @@ Module _Definitions
     Public _ConsultaLpnlFrm As ConsultaLpnlFrm
     Public _ConsultarUbicacionFrm As ConsultarUbicacionFrm
     Public _RecepcionTareasPorDocumentoFrm As RecepcionTareasPorDocumentoFrm
-    Public _RegulatoryFrm As RegulatoryTaskFrm
+    Public _RegulatoryFrm As RegulatoryCodeFrm
 
     Public _BtnBookingFrm As BookingQueryOrderFrm
     Public _QueryInventoryBySerialFrm As QuerySerialFrm

@@ -1,8 +1,0 @@
-' Declared with only the members its callers use, so that the build compiles; its job issue
-' fills its behaviour or joins it to an existing form.
-Public Class RegulatoryTaskFrm
-    Inherits Form
-
-    Public Sub Initialize(ByVal Task As BrireRa.VmtTasksVo1SDO, ByVal FrmPadre As Form, ByVal Code As String)
-    End Sub
-End Class
