@@ -27,8 +27,9 @@ Partial Public Class Operations
         Dim pairs = (If(pdata, "")).Split(New Char() {","c}, StringSplitOptions.RemoveEmptyEntries).
             Select(Function(p) p.Split(":"c)).ToList()
         For Each p As String() In pairs
-            Dim found = _db.Query("SELECT 1 FROM inboundwork_tasklines WHERE iwl_id = @p0", Function(r) r.GetInt64(0), CLng(p(0)))
-            If found.Count = 0 OrElse p.Length < 2 OrElse (p(1) <> "Y" AndAlso p(1) <> "N") Then
+            Dim id As Long
+            If p.Length <> 2 OrElse Not Long.TryParse(p(0), id) OrElse (p(1) <> "Y" AndAlso p(1) <> "N") OrElse
+               _db.Query("SELECT 1 FROM inboundwork_tasklines WHERE iwl_id = @p0", Function(r) r.GetInt64(0), id).Count = 0 Then
                 Throw New Exception("TAR-001: Linea de trabajo no identificada " & String.Join(":", p))
             End If
         Next

@@ -1,0 +1,84 @@
+Imports System.Reflection
+Imports System.Web.Services.Protocols
+Imports DalvoDex.BrireRa
+Imports LanveTec
+
+''' <summary>Regulatory work ("Trabajos", J80): Funciones ▸ Trabajos opens RegulatoryCodeFrm.</summary>
+Public Class RegulatoryTests
+
+    Public Sub New()
+        UseOutputFolder()
+    End Sub
+
+    Private Shared Sub Handler(ByVal target As Object, ByVal name As String, ByVal ParamArray args As Object())
+        target.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, args)
+    End Sub
+
+    ''' <summary>Types a code and presses Enter; the first code (the LPN) loads in the background.</summary>
+    Private Shared Sub Enter(ByVal frm As RegulatoryCodeFrm, ByVal code As String, Optional ByVal waitForLpn As Boolean = False)
+        frm.TxtCodigo.Text = code
+        Handler(frm, "TxtCodigo_KeyUp", frm.TxtCodigo, New KeyEventArgs(Keys.Enter))
+        Dim until As Date = Now.AddSeconds(10)
+        While waitForLpn AndAlso frm.LblTaskId.Text <> code AndAlso Now < until
+            Application.DoEvents()
+            Threading.Thread.Sleep(50)
+        End While
+    End Sub
+
+    Private Shared Function Checks(ByVal frm As RegulatoryCodeFrm) As List(Of CheckBoxControl)
+        Return frm.pnlRegulatory.Controls.OfType(Of CheckBoxControl)().ToList()
+    End Function
+
+    Private Shared Function OpenFromMenu() As RegulatoryCodeFrm
+        LogIn("admin", "admin")
+        _FuntionsMenuFrm = New FuntionsMenuFrm
+        _RegulatoryFrm = Nothing
+        Handler(_FuntionsMenuFrm, "BtnRegulatory_Click", _FuntionsMenuFrm.BtnRegulatory, EventArgs.Empty)
+        Return _RegulatoryFrm
+    End Function
+
+    <Fact>
+    Public Sub WorkLinesOfAnLpnItemAreTickedSavedAndTheTaskPausedOnBack()
+        Dim frm As RegulatoryCodeFrm = OpenFromMenu()
+        Assert.True(frm.Visible)
+
+        Enter(frm, "LPN0120001", True)
+        Assert.Equal("1 - 2 de 2", frm.LblTaskNavigator.Text)
+        Assert.Equal(2, frm.pnlRegulatory.Controls.Count)
+
+        Enter(frm, "CA-200")
+        Assert.Equal({"Etiquetado en espanol", "Registro INVIMA", "Lote y vencimiento visibles"}, Checks(frm).Select(Function(c) c.NameCheck))
+        Assert.All(Checks(frm), Sub(c) Assert.False(c.Checked))
+        Checks(frm)(0).Checked = True
+        Checks(frm)(2).Checked = True
+        frm.MitAceptar.PerformClick()
+        Assert.Empty(frm.pnlRegulatory.Controls)
+
+        Enter(frm, "CA-200")
+        Assert.Equal({True, False, True}, Checks(frm).Select(Function(c) c.Checked))
+
+        Using d As New Dialogs(DialogResult.Yes)
+            frm.MitAtras.PerformClick()
+        End Using
+        Assert.False(frm.Visible)
+        Assert.Equal("Pausada", ServiceMobile.findVmtTasksVo1CriteriaByKey(120001, AndinaOwner, CaliDepot, "admin").TskState)
+    End Sub
+
+    <Fact>
+    Public Sub UnknownCodesAndLinesAreRefusedAndNothingIsSaved()
+        Dim frm As RegulatoryCodeFrm = OpenFromMenu()
+        Enter(frm, "LPN0120002", True)
+
+        Using d As New Dialogs()
+            Enter(frm, "NO-EXISTE")
+            Assert.Equal({"El código ingresado no existe"}, d.Messages)
+        End Using
+        Assert.Empty(Checks(frm))
+
+        ' An unknown line fails the whole save: the known one in the same call stays undone.
+        Assert.ThrowsAny(Of SoapException)(Sub() ServiceMobile.updateInboundWorkTaskLines("120006:Y,999:Y", "admin"))
+        Enter(frm, "CA-200")
+        Assert.Equal({False, False}, Checks(frm).Select(Function(c) c.Checked))
+    End Sub
+
+End Class
