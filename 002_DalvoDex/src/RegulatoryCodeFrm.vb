@@ -468,8 +468,11 @@ Public Class RegulatoryCodeFrm
 
         Try
             ' If no container or no items came back, no panels are added; the Finally block still
-            ' restores the cursor.
-            If Lpn Is Nothing Then Return
+            ' restores the cursor. An unknown LPN code is told as an unknown code.
+            If Lpn Is Nothing Then
+                MessageBox.Show("El código ingresado no existe", "Alerta", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
+                Return
+            End If
             'update UI
             If LpnItems Is Nothing Then Return
 

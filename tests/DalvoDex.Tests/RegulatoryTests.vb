@@ -15,11 +15,11 @@ Public Class RegulatoryTests
     End Sub
 
     ''' <summary>Types a code and presses Enter; the first code (the LPN) loads in the background.</summary>
-    Private Shared Sub Enter(ByVal frm As RegulatoryCodeFrm, ByVal code As String, Optional ByVal waitForLpn As Boolean = False)
+    Private Shared Sub Enter(ByVal frm As RegulatoryCodeFrm, ByVal code As String, Optional ByVal loaded As Func(Of Boolean) = Nothing)
         frm.TxtCodigo.Text = code
         Handler(frm, "TxtCodigo_KeyUp", frm.TxtCodigo, New KeyEventArgs(Keys.Enter))
         Dim until As Date = Now.AddSeconds(10)
-        While waitForLpn AndAlso frm.LblTaskId.Text <> code AndAlso Now < until
+        While loaded IsNot Nothing AndAlso Not loaded() AndAlso Now < until
             Application.DoEvents()
             Threading.Thread.Sleep(50)
         End While
@@ -42,7 +42,7 @@ Public Class RegulatoryTests
         Dim frm As RegulatoryCodeFrm = OpenFromMenu()
         Assert.True(frm.Visible)
 
-        Enter(frm, "LPN0120001", True)
+        Enter(frm, "LPN0120001", Function() frm.LblTaskId.Text = "LPN0120001")
         Assert.Equal("1 - 2 de 2", frm.LblTaskNavigator.Text)
         Assert.Equal(2, frm.pnlRegulatory.Controls.Count)
 
@@ -67,11 +67,11 @@ Public Class RegulatoryTests
     <Fact>
     Public Sub UnknownCodesAndLinesAreRefusedAndNothingIsSaved()
         Dim frm As RegulatoryCodeFrm = OpenFromMenu()
-        Enter(frm, "LPN0120002", True)
-
         Using d As New Dialogs()
+            Enter(frm, "LPN9999999", Function() d.Messages.Count > 0)
+            Enter(frm, "LPN0120002", Function() frm.LblTaskId.Text = "LPN0120002")
             Enter(frm, "NO-EXISTE")
-            Assert.Equal({"El código ingresado no existe"}, d.Messages)
+            Assert.Equal({"El código ingresado no existe", "El código ingresado no existe"}, d.Messages)
         End Using
         Assert.Empty(Checks(frm))
 
