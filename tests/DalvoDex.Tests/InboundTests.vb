@@ -1,3 +1,4 @@
+Imports System.Data
 Imports System.Reflection
 Imports DalvoDex.BrireRa
 
@@ -49,6 +50,11 @@ Public Class InboundTests
     Private Shared Function StateOf(ByVal taskId As Long) As String
         Dim task = ServiceMobile.findVmtTasksVo1CriteriaByKey(taskId, AndinaOwner, CaliDepot, "admin")
         Return If(task Is Nothing, Nothing, task.TskState)
+    End Function
+
+    ''' <summary>A control the screen keeps private.</summary>
+    Private Shared Function Field(Of T)(ByVal form As Form, ByVal name As String) As T
+        Return CType(form.GetType().GetField("_" & name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(form), T)
     End Function
 
     Private Shared Sub PressKeys(ByVal form As Form, ByVal keys As Keys)
@@ -240,5 +246,214 @@ Public Class InboundTests
         Assert.True(_TasksFrm.Visible)
         frm.Hide()
         _TasksFrm.Close()
+    End Sub
+
+    Private Shared Sub Save(ByVal frm As InboundOrderLpnCodeFrm, ByVal ParamArray expected As String())
+        Using d As New Dialogs(DialogResult.Yes, DialogResult.Yes)
+            frm.MitAceptar.PerformClick()
+            Assert.Equal(expected, d.Messages.Skip(Math.Max(0, d.Messages.Count - expected.Length)))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ReceivingCountsSerialsAndScannedCodes()
+        Dim frm = Receive(70002)
+        frm.TxtLpn.Text = "LPN0079002"
+        frm.TxtCodigo.Text = "IN-200"
+        Using d = New Dialogs().OnForm(Of InboundOrderSerialNumbersFrm)(
+                Sub(f)
+                    For Each serial In {"TB-001", "TB-002"}
+                        f.TxtSerialNumber.Text = serial
+                        PressEnter(f.TxtSerialNumber)
+                    Next
+                    f.BtnOk.PerformClick()
+                End Sub)
+            PressEnter(frm.TxtCodigo)
+        End Using
+        Assert.Equal("2", frm.txtInboundQty.Text)
+        Assert.True(frm.txtInboundQty.ReadOnly)
+        Save(frm, "Entrada guardada con exito")
+        Assert.Equal("", frm.TxtLpn.Text)
+
+        frm.TxtLpn.Text = "LPN0079002"
+        frm.TxtCodigo.Text = "IN-100"
+        PressEnter(frm.TxtCodigo)
+        Using d = New Dialogs().OnForm(Of ScanItemCodesFrm)(
+                Sub(f)
+                    For Each code In {"IN-100", "IN-100", "IN-100"}
+                        f.TxtCodeReader.Text = code
+                        PressEnter(f.TxtCodeReader)
+                    Next
+                    f.BtnOk.PerformClick()
+                End Sub)
+            frm.MenuItem1.PerformClick()
+        End Using
+        Assert.Equal("3", frm.txtInboundQty.Text)
+        Save(frm, "Entrada guardada con exito")
+
+        Dim items = LpnItems("LPN0079002").OrderBy(Function(i) i.MaiSku).ToList()
+        Assert.Equal({"IN-100", "IN-200"}, items.Select(Function(i) i.MaiSku))
+        Assert.Equal({3D, 2D}, items.Select(Function(i) i.LpiQty.Value))
+        Dim detail = ServiceMobile.VinLpnItemsVo3GetById(AndinaOwner, CaliDepot, items(1).LpiId)
+        Assert.Equal("TB-001,TB-002", detail.LpiSerial)
+        frm.Hide()
+        _TasksFrm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub AnItemWithRegulatoryWorksIsReceivedOnlyOnceTheyAreConfirmed()
+        Dim frm = Receive(70007)
+        Dim notices As String = Nothing
+        frm.TxtLpn.Text = "LPN0079007"
+        frm.TxtCodigo.Text = "IN-300"
+        Using d = New Dialogs().OnForm(Of RegulatoryInfoFrm)(Sub(f) f.Cancel_Button.PerformClick())
+            PressEnter(frm.TxtCodigo)
+        End Using
+        Assert.Equal("", frm.LblSku.Text)
+        Assert.Equal("", frm.TxtCodigo.Text)
+
+        frm.TxtCodigo.Text = "IN-300"
+        Using d = New Dialogs().OnForm(Of RegulatoryInfoFrm)(
+                Sub(f)
+                    notices = f.TxtNotices.Text
+                    f.OK_Button.PerformClick()
+                End Sub)
+            PressEnter(frm.TxtCodigo)
+        End Using
+        Assert.Contains("- Verificar registro sanitario INVIMA", notices)
+        Assert.Contains("- Etiquetar con rotulo de producto inflamable", notices)
+        Assert.Equal("IN-300", frm.LblSku.Text)
+        Assert.Equal("AL-78", frm.TxtLote.Text)
+        Assert.True(frm.PnlLote.Visible)
+
+        ' A known lot brings its dates (sp_batch_info).
+        frm.TxtLote.Text = "AL-77"
+        GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm.TxtLote, {New KeyPressEventArgs(ChrW(13))})
+        Assert.Equal("01/10/2026", frm.TxtFechaFabricacion.Text)
+        Assert.Equal("01/10/2028", frm.TxtFechaVencimiento.Text)
+        frm.txtInboundQty.Text = "4"
+        Save(frm, "Entrada guardada con exito")
+        Dim item = LpnItems("LPN0079007").Single()
+        Dim detail = ServiceMobile.VinLpnItemsVo3GetById(AndinaOwner, CaliDepot, item.LpiId)
+        Assert.Equal("AL-77", detail.LpiLot)
+        Assert.Equal(New Date(2028, 10, 1), detail.LpiExpiryDate.Value)
+        frm.Hide()
+        _TasksFrm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub OrderLinesAreListedPickedAndTheirLabelsReprinted()
+        Dim frm = Receive(70012)
+        frm.btnFindLpnItems.PerformClick()
+        Assert.True(frm.pnlItems.Visible)
+        Dim line = frm.lvItems.Items.Cast(Of ListViewItem)().Single()
+        Assert.Equal("IN-100", line.SubItems(3).Text)
+        line.Selected = True
+
+        frm.btnPrinterLabels.PerformClick()
+        Assert.True(frm.pnlEnregistreQuantite.Visible)
+        Assert.Equal("IN-100", frm.txtSkuImprimer.Text)
+        Assert.Equal("10", frm.txtQuantiteSku.Text)
+        frm.txtQuantiteImprimer.Text = "11"
+        Using d As New Dialogs()
+            frm.btnImprimer.PerformClick()
+            Assert.Equal({"La cantidad ingresada es mayor a la cantidad del sku"}, d.Messages)
+        End Using
+        frm.txtQuantiteImprimer.Text = "3"
+        Using d As New Dialogs(DialogResult.Yes)
+            frm.btnImprimer.PerformClick()
+            Assert.Equal({"Esta seguro que desea Re-imprimir etiquetas"}, d.Messages)
+        End Using
+        Assert.False(frm.pnlEnregistreQuantite.Visible)
+
+        frm.btnSelectItems.PerformClick()
+        Assert.False(frm.pnlItems.Visible)
+        Assert.Equal("IN-100", frm.TxtCodigo.Text)
+        Assert.Equal("IN-100", frm.LblSku.Text)
+        Assert.Equal(2, Attributes(frm).Count)
+        frm.Hide()
+        _TasksFrm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub MistakesInAReceiptAreRefusedAndNothingIsSaved()
+        Dim frm = Receive(70009)
+        frm.TxtCodigo.Text = "XX-999"
+        Using d As New Dialogs()
+            PressEnter(frm.TxtCodigo)
+            Assert.Equal({"El código ingresado no existe"}, d.Messages)
+        End Using
+
+        frm.TxtCodigo.Text = "IN-100"
+        PressEnter(frm.TxtCodigo)
+        Save(frm, "Es necesario ingresar el Lpn")
+
+        frm.TxtLpn.Text = "LPN0079009"
+        frm.txtInboundQty.Text = "41"
+        Save(frm, "ENT-018: La cantidad recibida supera la cantidad total!")
+        Assert.Null(ServiceMobile.VinLpnsVo6GetList(AndinaOwner, CaliDepot, "LPN0079009"))
+
+        ' A closed LPN takes no more stock.
+        frm.TxtLpn.Text = "LPN0070001"
+        frm.txtInboundQty.Text = "5"
+        Save(frm, "ETQ-004: Etiqueta ya existe!")
+        Assert.Equal(2, LpnItems("LPN0070001").Length)
+        Assert.Equal(0D, Received(70009, "IN-100"))
+
+        ' Back pauses the task.
+        Using d As New Dialogs(DialogResult.Yes)
+            frm.MitAtras.PerformClick()
+        End Using
+        Assert.Equal("Pausada", StateOf(70009))
+        frm.Hide()
+        _TasksFrm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ReceivingByDocumentFindsTheTaskOpensItAndCompletesIt()
+        ' As Funciones > Recepcion opens it.
+        Dim doc As New RecepcionTareasPorDocumentoFrm
+        _RecepcionTareasPorDocumentoFrm = doc
+        doc.Show()
+        doc.Refresh()
+        doc.Initialize(False)
+        Dim rows As DataTable = CType(doc.dsConsulta, DataSet).Tables("recepciontareas")
+        Assert.True(rows.Rows.Count >= 5)
+        Assert.All(rows.Rows.Cast(Of DataRow)(), Sub(r) Assert.StartsWith("OC-IN-", CStr(r("IBO_ORDER"))))
+
+        Dim code = Field(Of TextBox)(doc, "txtCodigo")
+        code.Text = "OC-IN-0008"
+        PressEnter(code)
+        Dim row = rows.Rows.Cast(Of DataRow)().Single()
+        Assert.Equal(70008.0, row("TskId"))
+        Assert.Equal("Muelle de recepcion I2", row("PTF_DESCRIPTION "))
+        Assert.Equal("1 al 1 de 1", doc.LblRange.Text)
+
+        doc.Activate()
+        Field(Of DataGrid)(doc, "dtgResultado").Focus()
+        Using d As New Dialogs()
+            doc.MitAbrir.PerformClick()
+            Assert.Empty(d.Messages)
+        End Using
+        Assert.Equal("En proceso", StateOf(70008))
+        Dim frm = _InboundOrderLpnCodeFrm
+        Assert.True(frm.Visible)
+        Assert.EndsWith("[70008]", frm.LblTitle.Text)
+
+        frm.TxtLpn.Text = "LPN0079008"
+        frm.TxtCodigo.Text = "CA-200"
+        PressEnter(frm.TxtCodigo)
+        Assert.Equal("L2311", frm.TxtLote.Text)
+        Assert.Equal("15/11/2026", frm.TxtFechaFabricacion.Text)
+        Save(frm, "Entrada guardada con exito")
+        Assert.Equal(12D, LpnItems("LPN0079008").Single().LpiQty)
+
+        Using d As New Dialogs(DialogResult.Yes)
+            frm.MitFinalizarTarea.PerformClick()
+        End Using
+        Assert.Null(StateOf(70008))
+        Assert.Equal(0, rows.Rows.Count)
+        frm.Hide()
+        doc.Close()
     End Sub
 End Class
