@@ -86,7 +86,7 @@ Public Class InventoryTaskLocationsFrm
                 OnlyEmpty = "Y"
             End If
 
-            Dim taskLines = ServiceMobile.VinInventoryTaskLines(Task.TskId, OnlyEmpty)
+            Dim taskLines = ServiceMobile.VinInventoryTaskLines(Task.TskRefId, OnlyEmpty)
 
             '===================SE ESTABLECE EL DATASOURCE Y LAS COLUMNAS=======================
 
@@ -148,7 +148,7 @@ Public Class InventoryTaskLocationsFrm
     ''' <summary>
     ''' Each toggle queries the service again.
     ''' </summary>
-    Private Sub ChkEmpty_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChkEmpty.CheckStateChanged
+    Private Sub ChkEmpty_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChkEmpty.CheckedChanged
         Try
             Me.QueryTaskLines(String.Empty)
         Catch ex As Exception
