@@ -10,7 +10,7 @@ Partial Public Class Operations
     Private Const UnknownLabel As String = "PAL-002: Etiqueta no identificada!"
     Private Const UnknownLocation As String = "UBC-002: Ubicacion no identificada!"
     Private Const QtyExceeded As String = "ENT-018: La cantidad recibida supera la cantidad total!"
-    Private Const TaskIncomplete As String = "TAR-001: Tarea incompleta!"
+    Private Const DispatchIncomplete As String = "TAR-001: Tarea incompleta!"
 
 #Region "Picking tasks"
 
@@ -141,7 +141,7 @@ Partial Public Class Operations
         _db.Execute("UPDATE picking_task_lines SET tpl_qty = tpl_qty - @p0 WHERE tpl_id = @p1", total, tplId)
         For Each t In targets
             _db.Execute("INSERT INTO picking_task_lines (tpl_id, tpl_pickingtask_id, tpl_sequence, tpl_lpnitem_id, tpl_qty) " &
-                        "SELECT (SELECT MAX(tpl_id) + 1 FROM picking_task_lines), @p0, MAX(tpl_sequence) + 1, @p1, @p2 " &
+                        "SELECT " & RunTimeId("picking_task_lines", "tpl_id") & ", @p0, MAX(tpl_sequence) + 1, @p1, @p2 " &
                         "FROM picking_task_lines WHERE tpl_pickingtask_id = @p0", lines(0)(0), t.Key, t.Value)
             _db.Execute("INSERT INTO material_swaps (msw_source, msw_target, msw_qty, msw_tpl_id, msw_user) VALUES (@p0, @p1, @p2, @p3, @p4)",
                         lines(0)(4), t.Key, t.Value, tplId, uName)
@@ -306,7 +306,7 @@ Partial Public Class Operations
                              "FROM outbound_tasks LEFT JOIN outbound_task_items ON oti_tob_id = tob_id LEFT JOIN items ON mai_id = oti_item_id " &
                              "WHERE tob_task_id = @p0 GROUP BY tob_id",
                              Function(r) r.GetInt64(0) & ";" & Cell(r(1)) & ";" & r.GetInt64(2) & ";" & r.GetInt64(3), pTaskId)
-        If rows.Count = 0 Then Throw New Exception(TaskIncomplete)
+        If rows.Count = 0 Then Throw New Exception(DispatchIncomplete)
         Return rows(0)
     End Function
 
@@ -315,7 +315,7 @@ Partial Public Class Operations
         Dim tasks = _db.Query("SELECT tob_task_id FROM outbound_tasks JOIN tasks ON tsk_id = tob_task_id " &
                               "WHERE tob_id = @p0 AND tsk_owner_id = @p1 AND tsk_depot_id = @p2 AND tob_process_date IS NULL",
                               Function(r) r.GetInt64(0), pTobId, ownerId, depotId)
-        If tasks.Count = 0 Then Throw New Exception(TaskIncomplete)
+        If tasks.Count = 0 Then Throw New Exception(DispatchIncomplete)
         _db.Execute("INSERT INTO outbound_dispatches (obd_tob_id, obd_item_id, obd_qty, obd_user) " &
                     "SELECT oti_tob_id, oti_item_id, oti_qty - (SELECT IFNULL(SUM(obd_qty), 0) FROM outbound_dispatches " &
                     "WHERE obd_tob_id = oti_tob_id AND obd_item_id = oti_item_id), @p1 FROM outbound_task_items WHERE oti_tob_id = @p0", pTobId, uName)
@@ -345,10 +345,10 @@ Partial Public Class Operations
 
         For Each t In targets
             _db.Execute("INSERT INTO lpn_items (lpi_id, lpi_lpn_id, lpi_item_id, lpi_qty, lpi_qa_state_id, lpi_lot, lpi_created_date, lpi_expiry_date, lpi_serial, lpi_weight) " &
-                        "SELECT (SELECT MAX(lpi_id) + 1 FROM lpn_items), @p0, lpi_item_id, @p1, lpi_qa_state_id, lpi_lot, lpi_created_date, lpi_expiry_date, NULL, NULL " &
+                        "SELECT " & RunTimeId("lpn_items", "lpi_id") & ", @p0, lpi_item_id, @p1, lpi_qa_state_id, lpi_lot, lpi_created_date, lpi_expiry_date, NULL, NULL " &
                         "FROM lpn_items WHERE lpi_id = @p2", sources(0)(2), t.Value, t.Key)
             _db.Execute("INSERT INTO lpn_items (lpi_id, lpi_lpn_id, lpi_item_id, lpi_qty, lpi_qa_state_id, lpi_lot, lpi_created_date, lpi_expiry_date) " &
-                        "SELECT (SELECT MAX(lpi_id) + 1 FROM lpn_items), (SELECT lpi_lpn_id FROM lpn_items WHERE lpi_id = @p0), lpi_item_id, @p1, " &
+                        "SELECT " & RunTimeId("lpn_items", "lpi_id") & ", (SELECT lpi_lpn_id FROM lpn_items WHERE lpi_id = @p0), lpi_item_id, @p1, " &
                         "IFNULL(@p2, lpi_qa_state_id), lpi_lot, lpi_created_date, lpi_expiry_date FROM lpn_items WHERE lpi_id = @p3",
                         t.Key, t.Value, faulty, sourceLpnItem)
             _db.Execute("UPDATE lpn_items SET lpi_qty = lpi_qty - @p0, lpi_modified_on = datetime('now', 'localtime') WHERE lpi_id IN (@p1, @p2)",
@@ -389,6 +389,11 @@ Partial Public Class Operations
         "(SELECT COUNT(*) FROM lpn_items WHERE lpi_lpn_id = lpn_id AND lpi_qty > 0) AS childs FROM picking_containers " &
         "JOIN lpns ON lpn_id = pct_lpn_id JOIN lpn_states ON lps_id = lpn_state_id LEFT JOIN locations ON loc_id = lpn_location_id " &
         "WHERE pct_pickingtask_id = @p0 AND lpn_owner_id = @p1 AND lpn_depot_id = @p2 AND (@p3 IS NULL OR @p3 = '' OR lpn_code = @p3)"
+
+    ''' <summary>SQL for the next id of this area's run-time range (95001-99999) in a table.</summary>
+    Private Shared Function RunTimeId(table As String, column As String) As String
+        Return "(SELECT COALESCE(MAX(" & column & "), 95000) + 1 FROM " & table & " WHERE " & column & " BETWEEN 95001 AND 99999)"
+    End Function
 
     Private Function PickingCursor(pickingTaskId As Long) As Long?
         Dim rows = _db.Query("SELECT tpk_current_line_id FROM picking_tasks WHERE tpk_id = @p0",
