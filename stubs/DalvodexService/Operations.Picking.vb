@@ -97,7 +97,8 @@ Partial Public Class Operations
         Dim left As String = If(TypeOf line(4) Is String, CStr(line(4)), Nothing)
         If Not String.IsNullOrEmpty(serials) AndAlso left IsNot Nothing Then
             Dim picked = serials.Split("^"c)
-            left = String.Join(",", left.Split(","c).Where(Function(s) Not picked.Contains(s)))
+            ' Each picked entry is a serial or a capture such as {"Serial":"SN-1"}.
+            left = String.Join(",", left.Split(","c).Where(Function(s) Not picked.Any(Function(p) p = s OrElse p.Contains("""" & s & """"))))
         End If
         _db.Execute("UPDATE picking_task_lines SET tpl_qty_selected = IFNULL(tpl_qty_selected, 0) + @p0, tpl_picked = 1 WHERE tpl_id = @p1", qty, pickingTaskLineId)
         _db.Execute("UPDATE lpn_items SET lpi_qty = lpi_qty - @p0, lpi_serial = @p1, lpi_modified_on = datetime('now', 'localtime') WHERE lpi_id = @p2",

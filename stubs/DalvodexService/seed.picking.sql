@@ -57,7 +57,8 @@ INSERT INTO lpns (lpn_id, lpn_code, lpn_owner_id, lpn_depot_id, lpn_state_id, lp
     (90025, 'LPN0090025', 1001, 101, 2, 90005, NULL),
     (90026, 'LPN0090026', 1001, 101, 2, 90006, NULL),
     (90027, 'LPN0090027', 1001, 101, 2, 90002, NULL),
-    (90028, 'LPN0090028', 1001, 101, 2, 90003, NULL);
+    (90028, 'LPN0090028', 1001, 101, 2, 90003, NULL),
+    (90029, 'LPN0090029', 1001, 101, 2, 90001, NULL);
 INSERT INTO lpn_items (lpi_id, lpi_lpn_id, lpi_item_id, lpi_qty, lpi_qa_state_id, lpi_lot, lpi_created_date, lpi_expiry_date, lpi_serial, lpi_weight) VALUES
     (90001, 90001, 5001, 96, 1, NULL, NULL, NULL, NULL, NULL),
     (90002, 90001, 5002, 24, 1, 'L-K01', '2026-03-01', '2027-03-01', NULL, NULL),
@@ -81,7 +82,8 @@ INSERT INTO lpn_items (lpi_id, lpi_lpn_id, lpi_item_id, lpi_qty, lpi_qa_state_id
     (90025, 90025, 5001, 15, 1, NULL, NULL, NULL, NULL, NULL),
     (90026, 90026, 5001, 8, 1, NULL, NULL, NULL, NULL, NULL),
     (90027, 90027, 5001, 30, 1, NULL, NULL, NULL, NULL, NULL),
-    (90028, 90028, 5002, 18, 1, 'L-K07', '2026-07-01', '2027-07-01', NULL, NULL);
+    (90028, 90028, 5002, 18, 1, 'L-K07', '2026-07-01', '2027-07-01', NULL, NULL),
+    (90029, 90029, 5001, 3, 1, NULL, NULL, NULL, 'SN-K10,SN-K11,SN-K12', NULL);
 
 -- Tasks: 90001-90002 pallet picking, 90003-90004 line picking, 90005-90006 pallet moves,
 -- 90007-90008 dispatch by LPN, 90009-90010 dispatch by box count; 9002x are used by the tests.
@@ -104,7 +106,8 @@ INSERT INTO tasks (tsk_id, tsk_owner_id, tsk_depot_id, tsk_task_type, tsk_name, 
     (90025, 1001, 101, 'OB', 'Prueba K-125', 1, 'Despacho por cajas K-125', 'KD-01', 90025, 2),
     (90026, 1001, 101, 'PK', 'Prueba K-126', 1, 'Pedido K-126', 'KD-01', 90026, NULL),
     (90027, 1001, 101, 'PK', 'Prueba K-127', 1, 'Pallet completo LPN0090028', 'KD-02', 90027, NULL),
-    (90028, 1001, 101, 'OB', 'Prueba K-128', 1, 'Despacho por LPN K-128', 'KD-02', 90028, 1);
+    (90028, 1001, 101, 'OB', 'Prueba K-128', 1, 'Despacho por LPN K-128', 'KD-02', 90028, 1),
+    (90029, 1001, 101, 'PK', 'Prueba K-129', 1, 'Pedido K-129 con seriales', 'KD-01', 90029, NULL);
 
 INSERT INTO picking_tasks (tpk_id, tpk_task_id, tpk_pallet_complete, tpk_validate_lpn, tpk_validate_sku, tpk_validate_location, tpk_locationdst_id) VALUES
     (90001, 90001, 'Y', 'Y', 'N', 'Y', 90005),
@@ -115,7 +118,8 @@ INSERT INTO picking_tasks (tpk_id, tpk_task_id, tpk_pallet_complete, tpk_validat
     (90021, 90021, 'Y', 'Y', 'N', 'N', 90005),
     (90022, 90022, 'N', 'Y', 'Y', 'N', 90005),
     (90026, 90026, 'N', 'Y', 'Y', 'N', 90005),
-    (90027, 90027, 'Y', 'Y', 'Y', 'N', 90006);
+    (90027, 90027, 'Y', 'Y', 'Y', 'N', 90006),
+    (90029, 90029, 'N', 'N', 'N', 'N', 90005);
 INSERT INTO picking_task_lines (tpl_id, tpl_pickingtask_id, tpl_sequence, tpl_lpnitem_id, tpl_qty) VALUES
     (90001, 90001, 1, 90005, 120),
     (90002, 90002, 1, 90006, 60),
@@ -129,7 +133,8 @@ INSERT INTO picking_task_lines (tpl_id, tpl_pickingtask_id, tpl_sequence, tpl_lp
     (90022, 90022, 1, 90021, 20),
     (90023, 90022, 2, 90022, 12),
     (90026, 90026, 1, 90027, 10),
-    (90027, 90027, 1, 90028, 18);
+    (90027, 90027, 1, 90028, 18),
+    (90029, 90029, 1, 90029, 2);
 
 INSERT INTO pallet_tasks (tpc_id, tpc_task_id, tpc_lpn_id, tpc_locationdst_id) VALUES
     (90005, 90005, 90006, 90005),

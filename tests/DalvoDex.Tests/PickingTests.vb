@@ -168,6 +168,28 @@ Public Class PickingTests
     End Sub
 
     <Fact>
+    Public Sub LinePickingSavesTheScannedSerialsAsTheQuantity()
+        Dim frm = StartPicking(90029)
+        Using d As New Dialogs(DialogResult.Yes)
+            d.OnForm(Of InboundOrderSerialNumbersFrm)(Sub(f)
+                                                           For Each serial In {"SN-K10", "SN-K12"}
+                                                               f.TxtSerialNumber.Text = serial
+                                                               PressEnter(f.TxtSerialNumber)
+                                                           Next
+                                                           f.BtnOk.PerformClick()
+                                                       End Sub)
+            GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                Invoke(frm.LnkCantidad, New Object() {EventArgs.Empty})
+        End Using
+
+        Dim line = ServiceMobile.VobPickingTasklinesVo2ByLine(90029, 90029)
+        Assert.Equal(2D, line.TplQtySelected)
+        Assert.Equal("SN-K11", line.LpiSerial)
+        Assert.False(IsOpen(90029))
+        _TasksFrm.Hide()
+    End Sub
+
+    <Fact>
     Public Sub LinePickingSwapsPartOfALineToAnotherLpn()
         Dim task = StartTask(90026)
         Dim frm As New PickSwapLpnItemFrm
