@@ -200,6 +200,8 @@ Public Class BookingTests
         detail.Close()
         query.Close()
         LogIn("admin", "admin")
+        ' The screens cache the quality states once, for the owner signed in then (Pacifico's here).
+        _Definitions.qualityStates = Nothing
     End Sub
 
 End Class
