@@ -144,7 +144,7 @@ Partial Public Class Operations
     Public Sub printLpnLabels(pOwnerId As Long, pDepotId As Long, pLpnId As Long, pUserName As String)
         FindUserId(pUserName)
         CheckLpn(pOwnerId, pDepotId, pLpnId)
-        _db.Execute("INSERT INTO lpn_label_prints (lbp_lpn_id, lbp_labels, lbp_user) " &
+        _db.Execute("INSERT INTO label_prints (lbp_lpn_id, lbp_labels, lbp_user) " &
                     "SELECT @p0, MAX(COUNT(*), 1), @p1 FROM lpn_items WHERE lpi_lpn_id = @p0 AND lpi_qty > 0", pLpnId, pUserName)
     End Sub
 
@@ -183,8 +183,8 @@ Partial Public Class Operations
                              AddressOf Record, depotId)
         Dim locId As Object = If(free.Count = 0, Nothing, free(0)("loc_id"))
         Dim locCode As String = If(free.Count = 0, Nothing, CStr(free(0)("loc_code")))
-        Dim pwtId As Long = NextStockId("putaway_tasks", "pwt_id")
-        Dim taskId As Long = NextStockId("tasks", "tsk_id")
+        Dim pwtId As Long = NextId("putaway_tasks", "pwt_id")
+        Dim taskId As Long = NextId("tasks", "tsk_id")
         _db.Execute("INSERT INTO tasks (tsk_id, tsk_owner_id, tsk_depot_id, tsk_task_type, tsk_name, tsk_description, tsk_notes, tsk_order_id, tsk_user_id) " &
                     "VALUES (@p0, @p1, @p2, 'PW', @p3, @p4, @p5, @p6, @p7)",
                     taskId, ownerId, depotId, "Almacenamiento " & taskId, "Ubicar " & code & " en " & locCode, locCode, pwtId, userId)
@@ -360,7 +360,7 @@ Partial Public Class Operations
         Else
             _db.Execute("INSERT INTO lpn_items (lpi_id, lpi_lpn_id, lpi_item_id, lpi_qty, lpi_qa_state_id, lpi_lot, lpi_created_date, " &
                         "lpi_expiry_date, lpi_serial, lpi_weight) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8, @p9)",
-                        NextStockId("lpn_items", "lpi_id"), dstLpnId, src("lpi_item_id"), qty, src("lpi_qa_state_id"), src("lpi_lot"),
+                        NextId("lpn_items", "lpi_id"), dstLpnId, src("lpi_item_id"), qty, src("lpi_qa_state_id"), src("lpi_lot"),
                         src("lpi_created_date"), src("lpi_expiry_date"), movedSerials, src("lpi_weight"))
         End If
         _db.Execute("INSERT INTO stock_movements (stm_kind, stm_lpn_id, stm_lpi_id, stm_dst_lpn_id, stm_qty, stm_user) " &
@@ -368,7 +368,7 @@ Partial Public Class Operations
     End Sub
 
     ''' <summary>The next id of a table within this area's range (80000-89999).</summary>
-    Private Function NextStockId(table As String, column As String) As Long
+    Private Function NextId(table As String, column As String) As Long
         Return _db.Query("SELECT COALESCE(MAX(" & column & "), 80000) + 1 FROM " & table & " WHERE " & column & " BETWEEN 80000 AND 89999",
                          Function(r) r.GetInt64(0))(0)
     End Function

@@ -27,7 +27,7 @@ CREATE TABLE stock_movements (
     stm_date        TEXT NOT NULL DEFAULT (datetime('now', 'localtime'))
 );
 -- Label print jobs sent by printLpnLabels (one label per LPN item, the stand-in prints nothing).
-CREATE TABLE lpn_label_prints (
+CREATE TABLE label_prints (
     lbp_id     INTEGER PRIMARY KEY AUTOINCREMENT,
     lbp_lpn_id INTEGER NOT NULL REFERENCES lpns (lpn_id),
     lbp_labels INTEGER NOT NULL,

@@ -8,7 +8,7 @@ Public Class PickingTests
 
     Public Sub New()
         LogIn("admin", "admin")
-        If _TasksFrm Is Nothing Then _TasksFrm = New TasksFrm
+        If _TasksFrm Is Nothing OrElse _TasksFrm.IsDisposed Then _TasksFrm = New TasksFrm
     End Sub
 
     ''' <summary>Resumes the task and returns it as the task list holds it, as StartTask receives it.</summary>
@@ -22,11 +22,15 @@ Public Class PickingTests
         Return ServiceMobile.findVmtTasksVo1CriteriaByKey(taskId, AndinaOwner, CaliDepot, ctx.TscUser.UsrName) IsNot Nothing
     End Function
 
-    ''' <summary>Lets background workers finish and post their results to the form.</summary>
-    Private Shared Sub Pump()
-        For i As Integer = 1 To 20
+    ''' <summary>
+    ''' Lets background workers finish and post their results to the form: at least 0.4 s, and
+    ''' while the condition is not met, up to 10 s.
+    ''' </summary>
+    Private Shared Sub Pump(Optional ByVal done As Func(Of Boolean) = Nothing)
+        For i As Integer = 1 To 500
             Application.DoEvents()
             Threading.Thread.Sleep(20)
+            If i >= 20 AndAlso (done Is Nothing OrElse done()) Then Exit For
         Next
     End Sub
 
@@ -48,7 +52,7 @@ Public Class PickingTests
         Dim order = ServiceMobile.TobPickingTasksVOCriteriaByKey(task.TskOrderId)
         Dim frm As New PickingOrderLineWcFrm3
         frm.Initialize(task, order)
-        Pump()
+        Pump(Function() frm.PnlDetailLines.Controls.Count > 0)
         Return frm
     End Function
 
@@ -115,7 +119,7 @@ Public Class PickingTests
         Using d As New Dialogs(DialogResult.Yes)
             frm.MenuItem4.PerformClick()
         End Using
-        Pump()
+        Pump(Function() frm.PnlDetailLines.Controls.Count > 0)
         Assert.Equal(20D, ServiceMobile.VobPickingTasklinesVo2ByLine(90022, 90022).TplQtySelected)
         Assert.Equal("LPN0090022", frm.LblLpnValue.Text)
 
@@ -195,7 +199,7 @@ Public Class PickingTests
         Dim frm As New PickSwapLpnItemFrm
         frm.Show()
         frm.Initialize(task, ServiceMobile.VobPickingTasklinesVo2ByLine(90026, 90026), Nothing)
-        Pump()
+        Pump(Function() frm.ListView1.Items.Count > 0)
         Dim other = frm.ListView1.Items.Cast(Of ListViewItem)().First(Function(i) i.SubItems(2).Text = "LPN0090011")
         Assert.Equal("25", other.SubItems(3).Text)
         other.SubItems(4).Text = "4"
@@ -219,7 +223,7 @@ Public Class PickingTests
         Using d As New Dialogs()
             frm.TxtLpnCode.Text = "LPN0090021"
             PressEnter(frm.TxtLpnCode)
-            Pump()
+            Pump(Function() d.Messages.Count > 0)
             Assert.Equal({DalvoDex.My.Resources.MobileLang.PalletOrderFrmLpnAlertMessage}, d.Messages)
         End Using
         Assert.False(frm.BtnConfirmOrder.Enabled)
@@ -227,7 +231,7 @@ Public Class PickingTests
         Using d As New Dialogs(DialogResult.OK, DialogResult.Yes)
             frm.TxtLpnCode.Text = "LPN0090024"
             PressEnter(frm.TxtLpnCode)
-            Pump()
+            Pump(Function() d.Messages.Count > 0)
             ' A location other than the task's is refused, then the task's is taken.
             d.OnForm(Of InputBoxLocationFrm)(ScanLocation("KD-01"))
             frm.BtnSelectLocation.PerformClick()
@@ -255,7 +259,7 @@ Public Class PickingTests
 
         frm.TxtLpnCode.Text = "LPN0090025"
         PressEnter(frm.TxtLpnCode)
-        Pump()
+        Pump(Function() frm.dsConsulta.Tables("materiales").Rows.Count > 0)
         Assert.Equal("15", frm.dsConsulta.Tables("materiales").Rows(0)("Unidades"))
         Using New Dialogs(DialogResult.Yes)
             frm.BtnSaveChanges.PerformClick()
@@ -266,7 +270,7 @@ Public Class PickingTests
         ' Only 5 are still needed: an LPN of 8 proposes 5, and 6 is refused.
         frm.TxtLpnCode.Text = "LPN0090026"
         PressEnter(frm.TxtLpnCode)
-        Pump()
+        Pump(Function() frm.dsConsulta.Tables("materiales").Rows.Count > 0)
         Assert.Equal("5", frm.dsConsulta.Tables("materiales").Rows(0)("Unidades"))
         frm.dsConsulta.Tables("materiales").Rows(0)("Unidades") = "6"
         Using d As New Dialogs(DialogResult.Yes)
@@ -316,12 +320,12 @@ Public Class PickingTests
         _OutboundOrderFrm.Show()
         _OutboundOrderFrm.TxtLpnCode.Text = "LPN0090012"
         PressEnter(_OutboundOrderFrm.TxtLpnCode)
-        Pump()
+        Pump(Function() _OutboundOrderFrm.dsConsulta.Tables("materiales").Rows.Count > 0)
 
         Dim frm As New OutboundOrderModifyItemFrm
         frm.Show()
         frm.Initialize(task, _OutboundOrderFrm.dsConsulta.Tables("materiales").Rows(0), "LPN0090012")
-        Pump()
+        Pump(Function() frm.ListView1.Items.Count > 0)
         Assert.True(frm.ListView1.Items.Count >= 2)
         ' Three good units of LPN0090010 replace three faulty ones.
         Dim good = frm.ListView1.Items.Cast(Of ListViewItem)().First(Function(i) i.SubItems(2).Text = "LPN0090010")
