@@ -202,7 +202,7 @@ Partial Public Class TransactionLpnFrm
       ' after the template panels are cleared from the detail panel.
       PnlItemInfo.Size = ItemInfoPnl.Size
       ' The panel's Tag holds the item as the detail menu (MitSelect_Click) reads it.
-      PnlItemInfo.Tag = New BrireRa.VinLpnItemsVo4SDO With {.LpiId = Row("LPI_ID"), .LpnCode = LpnCode, .LpnOwnerId = _Definitions.ctx.TmtOwner.OwnId, .LpnDepotId = _Definitions.ctx.TmtDepot.DptId}
+      PnlItemInfo.Tag = New BrireRa.VinLpnItemsVo4SDO With {.LpiId = CLng(Row("LPI_ID")), .LpnCode = LpnCode, .LpnOwnerId = _Definitions.ctx.TmtOwner.OwnId, .LpnDepotId = _Definitions.ctx.TmtDepot.DptId}
 
       
       Select Case Section

@@ -109,7 +109,18 @@ Module _Definitions
     Public SchemaInfoSN As String
     Public SchemaInfoSNP As String
 
-	Public dtOrdenamiento As DataTable = New DataTable
+	' Sort state of the stock grids, one row per ListView column: position, name, "ASC"/"DESC"/"" and click
+	' order (ConsultaMaterialFrm_Mod, PickingOrderCreateBookingRuleFrm read and write these four columns).
+	Public dtOrdenamiento As DataTable = NewSortTable()
+
+    Private Function NewSortTable() As DataTable
+        Dim table As New DataTable
+        table.Columns.Add("idcolumna", GetType(Integer))
+        table.Columns.Add("nombrecolumna", GetType(String))
+        table.Columns.Add("ordenamiento", GetType(String))
+        table.Columns.Add("orden", GetType(Integer))
+        Return table
+    End Function
 	
     Public Const _SizeTaskPages As Integer = 5
     Public Const _SizeLpnPages As Integer = 5

@@ -119,14 +119,14 @@ Partial Public Class Operations
                         .MaiDescription = Store.Str(r, "mai_description"), .IttDescription = Store.Str(r, "itt_description"),
                         .LpiQty = Store.Dec(r, "lpi_qty"), .UomDescription = Store.Str(r, "uom_description"),
                         .MaiPackaging = Store.Dec(r, "mai_packaging"), .MaiUomFactor = Store.Dec(r, "mai_packaging"),
-                        .MaiEan13 = Store.Str(r, "mai_ean_handling"),
+                        .MaiEan13 = Store.Str(r, "mai_ean_handling"), .MaiPrice = Store.Dec(r, "mai_price"),
                         .MaiSerialNumber = Store.Str(r, "mai_serial_number"), .LpiSerial = Store.Str(r, "lpi_serial"),
                         .MaiLot = Store.Str(r, "mai_lot"), .LpiLot = Store.Str(r, "lpi_lot"),
                         .MaiExpiryDate = Store.Str(r, "mai_expiry_date"), .LpiExpiryDate = Day(r, "lpi_expiry_date"),
                         .MaiCreatedDate = Store.Str(r, "mai_created_date"), .LpiCreatedDate = Day(r, "lpi_created_date"),
                         .MaiWeighing = If(Store.Dec(r, "lpi_weight").HasValue, "Y", "N"), .LpiWeight = Store.Dec(r, "lpi_weight"),
                         .MaiField1 = "N", .MaiField2 = "N", .MaiField3 = "N", .MaiField4 = "N", .MaiField5 = "N",
-                        .LpiCreatedOn = Day(r, "lpi_created_on"), .LpiModifiedOn = Day(r, "lpi_modified_on")},
+                        .LpiCreatedOn = Day(r, "lpi_created_on"), .LpiModifiedOn = If(Day(r, "lpi_modified_on"), Day(r, "lpi_created_on"))},
                     pLpiId, pDepotId, pOwnerId)
     End Function
 

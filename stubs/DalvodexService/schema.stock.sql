@@ -34,3 +34,6 @@ CREATE TABLE label_prints (
     lbp_user   TEXT NOT NULL,
     lbp_date   TEXT NOT NULL DEFAULT (datetime('now', 'localtime'))
 );
+
+-- Unit price of an item (QueryViewDetailSkuFrm shows it).
+ALTER TABLE items ADD COLUMN mai_price NUMERIC NOT NULL DEFAULT 0;

@@ -8,6 +8,7 @@ INSERT INTO items (mai_id, mai_owner_id, mai_sku, mai_sku2, mai_description, mai
     (80002, 1001, 'SK-510', 'SK510T','Tuerca 5 mm',          1, 1, 2, 100, 0, 'Y', 'N', 'N', 'N', 1, '7701234580028'),
     (80003, 1001, 'SK-520', NULL,    'Arandela 5 mm',        1, 1, 2, 200, 0, 'Y', 'N', 'Y', 'N', 1, NULL),
     (80004, 1001, 'SK-900', NULL,    'Lector de codigos',    1, 1, NULL, 1, 0, 'N', 'N', 'N', 'Y', 1, '7701234580097'),
+    (80005, 1001, 'SK-530', NULL,    'Clavo 2 pulgadas',     1, 1, 2, 500, 0, 'Y', 'N', 'N', 'N', 1, NULL),
     (80011, 2001, 'SKP-10', NULL,    'Tablet 10 pulgadas',   1, 1, 2, 5, 0,   'N', 'N', 'N', 'Y', 4, NULL);
 
 -- Rack positions shelf-level-height[-block], docks SR- (reception) and SD- (dispatch).
@@ -21,6 +22,7 @@ INSERT INTO locations (loc_id, loc_depot_id, loc_type, loc_code, loc_description
     (80007, 101, 'U', 'S2-3-4',   'Estanteria S2 nivel 3 altura 4'),
     (80008, 101, 'P', 'SR-01',    'Muelle de recepcion S1'),
     (80009, 101, 'P', 'SD-01',    'Muelle de despacho S1'),
+    (80010, 101, 'U', 'S3-1-1',   'Estanteria S3 nivel 1 altura 1'),
     (80021, 201, 'U', 'S1-1-1',   'Estanteria S1 nivel 1 altura 1'),
     (80022, 201, 'U', 'S1-1-2',   'Estanteria S1 nivel 1 altura 2');
 
@@ -42,6 +44,7 @@ INSERT INTO lpns (lpn_id, lpn_code, lpn_owner_id, lpn_depot_id, lpn_state_id, lp
     (80015, 'LPN0080015', 1001, 101, 2, 80008, NULL),    -- PW task 80003 (by hand)
     (80016, 'LPN0080016', 1001, 101, 2, 80008, NULL),    -- manual putaway (by hand)
     (80017, 'LPN0080017', 1001, 101, 2, 80002, NULL),    -- serial query
+    (80018, 'LPN0080018', 1001, 101, 2, 80010, NULL),    -- 22 lines, for paging (S3-1-1)
     (80021, 'LPN0080021', 2001, 201, 2, 80021, NULL),
     (80022, 'LPN0080022', 1001, 201, 2, 80022, NULL);
 
@@ -81,3 +84,10 @@ INSERT INTO putaway_tasks (pwt_id, pwt_task_id, pwt_lpn_id, pwt_location_type, p
     (80002, 80002, 80014, NULL, NULL, 'admin'),
     (80003, 80003, 80015, 'U', 80002, 'admin'),
     (80011, 80011, 80022, 'U', 80021, 'admin');
+-- LPN0080018: 22 lines of SK-530, lots P-01 .. P-22, 5 units more each.
+WITH RECURSIVE n(i) AS (SELECT 1 UNION ALL SELECT i + 1 FROM n WHERE i < 22)
+INSERT INTO lpn_items (lpi_id, lpi_lpn_id, lpi_item_id, lpi_qty, lpi_qa_state_id, lpi_lot)
+SELECT 80100 + i, 80018, 80005, 5 * i, 1, printf('P-%02d', i) FROM n;
+
+UPDATE items SET mai_price = CASE mai_id WHEN 80001 THEN 150 WHEN 80002 THEN 90 WHEN 80003 THEN 40
+    WHEN 80004 THEN 420000 WHEN 80005 THEN 60 WHEN 80011 THEN 850000 END WHERE mai_id BETWEEN 80000 AND 89999;

@@ -1,0 +1,473 @@
+Imports System.Reflection
+Imports Lang = DalvoDex.My.Resources.MobileLang
+Imports DalvoDex.BrireRa
+
+''' <summary>
+''' Putaway (J30-J31), stock movements (J40-J43) and queries (J70-J75), through the app's screens,
+''' on the stock area's seed rows (ids 80000-89999), each test on its own LPNs.
+''' </summary>
+Public Class StockTests
+
+    Public Sub New()
+        LogIn("admin", "admin")
+        ' The screens' background workers report back on this thread, as on the device's UI thread.
+        Threading.SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
+    End Sub
+
+#Region "Helpers"
+
+    Private Shared Function Find(Of T As Control)(ByVal root As Control, ByVal name As String) As T
+        Return CType(root.Controls.Find(name, True)(0), T)
+    End Function
+
+    ''' <summary>Types a code into a box and presses Enter, as a scanner does.</summary>
+    Private Shared Sub Scan(ByVal box As Control, ByVal text As String)
+        box.Text = text
+        Dim flags = BindingFlags.NonPublic Or BindingFlags.Instance
+        GetType(Control).GetMethod("OnKeyPress", flags).Invoke(box, {New KeyPressEventArgs(ChrW(13))})
+        GetType(Control).GetMethod("OnKeyUp", flags).Invoke(box, {New KeyEventArgs(Keys.Enter)})
+    End Sub
+
+    ''' <summary>Pumps messages (background workers report on this thread) until done holds.</summary>
+    Private Shared Sub WaitFor(ByVal done As Func(Of Boolean))
+        Dim limit As Date = Date.Now.AddSeconds(15)
+        While Not done() AndAlso Date.Now < limit
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        End While
+        Assert.True(done())
+    End Sub
+
+    ''' <summary>The location dialog answered with a rack position's two labels, shelf then height.</summary>
+    Private Shared Function RackLabels(ByVal shelf As String, ByVal height As String) As Action(Of InputBoxLocationFrm)
+        Return Sub(f)
+                   Scan(f.TxtInput, shelf)
+                   Scan(f.TxtInput, shelf & height)
+               End Sub
+    End Function
+
+    ''' <summary>
+    ''' Answers a dialog after the timer tick that found it, so that the message boxes and dialogs the
+    ''' answer opens are answered in turn.
+    ''' </summary>
+    Private Shared Function Later(Of T As Form)(ByVal action As Action(Of T)) As Action(Of T)
+        Return Sub(f) f.BeginInvoke(New MethodInvoker(Sub() action(f)))
+    End Function
+
+    ''' <summary>Gives a panel's context menu its source control, as showing it over the panel does.</summary>
+    Private Shared Sub OpenMenu(ByVal source As Control)
+        Dim field = GetType(ContextMenu).GetFields(BindingFlags.NonPublic Or BindingFlags.Instance).First(Function(f) f.FieldType Is GetType(Control))
+        field.SetValue(source.ContextMenu, source)
+    End Sub
+
+    Private Shared Function Lpn(ByVal code As String) As VinLpnsVo6SDO
+        Return ServiceMobile.VinLpnsVo6GetList(AndinaOwner, CaliDepot, code)
+    End Function
+
+    ''' <summary>Scans the destination LPN on its tab and waits for it to load.</summary>
+    Private Shared Sub ScanDestination(ByVal frm As TransactionLpnFrm, ByVal code As String)
+        frm.TabControl1.SelectedIndex = 1
+        Scan(frm.TxtLpnDst, code)
+        WaitFor(Function() frm.TbDestination.Text.Contains(code))
+    End Sub
+
+    ''' <summary>Taps the select button of a source item line (by its LPI_ID) on the source tab.</summary>
+    Private Shared Sub SelectSourceItem(ByVal frm As TransactionLpnFrm, ByVal lpiId As String)
+        frm.TabControl1.SelectedIndex = 0
+        frm.PnlDetailSrc.Controls.OfType(Of Panel)().SelectMany(Function(p) p.Controls.OfType(Of Button)()).
+            First(Function(b) CStr(b.Tag).StartsWith(lpiId & "¿")).PerformClick()
+    End Sub
+
+    ''' <summary>Quantity label of the item panel of a SKU in a TransactionLpnFrm section.</summary>
+    Private Shared Function PanelQty(ByVal section As Panel, ByVal sku As String) As String
+        Dim item = section.Controls.OfType(Of Panel)().FirstOrDefault(Function(p) p.Controls("ItemInfoCodeLblValue").Text = sku)
+        Return If(item Is Nothing, Nothing, item.Controls("ItemInfoQtyLblValue").Text)
+    End Function
+
+#End Region
+
+#Region "Putaway"
+
+    <Fact>
+    Public Sub PutawayTaskPutsTheScannedLpnAtTheTaskLocation()
+        Dim task As New VmtTasksVo1SDO With {.TskId = 80001, .TskOrderId = 80001, .TskTaskType = "PW",
+                                             .TskNotes = "S1-2-1", .TskDescription = "Ubicar LPN0080005 en S1-2-1"}
+        ServiceMobile.TmtTasksResume(task.TskId, ctx.TscUser.UsrName)
+        Dim frm As New PutawayTaskFrm
+        frm.Initialize(task, New Form, Nothing)
+        frm.Show()
+        Using d As New Dialogs(DialogResult.Yes)
+            d.OnForm(RackLabels("S1-2-1", "(91)1"))
+            Scan(frm.TxtLpnCode, "LPN0080005")
+            WaitFor(Function() frm.BtnPutaway.Enabled)
+            Assert.Equal("SR-01", frm.LblLocationValue.Text)
+            frm.BtnSelectLocation.PerformClick()
+            Assert.Equal("S1-2-1", frm.LblConfirmLocationDstValue.Text)
+            frm.BtnPutaway.PerformClick()
+            Assert.Equal(2, d.Messages.Count)
+        End Using
+        Assert.True(frm.IsDisposed)
+        Assert.Equal("S1-2-1", Lpn("LPN0080005").LpnLocation)
+    End Sub
+
+    <Fact>
+    Public Sub PutawayRefusesAnotherLocationAndSetsOneOnlyWithTheResource()
+        Dim task As New VmtTasksVo1SDO With {.TskId = 80003, .TskOrderId = 80003, .TskTaskType = "PW",
+                                             .TskNotes = "S1-1-2", .TskDescription = "Ubicar LPN0080015 en S1-1-2"}
+        Dim frm As New PutawayTaskFrm
+        frm.Initialize(task, New Form, Nothing)
+        frm.Show()
+        Assert.False(frm.MitSetTaskLocation.Enabled)
+        Using d As New Dialogs(DialogResult.Yes)
+            d.OnForm(RackLabels("S1-1-1", "(91)1"))
+            Scan(frm.TxtLpnCode, "LPN0080015")
+            WaitFor(Function() frm.BtnPutaway.Enabled)
+            frm.BtnSelectLocation.PerformClick()
+            frm.BtnPutaway.PerformClick()
+            Assert.Equal({Lang.PutawayFrmLocationAlertMessage}, d.Messages)
+        End Using
+        Assert.Equal("SR-01", Lpn("LPN0080015").LpnLocation)
+
+        frm.Close()
+        _Update.HTResources("PW") = "AllowPutawaySetLocation"
+        Try
+            frm = New PutawayTaskFrm
+            frm.Initialize(task, New Form, Nothing)
+            frm.Show()
+            Assert.True(frm.MitSetTaskLocation.Enabled)
+        Finally
+            _Update.HTResources.Remove("PW")
+        End Try
+        Using d As New Dialogs(DialogResult.Yes)
+            d.OnForm(RackLabels("S2-1-2", "(91)1"))
+            Scan(frm.TxtLpnCode, "LPN0080015")
+            WaitFor(Function() frm.BtnPutaway.Enabled)
+            frm.MitSetTaskLocation.PerformClick()
+            Assert.Equal("S2-1-1-2", frm.LblConfirmLocationDstValue.Text)
+            frm.BtnPutaway.PerformClick()
+        End Using
+        Assert.Equal("S2-1-1-2", Lpn("LPN0080015").LpnLocation)
+    End Sub
+
+#End Region
+
+#Region "Stock movements"
+
+    <Fact>
+    Public Sub RelocateLpnMovesTheWholeLpnAndItsQueryShowsTheNewLocation()
+        Dim frm As New RelocateLpnFrm
+        frm.Show()
+        frm.Initialize()
+        Dim source = CType(frm.TabLpnSrc.Controls(0), CtlQueryLpn)
+        Dim destination = CType(frm.TabLocationDst.Controls(0), CtlQueryLocation)
+        Using d As New Dialogs(DialogResult.Yes)
+            d.OnForm(RackLabels("S1-2-1", "(91)2"))
+            Scan(source.TextBoxCodigo, "LPN0080007")
+            Assert.Equal("S1-2-1", source.lblUbicacion.Text)
+            frm.TabControl1.SelectedIndex = 1
+            destination.btnBuscarUbicacion.PerformClick()
+            frm.BtnRelocation.PerformClick()
+            Assert.Equal(Lang.RelocateDoIt, d.Messages.Last())
+        End Using
+        frm.TabControl1.SelectedIndex = 0
+        Scan(source.TextBoxCodigo, "LPN0080007")
+        Assert.Equal("S1-2-2", source.lblUbicacion.Text)
+        frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub RelocationNeedsAKnownLpnAndLocation()
+        Dim frm As New RelocateLpnFrm
+        frm.Show()
+        frm.Initialize()
+        Dim source = CType(frm.TabLpnSrc.Controls(0), CtlQueryLpn)
+        Dim destination = CType(frm.TabLocationDst.Controls(0), CtlQueryLocation)
+        Using d As New Dialogs()
+            d.OnForm(Of InputBoxLocationFrm)(Later(Of InputBoxLocationFrm)(Sub(f)
+                                                 Scan(f.TxtInput, "SX-99")
+                                                 f.Cancel_Button.PerformClick()
+                                             End Sub))
+            Scan(source.TextBoxCodigo, "LPN0089999")
+            frm.TabControl1.SelectedIndex = 1
+            destination.btnBuscarUbicacion.PerformClick()
+            frm.BtnRelocation.PerformClick()
+            Assert.Equal({Lang.InputBoxLocationFrmLocationsNotMatchAlert, Lang.RelocateNotValidAlert}, d.Messages)
+        End Using
+        Assert.Equal(0L, source.ValueMember)
+        Assert.Null(destination.ValueMember)
+        frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub TransactionMovesTheQuantityAndPlacesADestinationWithoutLocation()
+        Dim frm As New TransactionLpnFrm
+        frm.Show()
+        frm.Initialize()
+        Using d As New Dialogs(DialogResult.Yes, DialogResult.OK, DialogResult.Yes)
+            d.OnForm(RackLabels("S2-1-2", "(91)1"))
+            Scan(frm.TxtLpnSrc, "LPN0080008")
+            WaitFor(Function() PanelQty(frm.PnlDetailSrc, "SK-500") = "90")
+            ScanDestination(frm, "LPN0080009")
+            SelectSourceItem(frm, "80012")
+            frm.TxtQtySrc.Text = "15"
+            frm.BtnTransaction.PerformClick()
+            WaitFor(Function() PanelQty(frm.PnlDetailDst, "SK-500") = "15" AndAlso PanelQty(frm.PnlDetailSrc, "SK-500") = "75")
+
+            ScanDestination(frm, "LPN0080010")
+            SelectSourceItem(frm, "80013")
+            frm.TxtQtySrc.Text = "5"
+            frm.BtnTransaction.PerformClick()
+            WaitFor(Function() PanelQty(frm.PnlDetailDst, "SK-510") = "5")
+            Assert.Equal("S2-1-1-2", frm.LblLpnLocationDst.Text)
+            Assert.Equal("35", PanelQty(frm.PnlDetailSrc, "SK-510"))
+        End Using
+        frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub TransactionRefusesAQuantityAboveTheItems()
+        Dim frm As New TransactionLpnFrm
+        frm.Show()
+        frm.Initialize()
+        Using d As New Dialogs(DialogResult.Yes)
+            Scan(frm.TxtLpnSrc, "LPN0080003")
+            WaitFor(Function() PanelQty(frm.PnlDetailSrc, "SK-510") = "120")
+            ScanDestination(frm, "LPN0080001")
+            SelectSourceItem(frm, "80006")
+            frm.TxtQtySrc.Text = "121"
+            frm.BtnTransaction.PerformClick()
+            Assert.StartsWith("ENT-018", d.Messages.Last())
+        End Using
+        Assert.Equal("120", New DalvodexAMService().findTinLpnByCodeVOCriteria(AndinaOwner, CaliDepot, "LPN0080003", "", 1, 20).
+                     First(Function(r) r.StartsWith("80006|")).Split("|"c)(3))
+        frm.Close()
+    End Sub
+
+    ''' <summary>The stock query of an item, with the rows of the given LPN checked.</summary>
+    Private Shared Function MaterialQuery(ByVal sku As String, ByVal lpnCode As String) As ConsultaMaterialFrm_Mod
+        Dim frm As New ConsultaMaterialFrm_Mod
+        frm.Show()
+        frm.Refresh()
+        frm.Initialize()
+        Scan(Find(Of TextBox)(frm, "txtCodigo"), sku)
+        For Each row As ListViewItem In frm.ListView1.Items
+            row.Checked = (row.SubItems(4).Text = lpnCode)
+        Next
+        Return frm
+    End Function
+
+    Private Shared Function Row(ByVal frm As ConsultaMaterialFrm_Mod, ByVal lpnCode As String) As ListViewItem
+        Return frm.ListView1.Items.Cast(Of ListViewItem)().FirstOrDefault(Function(r) r.SubItems(4).Text = lpnCode)
+    End Function
+
+    <Fact>
+    Public Sub RelocateSelectedLinesMovesTheirLpns()
+        Dim frm = MaterialQuery("SK-520", "LPN0080011")
+        Assert.Equal("S2-1-1-2", Row(frm, "LPN0080011").SubItems(5).Text)
+        Using d As New Dialogs(DialogResult.Yes)
+            d.OnForm(RackLabels("S1-1-1", "(91)2"))
+            d.OnForm(Of RelocateSelectedLpnsFrm)(Later(Of RelocateSelectedLpnsFrm)(Sub(f)
+                                                     Assert.Equal({"LPN0080011"}, f.ListBox1.Items.Cast(Of String)())
+                                                     f.BtnSelectLocation.PerformClick()
+                                                     f.MitConfirm.PerformClick()
+                                                 End Sub))
+            frm.MitRelocate.PerformClick()
+        End Using
+        Assert.Equal("S1-1-2", Row(frm, "LPN0080011").SubItems(5).Text)
+        Assert.Equal("S2-1-1-2", Row(frm, "LPN0080012").SubItems(5).Text)
+        frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub TransferSelectedLinesMovesTheGridQuantityIntoTheLpn()
+        Dim frm = MaterialQuery("SK-520", "LPN0080012")
+        Using d As New Dialogs(DialogResult.Yes)
+            d.OnForm(Of TransferLpnsFrm)(Later(Of TransferLpnsFrm)(Sub(f)
+                                             Scan(f.TxtLpnDst, "LPN0080013")
+                                             WaitFor(Function() f.BtnInterfaceDst.Visible)
+                                             Assert.Equal("80", f.dsConsulta.Tables("materiales").Rows(0)(4))
+                                             f.dsConsulta.Tables("materiales").Rows(0)(4) = "30"
+                                             f.MitAceptar.PerformClick()
+                                         End Sub))
+            frm.MitTransfer.PerformClick()
+        End Using
+        Assert.Equal("50", Row(frm, "LPN0080012").SubItems(6).Text)
+        Assert.Equal("30", Row(frm, "LPN0080013").SubItems(6).Text)
+        Assert.Equal("S2-3-4", Row(frm, "LPN0080013").SubItems(5).Text)
+        frm.Close()
+    End Sub
+
+#End Region
+
+#Region "Queries"
+
+    <Fact>
+    Public Sub LocationQueryListsItsStockWithPagingAndSort()
+        Dim frm As New QueryLocationFrm_01
+        frm.Show()
+        frm.Refresh()
+        frm.Initialize()
+        Dim query = CType(frm.PanelContainer.Controls(0), CtlQueryLocation)
+        Using d As New Dialogs()
+            d.OnForm(RackLabels("S3-1-1", "(91)1"))
+            query.btnBuscarUbicacion.PerformClick()
+        End Using
+        Assert.Equal("1 al 20 de 22", query.LblRange.Text)
+        Assert.Equal(20, query.dsConsulta.Tables("materiales").Rows.Count)
+        query.BtnNextRange.PerformClick()
+        Assert.Equal("21 al 22 de 22", query.LblRange.Text)
+        Dim grid = Find(Of DataGrid)(query, "dtgResultado")
+        grid.CurrentCell = New DataGridCell(0, 6)
+        grid.ContextMenu.MenuItems(1).PerformClick()
+        Assert.Equal("6 DESC", query.lblOrdenamiento.Text)
+        Assert.Equal({"P-02", "P-01"}, query.dsConsulta.Tables("materiales").Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("Lote"))))
+        frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ItemQueryPicksAmongMatchesAndFiltersAndSortsItsStock()
+        Dim frm As New ConsultaMaterialFrm_Mod
+        frm.Show()
+        frm.Refresh()
+        frm.Initialize()
+        Using d As New Dialogs()
+            d.OnForm(Of SelectItemFrm)(Sub(f)
+                                           f.DataGrid1.CurrentRowIndex = 1
+                                           f.BtnOk.PerformClick()
+                                       End Sub)
+            Scan(Find(Of TextBox)(frm, "txtCodigo"), "SK-5")
+        End Using
+        Assert.Equal("Tuerca 5 mm", Find(Of Label)(frm, "lblDescripcion").Text)
+        Assert.All(frm.ListView1.Items.Cast(Of ListViewItem)(), Sub(r) Assert.Equal("SK-510", r.SubItems(3).Text))
+        Assert.Equal("250", Row(frm, "LPN0080001").SubItems(6).Text)
+
+        GetType(ListView).GetMethod("OnColumnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm.ListView1, {New ColumnClickEventArgs(4)})
+        GetType(ListView).GetMethod("OnColumnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm.ListView1, {New ColumnClickEventArgs(4)})
+        Dim lpns = frm.ListView1.Items.Cast(Of ListViewItem)().Select(Function(r) r.SubItems(4).Text).ToList()
+        Assert.Equal(lpns.OrderByDescending(Function(c) c), lpns)
+
+        Scan(frm.txtFiltro, "T-02")
+        Assert.Equal({"LPN0080003"}, frm.ListView1.Items.Cast(Of ListViewItem)().Select(Function(r) r.SubItems(4).Text))
+        frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub LpnQueryPagesItsItemsAndPrintsItsLabels()
+        Dim frm As New QueryLpnFrm
+        frm.Show()
+        frm.Refresh()
+        frm.Initialize()
+        Dim query = CType(frm.PanelContainer.Controls(0), CtlQueryLpn)
+        Using d As New Dialogs()
+            frm.MenuItem2.PerformClick()
+            Assert.StartsWith("PAL-002", d.Messages.Single())
+            Scan(query.TextBoxCodigo, "LPN0080018")
+            Assert.Equal("S3-1-1", query.lblUbicacion.Text)
+            Assert.Equal("1 al 20 de 22", query.LblRange.Text)
+            query.BtnNextRange.PerformClick()
+            Assert.Equal("21 al 22 de 22", query.LblRange.Text)
+            frm.MenuItem2.PerformClick()
+            Assert.Single(d.Messages)
+        End Using
+        frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub SerialQueryFindsTheLineHoldingTheSerial()
+        _QueryInventoryBySerialFrm = New QuerySerialFrm
+        _QueryInventoryBySerialFrm.Show()
+        _QueryInventoryBySerialFrm.Refresh()
+        _QueryInventoryBySerialFrm.Initialize()
+        Dim frm = _QueryInventoryBySerialFrm
+        Using d As New Dialogs()
+            Scan(frm.TxtSerial, "SER-8102")
+            Dim rows = CType(frm.dtgResultado.DataSource, DataTable).Rows
+            Assert.Equal(1, rows.Count)
+            Assert.Equal({"LPN0080017", "S1-1-2", "SK-900"}, {rows(0)("LPN"), rows(0)("Ubicacion"), rows(0)("Sku")})
+            Scan(frm.TxtSerial, "SER-0000")
+            Assert.Equal(0, rows.Count)
+            Assert.Single(d.Messages)
+        End Using
+        frm.Close()
+        _QueryInventoryBySerialFrm = Nothing
+    End Sub
+
+    <Fact>
+    Public Sub LpnItemDetailShowsTheLineFromTheTransactionPanel()
+        Dim frm As New TransactionLpnFrm
+        frm.Show()
+        frm.Initialize()
+        Scan(frm.TxtLpnSrc, "LPN0080001")
+        WaitFor(Function() PanelQty(frm.PnlDetailSrc, "SK-520") IsNot Nothing)
+        Dim panel = frm.PnlDetailSrc.Controls.OfType(Of Panel)().First(Function(p) p.Controls("ItemInfoCodeLblValue").Text = "SK-520")
+        OpenMenu(panel)
+        panel.ContextMenu.MenuItems(0).PerformClick()
+        Dim detail = _QueryViewDetailSkuFrm
+        Assert.Equal({"LPN0080001", "SK-520", "Arandela 5 mm", "1000", "A-01"},
+                     {detail.LblLpnValue.Text, detail.LblSkuValue.Text, detail.TxtDescriptionValue.Text, detail.LblQuantityValue.Text, detail.LblLotValue.Text})
+        Assert.False(detail.PnlSerial.Visible)
+        detail.Close()
+        frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub OpenInterfaceReopensTheDestinationLpn()
+        Dim frm As New TransactionLpnFrm
+        frm.Show()
+        frm.Initialize()
+        Assert.Equal("CI", Lpn("LPN0080002").LpnInterface)
+        Using d As New Dialogs(DialogResult.Yes)
+            ScanDestination(frm, "LPN0080002")
+            frm.BtnInterfaceDst.PerformClick()
+            Assert.Equal({Lang.LpnOIAlert, Lang.LpnDoItOIAlert}, d.Messages)
+        End Using
+        Assert.Equal("OI", Lpn("LPN0080002").LpnInterface)
+        frm.Close()
+    End Sub
+
+#End Region
+
+#Region "Rules"
+
+    <Fact>
+    Public Sub RackLabelsMakeTheLocationCodeInEitherOrder()
+        For Each code In {"S1-2-1", "(91)4", "A12-03-1(91)05"}
+            Assert.True(LocationInputControl.IsRackPositionCode(code))
+            Assert.True(InputBoxLocationFrm.IsRackPositionCode(code))
+        Next
+        For Each code In {"SR-01", "S1-2-0", "S1"}
+            Assert.False(LocationInputControl.IsRackPositionCode(code))
+            Assert.False(InputBoxLocationFrm.IsRackPositionCode(code))
+        Next
+
+        Dim control As New LocationInputControl
+        control.AllowRackPosition = True
+        Scan(control.TxtInput, "(91)2")
+        Scan(control.TxtInput, "(91)2S1-1-1")
+        Assert.Equal("S1-1-2", control.LocationCode)
+        Scan(control.TxtInput, "S2-1-2")
+        Scan(control.TxtInput, "S2-1-2(91)1")
+        Assert.Equal("S2-1-1-2", control.LocationCode)
+
+        Dim found As New List(Of VlyLocationsVo1SDO)
+        Using d As New Dialogs()
+            d.OnForm(RackLabels("S2-1-2", "(91)1"))
+            found.Add(New InputBoxLocationFrm("", True, False, False).ShowDialog())
+            d.OnForm(Of InputBoxLocationFrm)(Sub(f) Scan(f.TxtInput, "SR-01"))
+            found.Add(New InputBoxLocationFrm("", True, False, False).ShowDialog())
+            d.OnForm(Of InputBoxLocationFrm)(Later(Of InputBoxLocationFrm)(Sub(f)
+                                                 Scan(f.TxtInput, "S1-1-1")
+                                                 Scan(f.TxtInput, "S1-1-1S1-1-1")
+                                                 f.Cancel_Button.PerformClick()
+                                             End Sub))
+            found.Add(New InputBoxLocationFrm("", True, False, False).ShowDialog())
+            Assert.Equal({Lang.InputBoxLocationFrmRcp2NotMatchAlert}, d.Messages)
+        End Using
+        Assert.Equal({80006L, 80008L}, found.Take(2).Select(Function(l) l.LocReference.Value))
+        Assert.Equal("P", found(1).LocType)
+        Assert.Null(found(2))
+    End Sub
+
+#End Region
+
+End Class
