@@ -65,6 +65,15 @@ Public Class ServiceApplication
         'Actualizar base sqlite en caso de no existir,
         Excepciones.InitExcepciones()
 
+        ' Sort state of the result-set lists, in the order their rows are added: list column,
+        ' column name, "ASC"/"DESC" ("" when unsorted) and click order. OptionsFrm runs this again.
+        If _Definitions.dtOrdenamiento.Columns.Count = 0 Then
+            _Definitions.dtOrdenamiento.Columns.Add("idcolumna", GetType(Integer))
+            _Definitions.dtOrdenamiento.Columns.Add("nombrecolumna", GetType(String))
+            _Definitions.dtOrdenamiento.Columns.Add("ordenamiento", GetType(String))
+            _Definitions.dtOrdenamiento.Columns.Add("orden", GetType(Integer))
+        End If
+
         ' Lets queued UI messages run before the jobs start.
         Application.DoEvents()
 
@@ -205,7 +214,7 @@ Public Class ServiceApplication
 #Region "SendData"
 
     ''' <summary>
-    ''' Marks every pending count with state "S".
+    ''' Sends every pending count to the server, for the signed-in owner and depot, and marks it with state "S".
     ''' </summary>
     Public Sub SendData()
 
@@ -213,11 +222,14 @@ Public Class ServiceApplication
             Dim oLpnID As Long
             'sent counts
             For Each i As TinInventoryCountsEO In ServiceLocal.TinInventoryCountsGetPendingList
+                oLpnID = 0
                 If i.INVC_LPN_ID.HasValue Then
                     oLpnID = i.INVC_LPN_ID.Value
                 End If
-                ' An exception here ends the loop; counts already marked stay "S" and the rest
+                ' An exception here ends the loop; counts already sent stay "S" and the rest
                 ' keep their state until the next call.
+                ServiceRemote.CreateInventoryCount(_Definitions.ctx.TmtOwner.OwnId, _Definitions.ctx.TmtDepot.DptId, i.INVC_TASK_ID, i.INVC_LOCATION_TYPE,
+                    i.INVC_LOCATION_ID, oLpnID, i.INVC_ITEM_ID, i.INVC_QTY, "", "", "", 0, "", 0, "", i.INVC_CREATED_BY, 0)
                 ServiceLocal.InventoryCountChangeState(i.INVC_ID, "S")
             Next
         Catch ex As Exception
