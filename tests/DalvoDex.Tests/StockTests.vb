@@ -149,6 +149,30 @@ Public Class StockTests
         Assert.Equal("S2-1-1-2", Lpn("LPN0080015").LpnLocation)
     End Sub
 
+    <Fact>
+    Public Sub ManualPutawayTakesTheLpnsTaskAndPutsItAtTheChosenLocation()
+        Dim frm As New PutawayRsTaskFrm
+        frm.Show()
+        frm.Refresh()
+        frm.Initialize()
+        Dim query = CType(frm.PnlQueryLpn.Controls(0), CtlQueryLpn)
+        Using d As New Dialogs(DialogResult.OK, DialogResult.Yes)
+            Scan(query.TextBoxCodigo, "LPN0080006")
+            Assert.NotEmpty(frm.LnkLocationValue.Text)
+            Assert.Equal(Color.Red, frm.LnkLocationValue.ForeColor)
+            d.OnForm(RackLabels("S2-1-1", "(91)1"))
+            GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm.LnkLocationValue, {EventArgs.Empty})
+            Assert.Equal("S2-1-1", frm.LnkLocationValue.Text)
+            d.OnForm(RackLabels("S1-1-1", "(91)1"))
+            frm.BtnSelectLocation.PerformClick()
+            frm.MitPutaway.PerformClick()
+            Assert.Equal({Lang.PutawayFrmLocationAlertMessage, Lang.PutawayFrmConfirmQuestionMessage, Lang.PutawayFrmPutawaySuccessfully}, d.Messages)
+        End Using
+        Assert.Equal("S2-1-1", Lpn("LPN0080006").LpnLocation)
+        Assert.False(frm.PnlDetail.Visible)
+        frm.Close()
+    End Sub
+
 #End Region
 
 #Region "Stock movements"
