@@ -193,7 +193,7 @@ Public Class InboundOrderCreateFrm
                 Me.txtDocumento.Text = _InboundOrder.Documento
                 Me.txtFactura.Text = _InboundOrder.Factura
                 Me.txtFechaPedido.Text = _InboundOrder.FechaPedido
-                Me.txtFechaServicio.Text = _InboundOrder.FechaPedido
+                Me.txtFechaServicio.Text = _InboundOrder.FechaServicio
                 Me.txtNotas.Text = _InboundOrder.Notas
                 Me.txtOrdenCompra.Text = _InboundOrder.OrdenCompra
                 Me.txtProveedor.Text = _InboundOrder.Proveedor
@@ -1077,7 +1077,7 @@ Public Class InboundOrderCreateFrm
                     ' IolLot, 8 IolCreatedDate and 9 IolExpiryDate. Quotes in the lot are doubled
                     ' so they stay inside the filter literal. If no row matches, the (0) index
                     ' throws and the calling handler shows the message.
-                    dr = _InboundOrder.dsDetalle.materiales.Select("MaiId = " & ListView1.Items(ListView1.SelectedIndices(0)).SubItems(2).Text & " and IolQaStateId = " & ListView1.Items(ListView1.SelectedIndices(0)).SubItems(5).Text & " and IolLot = '" & ListView1.Items(ListView1.SelectedIndices(0)).SubItems(7).Text.Replace("'", "''") & "' and IolCreatedDate = '" & ListView1.Items(ListView1.SelectedIndices(0)).SubItems(8).Text & "' and IolExpiryDate = '" & ListView1.Items(ListView1.SelectedIndices(0)).SubItems(9).Text & "' ", "")(0)
+                    dr = _InboundOrder.dsDetalle.materiales.Select("MaiId = " & ListView1.Items(ListView1.SelectedIndices(0)).SubItems(2).Text & " and IolQaStateId = " & ListView1.Items(ListView1.SelectedIndices(0)).SubItems(5).Text & " and IsNull(IolLot, '') = '" & ListView1.Items(ListView1.SelectedIndices(0)).SubItems(7).Text.Replace("'", "''") & "' and IsNull(IolCreatedDate, '') = '" & ListView1.Items(ListView1.SelectedIndices(0)).SubItems(8).Text & "' and IsNull(IolExpiryDate, '') = '" & ListView1.Items(ListView1.SelectedIndices(0)).SubItems(9).Text & "' ", "")(0)
                 Else
                     ' Saved lines carry their IolId in subitem 1 and are matched on it alone.
                     dr = _InboundOrder.dsDetalle.materiales.Select("IolId = " & ListView1.Items(ListView1.SelectedIndices(0)).SubItems(1).Text & "", "")(0)

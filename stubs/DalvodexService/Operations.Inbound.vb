@@ -123,7 +123,7 @@ Partial Public Class Operations
                     Function(r) New VmtInboundTaskVo1SDO With {
                         .TskId = Store.Lng(r, "tsk_id"), .TskOwnerId = Store.Lng(r, "tsk_owner_id"), .TskDepotId = Store.Lng(r, "tsk_depot_id"),
                         .TskOrderId = Store.Lng(r, "tsk_order_id"), .TskRefId = Store.Lng(r, "tsk_ref_id"),
-                        .IboId = Store.Lng(r, "ibo_id"), .IboOrder = Store.Str(r, "ibo_order"), .IboOrder2 = Store.Str(r, "ibo_order2"),
+                        .IboId = Store.Lng(r, "ibo_id"), .IboOrder = Store.Str(r, "ibo_order"), .IboOrder2 = Text(r, "ibo_order2"),
                         .IbtDescription = Store.Str(r, "ibt_description"), .TskName = Store.Str(r, "tsk_name"),
                         .TskPriority = Store.Lng(r, "tsk_priority"), .TskState = Store.Str(r, "tsk_state"), .TstName = Store.Str(r, "tsk_state"),
                         .TskUsername = Store.Str(r, "usr_name"), .ElapsedTime = Elapsed(Store.Str(r, "tsk_started_date")),
@@ -163,15 +163,16 @@ Partial Public Class Operations
                     "IFNULL(prv_name, '') LIKE '%' || IFNULL(@p2, '') || '%') ORDER BY ibo_id DESC", findCriteria,
                     Function(r) New VibInboundOrdersVo1SDO With {
                         .IboId = Store.Str(r, "ibo_id"), .IboOwnerId = Store.Lng(r, "ibo_owner_id"), .IboDepotId = Store.Lng(r, "ibo_depot_id"),
-                        .IboOrder = Store.Str(r, "ibo_order"), .IboOrder2 = Store.Str(r, "ibo_order2"),
-                        .IboPurchaseOrder = Store.Str(r, "ibo_purchase_order"), .IboInvoice = Store.Str(r, "ibo_invoice"),
+                        .IboOrder = Store.Str(r, "ibo_order"), .IboOrder2 = Text(r, "ibo_order2"),
+                        .IboPurchaseOrder = Text(r, "ibo_purchase_order"), .IboInvoice = Text(r, "ibo_invoice"),
                         .IboOrderDate = ParseStamp(Store.Str(r, "ibo_order_date")), .IboProviderId = Store.Lng(r, "ibo_provider_id"),
-                        .PrvName = Store.Str(r, "prv_name"), .IboInboundtypeId = Store.Lng(r, "ibo_inboundtype_id"),
-                        .IbtDescription = Store.Str(r, "ibt_description"),
+                        .PrvName = Text(r, "prv_name"), .IboInboundtypeId = Store.Lng(r, "ibo_inboundtype_id"),
+                        .IbtDescription = Text(r, "ibt_description"),
                         .IboServiceDate = If(ParseStamp(Store.Str(r, "ibo_service_date")), ParseStamp(Store.Str(r, "ibo_created_on"))),
-                        .IboNote = Store.Str(r, "ibo_note"), .IboState = Store.Str(r, "ibo_state"), .IosDescription = Store.Str(r, "ios_description"),
+                        .IboNote = Text(r, "ibo_note"), .IboState = Store.Str(r, "ibo_state"), .IosDescription = Text(r, "ios_description"),
                         .IboCreatedBy = Store.Str(r, "ibo_created_by"), .IboCreatedOn = ParseStamp(Store.Str(r, "ibo_created_on")),
-                        .IboModifiedBy = Store.Str(r, "ibo_modified_by"), .IboModifiedOn = ParseStamp(Store.Str(r, "ibo_modified_on")),
+                        .IboModifiedBy = Text(r, "ibo_modified_by"),
+                        .IboModifiedOn = If(ParseStamp(Store.Str(r, "ibo_modified_on")), ParseStamp(Store.Str(r, "ibo_created_on"))),
                         .IboQty = Store.Dec(r, "qty"), .IboQtyCs = Store.Dec(r, "qty_cs"), .IboQtyReceived = Store.Dec(r, "qty_received"),
                         .IboQtyReceivedCs = Store.Dec(r, "qty_received_cs"), .IboLines = Store.Lng(r, "lines")},
                     pOwnerId, pDepotId, If(pCriteria, "").Trim())
@@ -418,6 +419,11 @@ Partial Public Class Operations
 
     Private Function LastId() As Long
         Return _db.Query("SELECT last_insert_rowid()", Function(r) r.GetInt64(0))(0)
+    End Function
+
+    ''' <summary>A text column, "" when empty (the order list copies these into DataRows, which refuse Nothing).</summary>
+    Private Shared Function Text(r As IDataRecord, name As String) As String
+        Return If(Store.Str(r, name), "")
     End Function
 
     Private Shared Function Blank(s As String) As String

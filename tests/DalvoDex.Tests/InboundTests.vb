@@ -456,4 +456,125 @@ Public Class InboundTests
         frm.Hide()
         doc.Close()
     End Sub
+
+    ''' <summary>Runs a dialog's steps from its own modal loop, so the dialogs they open are answered too.</summary>
+    Private Shared Sub Later(ByVal form As Form, ByVal steps As Action)
+        form.BeginInvoke(New MethodInvoker(
+            Sub()
+                Try
+                    steps()
+                Catch ex As Exception
+                    Console.WriteLine(ex)
+                    form.DialogResult = DialogResult.Abort
+                End Try
+            End Sub))
+    End Sub
+
+    ''' <summary>Opens the inbound orders as Funciones > Ped. Entrada does.</summary>
+    Private Shared Function OpenOrders() As InboundOrderViewFrm
+        Dim view As New InboundOrderViewFrm
+        _BtnInboundOrder = view
+        view.Show()
+        view.Refresh()
+        view.Initialize(New FuntionsMenuFrm)
+        Return view
+    End Function
+
+    Private Shared Function Column(ByVal list As ListView, ByVal index As Integer) As List(Of String)
+        Return list.Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(index).Text).ToList()
+    End Function
+
+    Private Shared Sub Search(ByVal view As InboundOrderViewFrm, ByVal text As String)
+        view.txtCriteria.Text = text
+        PressEnter(view.txtCriteria)
+    End Sub
+
+    <Fact>
+    Public Sub InboundOrdersAreListedNewestFirstAndSearched()
+        Dim view = OpenOrders()
+        Dim docs = Column(view.ListView1, 2)
+        Assert.True(docs.IndexOf("OC-IN-0012") < docs.IndexOf("OC-IN-0001"))
+        Assert.DoesNotContain("OC-IP-0021", docs)
+
+        Search(view, "Molinos")
+        Assert.Equal({"OC-IN-0012", "OC-IN-0008", "OC-IN-0004"}, Column(view.ListView1, 2))
+        Assert.Equal("1 al 3 de 3", view.LblRange.Text)
+        ' Lines, units, and the 100 received on OC-IN-0004.
+        Dim row = view.ListView1.Items(2)
+        Assert.Equal({"1", "500"}, {row.SubItems(6).Text, row.SubItems(7).Text})
+        Assert.Equal(100D, VibInboundOrders(2).IboQtyReceived)
+
+        Using d As New Dialogs()
+            Search(view, "ZZZ")
+            Assert.Equal({"No hay datos para el filtro seleccionado"}, d.Messages)
+        End Using
+        view.Close()
+    End Sub
+
+    <Fact>
+    Public Sub AnInboundOrderIsCreatedWithItsLinesAndCanThenBeReceived()
+        Dim view = OpenOrders()
+        Dim dialogs As New Dialogs(DialogResult.Yes, DialogResult.Yes)
+        dialogs.OnForm(Of InboundOrderCreateFrm)(
+            Sub(f) Later(f,
+                Sub()
+                    f.txtDocumento.Text = "OC-IN-T23"
+                    f.txtOrdenCompra.Text = "PO-T23"
+                    f.cmbTipoEntrada.SelectedValue = 70002L
+                    f.btnProveedor.PerformClick()
+                    Dim page = CType(f.btnAgregar.Parent, TabPage)
+                    CType(page.Parent, TabControl).SelectedTab = page
+                    f.btnAgregar.PerformClick()
+                    f.ListView1.Items(1).Selected = True
+                    f.btnEliminar.PerformClick()
+                    f.MitAceptar.PerformClick()
+                End Sub))
+        dialogs.OnForm(Of InboundOrderProviderFrm)(
+            Sub(f) Later(f,
+                Sub()
+                    f.txtCriteria.Text = "Electronica"
+                    PressEnter(f.txtCriteria)
+                    f.ListView1.Items(0).Selected = True
+                    f.MitAceptar.PerformClick()
+                End Sub))
+        dialogs.OnForm(Of InboundOrderCreateDetailFrm)(
+            Sub(f) Later(f,
+                Sub()
+                    f.txtLpn.Text = "LPN0079023"
+                    For Each line In {"IN-200:4", "CA-100:24", "IN-100:6"}
+                        f.txtSku.Text = line.Split(":"c)(0)
+                        GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.txtSku, {New KeyPressEventArgs(ChrW(13))})
+                        f.txtCantidad.Text = line.Split(":"c)(1)
+                        f.MitAceptar.PerformClick()
+                    Next
+                    f.MitAtras.PerformClick()
+                End Sub))
+        Using dialogs
+            view.MitAgregar.PerformClick()
+            Assert.Matches("^Pedido No \d+ guardado con exito$", dialogs.Messages.Last())
+        End Using
+
+        Dim order = VibInboundOrders(0)
+        Assert.Equal("OC-IN-T23", order.IboOrder)
+        Assert.Equal("Electronica Andina", order.PrvName)
+        Assert.Equal("Importacion", order.IbtDescription)
+        Assert.Equal(2L, order.IboLines)
+        Assert.Equal(10D, order.IboQty)
+        Assert.Equal("OC-IN-T23", view.ListView1.Items(0).SubItems(2).Text)
+
+        ' Its receiving task is in the list, and its lines can be received.
+        Dim task = ServiceMobile.VmtTasksVo1GetList(0, 100, AndinaOwner, CaliDepot, "admin", "IB").Single(Function(t) t.TskName = "Recepcion OC-IN-T23")
+        Assert.Equal(CDec(order.IboId), task.TskOrderId)
+        Dim frm = Receive(task.TskId)
+        frm.TxtLpn.Text = "LPN0079023"
+        frm.TxtCodigo.Text = "IN-100"
+        PressEnter(frm.TxtCodigo)
+        Assert.Equal("6", frm.txtInboundQty.Text)
+        frm.txtInboundQty.Text = "5"
+        Save(frm, "Entrada guardada con exito")
+        Assert.Equal(5D, Received(CLng(order.IboId), "IN-100"))
+        frm.Hide()
+        _TasksFrm.Close()
+        view.Close()
+    End Sub
 End Class
