@@ -119,9 +119,8 @@ Public Class PickingOrderLineWcAsignLpnFrm
         Try
             Cursor.Current = Cursors.WaitCursor
             strLoactionType = "U"
-            ' The location type and id are fixed here, so every search queries the same location
-            ' whatever line is shown.
-            lnLocationId = 51749
+            ' The stock listed is that of the shown line's location.
+            lnLocationId = _Definitions.ServiceMobile.findVlyLocationsVo1ByCodeCriteria(PickingLine.LpnLocation, _Definitions.ctx.TmtDepot.DptId).LocReference
             ' The reply is a string array. Item 0 is the total row count, item 1 holds the
             ' "|"-separated headers, and each later item is one "|"-separated data row. Skip is
             ' 1-based.

@@ -210,6 +210,11 @@ Public Class PickingTests
 
         Dim lines = ServiceMobile.VobPickingTasklinesVo1ByTask(90026, 0, 5)
         Assert.Equal({"LPN0090027:6", "LPN0090011:4"}, lines.Select(Function(l) l.LpnCode & ":" & l.TplQty.Value.ToString("0")))
+
+        ' Reasignar lists the stock at the line's own location.
+        Dim reassign As New PickingOrderLineWcAsignLpnFrm
+        reassign.Initialize(task, ServiceMobile.TobPickingTasksVOCriteriaByKey(task.TskOrderId), "0", ServiceMobile.VobPickingTasklinesVo2ByLine(90026, 90026), True)
+        Assert.Contains(reassign.ListView1.Items.Cast(Of ListViewItem)(), Function(i) i.SubItems.Cast(Of ListViewItem.ListViewSubItem)().Any(Function(c) c.Text = "LPN0090027"))
     End Sub
 
     <Fact>
