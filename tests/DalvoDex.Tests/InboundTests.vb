@@ -577,4 +577,33 @@ Public Class InboundTests
         _TasksFrm.Close()
         view.Close()
     End Sub
+
+    <Fact>
+    Public Sub AnInboundOrderIsEditedWithItsLinesKept()
+        _InboundOrderCreateFrm = Nothing
+        Dim view = OpenOrders()
+        Search(view, "OC-IN-0006")
+        view.ListView1.Items(0).Selected = True
+        Dim lines As Integer = -1
+        Dim dialogs As New Dialogs(DialogResult.Yes)
+        dialogs.OnForm(Of InboundOrderCreateFrm)(
+            Sub(f) Later(f,
+                Sub()
+                    lines = f.ListView1.Items.Count
+                    Assert.Equal("OC-IN-0006", f.txtDocumento.Text)
+                    Assert.Equal("17/12/2026", f.txtFechaServicio.Text)
+                    f.txtNotas.Text = "Revisado"
+                    f.MitAceptar.PerformClick()
+                End Sub))
+        Using dialogs
+            view.MitEditar.PerformClick()
+            Assert.Equal("Pedido No 70006 guardado con exito", dialogs.Messages.Last())
+        End Using
+        Assert.Equal(1, lines)
+        Dim order = VibInboundOrders.Single()
+        Assert.Equal("Revisado", order.IboNote)
+        Assert.Equal(96D, order.IboQty)
+        Assert.Equal("admin", order.IboModifiedBy)
+        view.Close()
+    End Sub
 End Class
