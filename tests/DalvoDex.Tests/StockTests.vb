@@ -241,9 +241,8 @@ Public Class StockTests
             SelectSourceItem(frm, "80013")
             frm.TxtQtySrc.Text = "5"
             frm.BtnTransaction.PerformClick()
-            WaitFor(Function() PanelQty(frm.PnlDetailDst, "SK-510") = "5")
+            WaitFor(Function() PanelQty(frm.PnlDetailDst, "SK-510") = "5" AndAlso PanelQty(frm.PnlDetailSrc, "SK-510") = "35")
             Assert.Equal("S2-1-1-2", frm.LblLpnLocationDst.Text)
-            Assert.Equal("35", PanelQty(frm.PnlDetailSrc, "SK-510"))
         End Using
         frm.Close()
     End Sub
