@@ -16,17 +16,30 @@ start_service() {
     fi
 }
 
+stop_service() {
+    kill $SERVICE_PID 2>/dev/null || true
+    wait $SERVICE_PID 2>/dev/null || true
+}
+
 case "${1:-}" in
 test)
-    start_service
     RUNNER=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
-    set +e
-    mono "$RUNNER" tests/DalvoDex.Tests/bin/Debug/net48/DalvoDex.Tests.dll -noshadow -xml /tmp/dalvodex-tests.xml
-    RC=$?
-    set -e
-    python3 - <<'PY'
-import xml.etree.ElementTree as ET
-a = ET.parse('/tmp/dalvodex-tests.xml').getroot().find('assembly')
+    XML=$(mktemp --suffix=.xml)
+    # Mono's cairo now and then aborts the whole runner while painting (SIGABRT); then the
+    # tests run once more against a fresh service.
+    for ATTEMPT in 1 2; do
+        start_service
+        set +e
+        mono "$RUNNER" tests/DalvoDex.Tests/bin/Debug/net48/DalvoDex.Tests.dll -noshadow -xml "$XML"
+        RC=$?
+        set -e
+        stop_service
+        [ $RC -lt 128 ] && break
+        echo "test runner aborted (exit $RC), running the tests again"
+    done
+    python3 - "$XML" <<'PY'
+import sys, xml.etree.ElementTree as ET
+a = ET.parse(sys.argv[1]).getroot().find('assembly')
 print("%d passed, %d failed" % (int(a.get('passed')), int(a.get('failed')) + int(a.get('errors', '0'))))
 PY
     exit $RC

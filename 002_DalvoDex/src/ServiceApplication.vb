@@ -65,15 +65,6 @@ Public Class ServiceApplication
         'Actualizar base sqlite en caso de no existir,
         Excepciones.InitExcepciones()
 
-        ' Sort state of the result-set lists, in the order their rows are added: list column,
-        ' column name, "ASC"/"DESC" ("" when unsorted) and click order. OptionsFrm runs this again.
-        If _Definitions.dtOrdenamiento.Columns.Count = 0 Then
-            _Definitions.dtOrdenamiento.Columns.Add("idcolumna", GetType(Integer))
-            _Definitions.dtOrdenamiento.Columns.Add("nombrecolumna", GetType(String))
-            _Definitions.dtOrdenamiento.Columns.Add("ordenamiento", GetType(String))
-            _Definitions.dtOrdenamiento.Columns.Add("orden", GetType(Integer))
-        End If
-
         ' Lets queued UI messages run before the jobs start.
         Application.DoEvents()
 

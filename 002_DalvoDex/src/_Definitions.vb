@@ -110,7 +110,7 @@ Module _Definitions
     Public SchemaInfoSNP As String
 
 	' Sort state of the stock grids, one row per ListView column: position, name, "ASC"/"DESC"/"" and click
-	' order (ConsultaMaterialFrm_Mod, PickingOrderCreateBookingRuleFrm read and write these four columns).
+	' order (ConsultaMaterialFrm_Mod, PickingOrderViewListFrm and PickingOrderCreateBookingRuleFrm use these four columns).
 	Public dtOrdenamiento As DataTable = NewSortTable()
 
     Private Function NewSortTable() As DataTable
