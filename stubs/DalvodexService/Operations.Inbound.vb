@@ -378,15 +378,6 @@ Partial Public Class Operations
         _db.Execute("UPDATE inbound_orders SET ibo_state = 'PR' WHERE ibo_id = (SELECT tib_order_id FROM inbound_tasks WHERE tib_id = @p0) AND ibo_state = 'PE'", tib_id)
     End Sub
 
-    ''' <summary>Opens the LPN (by id) again for receiving on the task.</summary>
-    Public Sub openInboundTaskContainer(tskId As Long, lpnId As Long, uName As String)
-        Dim owners = _db.Query("SELECT 1 FROM lpns JOIN tasks ON tsk_owner_id = lpn_owner_id AND tsk_depot_id = lpn_depot_id " &
-                               "WHERE lpn_id = @p0 AND tsk_id = @p1", Function(r) 1, lpnId, tskId)
-        If owners.Count = 0 Then Throw New Exception(LpnUnknown)
-        _db.Execute("UPDATE lpns SET lpn_state_id = 1, lpn_location_id = NULL WHERE lpn_id = @p0", lpnId)
-        _db.Execute("INSERT OR IGNORE INTO inbound_task_lpns (itl_task_id, itl_lpn_id, itl_username) VALUES (@p0, @p1, @p2)", tskId, lpnId, uName)
-    End Sub
-
     ''' <summary>Closes the LPN (by code, or by id as text) and places it at the location of that type.</summary>
     Public Sub closeInboundTaskContainer(pOwnerId As Long, pDepotId As Long, pTskId As Long, pLpnCode As String, pLocationType As String, pLocationId As Long, pUserName As String)
         Dim code As String = If(pLpnCode, "").Trim()

@@ -151,52 +151,6 @@ Partial Public Class Operations
 
 #End Region
 
-#Region "Picking containers and cases"
-
-    Public Function findTmtCasesVOCriteria(findCriteria As FindCriteria, ownerId As Long, depotId As Long, findControl As FindControl) As TmtCasesVOSDO()
-        Return Page("SELECT * FROM cases WHERE cse_owner_id = @p0 AND cse_depot_id = @p1 ORDER BY cse_code", findCriteria,
-                    Function(r) New TmtCasesVOSDO With {
-                        .CseId = Store.Lng(r, "cse_id").Value, .CseCode = Store.Str(r, "cse_code"), .CseDescription = Store.Str(r, "cse_description"),
-                        .CseType = Store.Str(r, "cse_type"), .CseWidth = Store.Dec(r, "cse_width"), .CseHeight = Store.Dec(r, "cse_height"),
-                        .CseDepth = Store.Dec(r, "cse_depth"),
-                        .CseVolume = Store.Dec(r, "cse_width") * Store.Dec(r, "cse_height") * Store.Dec(r, "cse_depth")},
-                    ownerId, depotId)
-    End Function
-
-    Public Sub openPickingTaskContainer(pickingTaskId As Long, enableCartonization As String, processId As Long, lpnContainerId As Long, uName As String)
-        If _db.Query("SELECT 1 FROM picking_tasks WHERE tpk_id = @p0", Function(r) 1, pickingTaskId).Count = 0 Then Throw New Exception(NoPickingOrders)
-        If _db.Query("SELECT 1 FROM lpns WHERE lpn_id = @p0", Function(r) 1, lpnContainerId).Count = 0 Then Throw New Exception(UnknownLabel)
-        _db.Execute("INSERT INTO picking_containers (pct_pickingtask_id, pct_lpn_id) VALUES (@p0, @p1)", pickingTaskId, lpnContainerId)
-        _db.Execute("UPDATE lpns SET lpn_state_id = 1 WHERE lpn_id = @p0", lpnContainerId)
-    End Sub
-
-    ''' <summary>Closes the task's open container on the LPN and places it at the location.</summary>
-    Public Sub closePickingTaskContainer(pickingTaskId As Long, enableCartonization As String, processId As Long, lpnId As Long, caseTypeId As Long, weight As Decimal, locationType As String, locationId As Long, uName As String)
-        If _db.Query("SELECT 1 FROM locations WHERE loc_id = @p0 AND loc_type = @p1", Function(r) 1, locationId, locationType).Count = 0 Then
-            Throw New Exception(UnknownLocation)
-        End If
-        Dim changed As Integer = _db.Execute("UPDATE picking_containers SET pct_closed = 1, pct_case_id = @p0, pct_weight = @p1 " &
-                                             "WHERE pct_pickingtask_id = @p2 AND pct_lpn_id = @p3 AND pct_closed = 0", caseTypeId, weight, pickingTaskId, lpnId)
-        If changed = 0 Then Throw New Exception(UnknownLabel)
-        _db.Execute("UPDATE lpns SET lpn_state_id = 2, lpn_location_id = @p0 WHERE lpn_id = @p1", locationId, lpnId)
-    End Sub
-
-    Public Function findVobPickingtask_lpns_vo6CriteriaByTask(findCriteria As FindCriteria, pTpkId As Long, pOwnerId As Long, pDepotId As Long, pLpnCode As String, findControl As FindControl) As VobPickingtask_lpns_vo6SDO()
-        Return Page(PickingContainersSql & " ORDER BY pct_id", findCriteria,
-                    Function(r) New VobPickingtask_lpns_vo6SDO With {
-                        .TplPickingtaskId = Store.Lng(r, "pct_pickingtask_id"), .LpnOwnerId = Store.Lng(r, "lpn_owner_id"),
-                        .LpnDepotId = Store.Lng(r, "lpn_depot_id"), .LpnCode = Store.Str(r, "lpn_code"), .LpnLocationType = Store.Str(r, "loc_type"),
-                        .LpnLocationId = Store.Lng(r, "lpn_location_id"), .LpsDescription = Store.Str(r, "lps_description"),
-                        .LpnLocation = Store.Str(r, "loc_code"), .LpnInterface = Store.Str(r, "lpn_interface"), .LpnChilds = Store.Dec(r, "childs")},
-                    pTpkId, pOwnerId, pDepotId, pLpnCode)
-    End Function
-
-    Public Function getVobPickingTaskLpnsVo6RowCount(pTpkId As Long, pLpnCode As String, pOwnerId As Long, pDepotId As Long) As Long
-        Return _db.Query("SELECT COUNT(*) FROM (" & PickingContainersSql & ")", Function(r) r.GetInt64(0), pTpkId, pOwnerId, pDepotId, pLpnCode)(0)
-    End Function
-
-#End Region
-
 #Region "Pallet move tasks"
 
     Public Function findTobPalletTasksVOCriteriaByTask(findCriteria As FindCriteria, taskId As Long, findControl As FindControl) As TobPalletTasksVOSDO()
@@ -384,12 +338,6 @@ Partial Public Class Operations
 
     Private Const ItemUomsSql As String =
         "SELECT item_uoms.*, uom_code, uom_description FROM item_uoms JOIN uoms ON uom_id = itu_uom_id JOIN items ON mai_id = itu_item_id"
-
-    Private Const PickingContainersSql As String =
-        "SELECT pct_pickingtask_id, lpn_owner_id, lpn_depot_id, lpn_code, loc_type, lpn_location_id, lps_description, loc_code, lpn_interface, " &
-        "(SELECT COUNT(*) FROM lpn_items WHERE lpi_lpn_id = lpn_id AND lpi_qty > 0) AS childs FROM picking_containers " &
-        "JOIN lpns ON lpn_id = pct_lpn_id JOIN lpn_states ON lps_id = lpn_state_id LEFT JOIN locations ON loc_id = lpn_location_id " &
-        "WHERE pct_pickingtask_id = @p0 AND lpn_owner_id = @p1 AND lpn_depot_id = @p2 AND (@p3 IS NULL OR @p3 = '' OR lpn_code = @p3)"
 
     ''' <summary>SQL for the next id of this area's run-time range (95001-99999) in a table.</summary>
     Private Shared Function RunTimeId(table As String, column As String) As String

@@ -43,28 +43,6 @@ CREATE TABLE picking_picks (
     ppk_user      TEXT,
     ppk_date      TEXT NOT NULL DEFAULT (datetime('now', 'localtime'))
 );
--- Picking containers opened and closed on a picking task.
-CREATE TABLE picking_containers (
-    pct_id           INTEGER PRIMARY KEY AUTOINCREMENT,
-    pct_pickingtask_id INTEGER NOT NULL REFERENCES picking_tasks (tpk_id),
-    pct_lpn_id       INTEGER NOT NULL REFERENCES lpns (lpn_id),
-    pct_case_id      INTEGER,
-    pct_weight       NUMERIC,
-    pct_closed       INTEGER NOT NULL DEFAULT 0
-);
--- Case (box) types per owner and depot.
-CREATE TABLE cases (
-    cse_id          INTEGER PRIMARY KEY,
-    cse_owner_id    INTEGER NOT NULL REFERENCES owners (own_id),
-    cse_depot_id    INTEGER NOT NULL REFERENCES depots (dpt_id),
-    cse_code        TEXT NOT NULL,
-    cse_description TEXT NOT NULL,
-    cse_type        TEXT,
-    cse_width       NUMERIC,
-    cse_height      NUMERIC,
-    cse_depth       NUMERIC
-);
-
 -- Pallet move tasks: the LPN goes to the destination (confirmPalletTask).
 CREATE TABLE pallet_tasks (
     tpc_id              INTEGER PRIMARY KEY,

@@ -28,12 +28,6 @@ INSERT INTO item_uoms (itu_id, itu_item_id, itu_uom_id, itu_each_value, itu_ean_
     (90005, 5003, 3, 1, NULL, 'Y'),
     (90006, 6001, 1, 1, '7709876500017', 'Y'), (90007, 6001, 2, 10, '17709876500014', 'N');
 
-INSERT INTO cases (cse_id, cse_owner_id, cse_depot_id, cse_code, cse_description, cse_type, cse_width, cse_height, cse_depth) VALUES
-    (90001, 1001, 101, 'CJ-S', 'Caja pequena', 'C', 30, 20, 20),
-    (90002, 1001, 101, 'CJ-M', 'Caja mediana', 'C', 40, 30, 30),
-    (90003, 1001, 101, 'PL-1', 'Estiba', 'P', 120, 150, 100),
-    (90004, 2001, 201, 'CJ-S', 'Caja pequena', 'C', 30, 20, 20);
-
 -- LPNs: 90001-90003 line picking, 90004-90005 pallet picking, 90006-90007 pallet moves,
 -- 90008-90009 and 90012 at the dispatch dock, 90010-90011 replacement stock; 9002x tests.
 INSERT INTO lpns (lpn_id, lpn_code, lpn_owner_id, lpn_depot_id, lpn_state_id, lpn_location_id, lpn_interface) VALUES
