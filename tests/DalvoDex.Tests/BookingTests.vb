@@ -24,10 +24,6 @@ Public Class BookingTests
         Application.DoEvents()
     End Sub
 
-    Private Shared Sub PressEnter(ByVal box As Control)
-        GetType(Control).GetMethod("OnKeyUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(box, {New KeyEventArgs(Keys.Enter)})
-    End Sub
-
     ''' <summary>The line of the order with that SKU, as PickingOrderViewFrm lists it.</summary>
     Private Shared Function Line(ByVal view As PickingOrderViewFrm, ByVal sku As String) As ListViewItem
         Return view.lvItems.Items.Cast(Of ListViewItem)().First(Function(i) i.SubItems(4).Text = sku)
@@ -48,7 +44,7 @@ Public Class BookingTests
         Assert.Equal({"PV-1021", "PV-1022", "PV-1023", "PV-1024"}, list.ListView1.Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(2).Text))
 
         list.txtCriteria.Text = "PV-1002"
-        PressEnter(list.txtCriteria)
+        PressKey(list.txtCriteria)
         list.txtCriteria.Text = "PV-1002"
         Assert.Equal("100002", list.ListView1.Items(0).SubItems(1).Text)
         list.ListView1.Items(0).Selected = True
@@ -81,7 +77,7 @@ Public Class BookingTests
         End Using
         view.Initialize(list, "100002")
         Dim lines = view.lvItems.Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(4).Text & "=" & i.SubItems(7).Text).ToArray()
-        PressEnter(list.txtCriteria)
+        PressKey(list.txtCriteria)
         Assert.Equal({"CA-100=12", "CA-300=0"}, lines)
         Assert.Equal({"12", "En proceso"}, {list.ListView1.Items(0).SubItems(8).Text, list.ListView1.Items(0).SubItems(9).Text})
         Assert.Equal("28", FreeUnits("CA-100", "LPN0100002"))
@@ -155,7 +151,7 @@ Public Class BookingTests
         query.Show()
         query.Initialize(False)
         Ctl(Of TextBox)(query, "txtCodigo").Text = "DP-2001"
-        PressEnter(Ctl(Of TextBox)(query, "txtCodigo"))
+        PressKey(Ctl(Of TextBox)(query, "txtCodigo"))
         Assert.Equal(1, query.dsConsulta.Tables("OutboundOrders").Rows.Count)
         query.MitAbrir.PerformClick()
 
@@ -170,11 +166,11 @@ Public Class BookingTests
         Assert.Equal("LPN0100011", booking.lvItems.Items(0).SubItems(1).Text)
         Assert.Equal("1", booking.txtBooking.Text)
         Using d As New Dialogs()
-            PressEnter(booking.txtBooking)
+            PressKey(booking.txtBooking)
             booking.txtBooking.Text = "1"
-            PressEnter(booking.txtBooking)
+            PressKey(booking.txtBooking)
             booking.txtBooking.Text = "1"
-            PressEnter(booking.txtBooking)
+            PressKey(booking.txtBooking)
             Assert.StartsWith("ENT-018", d.Messages(2))
         End Using
         booking.MIBackForm.PerformClick()

@@ -181,10 +181,6 @@ Public Class InboundTests
         Return _InboundOrderLpnCodeFrm
     End Function
 
-    Private Shared Sub PressEnter(ByVal box As Control)
-        GetType(Control).GetMethod("OnKeyUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(box, {New KeyEventArgs(Keys.Enter)})
-    End Sub
-
     Private Shared Function Attributes(ByVal frm As InboundOrderLpnCodeFrm) As List(Of LanveTec.ComboBoxControl)
         Return frm.PnlDetail.Controls.OfType(Of LanveTec.ComboBoxControl)().ToList()
     End Function
@@ -205,7 +201,7 @@ Public Class InboundTests
         Assert.StartsWith("LPN", lpn)
 
         frm.TxtCodigo.Text = "7701234570011"
-        PressEnter(frm.TxtCodigo)
+        PressKey(frm.TxtCodigo)
         Assert.Equal("IN-100", frm.LblSku.Text)
         Assert.Equal("50", frm.txtInboundQty.Text)
         Dim combos = Attributes(frm)
@@ -229,7 +225,7 @@ Public Class InboundTests
         Using d = New Dialogs(DialogResult.Yes).OnForm(Of InputBoxLocationFrm)(
                 Sub(f)
                     f.TxtInput.Text = "IR-02"
-                    PressEnter(f.TxtInput)
+                    PressKey(f.TxtInput)
                     f.OK_Button.PerformClick()
                 End Sub)
             frm.MitCerrarLpn.PerformClick()
@@ -264,11 +260,11 @@ Public Class InboundTests
                 Sub(f)
                     For Each serial In {"TB-001", "TB-002"}
                         f.TxtSerialNumber.Text = serial
-                        PressEnter(f.TxtSerialNumber)
+                        PressKey(f.TxtSerialNumber)
                     Next
                     f.BtnOk.PerformClick()
                 End Sub)
-            PressEnter(frm.TxtCodigo)
+            PressKey(frm.TxtCodigo)
         End Using
         Assert.Equal("2", frm.txtInboundQty.Text)
         Assert.True(frm.txtInboundQty.ReadOnly)
@@ -277,12 +273,12 @@ Public Class InboundTests
 
         frm.TxtLpn.Text = "LPN0079002"
         frm.TxtCodigo.Text = "IN-100"
-        PressEnter(frm.TxtCodigo)
+        PressKey(frm.TxtCodigo)
         Using d = New Dialogs().OnForm(Of ScanItemCodesFrm)(
                 Sub(f)
                     For Each code In {"IN-100", "IN-100", "IN-100"}
                         f.TxtCodeReader.Text = code
-                        PressEnter(f.TxtCodeReader)
+                        PressKey(f.TxtCodeReader)
                     Next
                     f.BtnOk.PerformClick()
                 End Sub)
@@ -307,7 +303,7 @@ Public Class InboundTests
         frm.TxtLpn.Text = "LPN0079007"
         frm.TxtCodigo.Text = "IN-300"
         Using d = New Dialogs().OnForm(Of RegulatoryInfoFrm)(Sub(f) f.Cancel_Button.PerformClick())
-            PressEnter(frm.TxtCodigo)
+            PressKey(frm.TxtCodigo)
         End Using
         Assert.Equal("", frm.LblSku.Text)
         Assert.Equal("", frm.TxtCodigo.Text)
@@ -318,7 +314,7 @@ Public Class InboundTests
                     notices = f.TxtNotices.Text
                     f.OK_Button.PerformClick()
                 End Sub)
-            PressEnter(frm.TxtCodigo)
+            PressKey(frm.TxtCodigo)
         End Using
         Assert.Contains("- Verificar registro sanitario INVIMA", notices)
         Assert.Contains("- Etiquetar con rotulo de producto inflamable", notices)
@@ -380,12 +376,12 @@ Public Class InboundTests
         Dim frm = Receive(70009)
         frm.TxtCodigo.Text = "XX-999"
         Using d As New Dialogs()
-            PressEnter(frm.TxtCodigo)
+            PressKey(frm.TxtCodigo)
             Assert.Equal({"El código ingresado no existe"}, d.Messages)
         End Using
 
         frm.TxtCodigo.Text = "IN-100"
-        PressEnter(frm.TxtCodigo)
+        PressKey(frm.TxtCodigo)
         Save(frm, "Es necesario ingresar el Lpn")
 
         frm.TxtLpn.Text = "LPN0079009"
@@ -423,7 +419,7 @@ Public Class InboundTests
 
         Dim code = Field(Of TextBox)(doc, "txtCodigo")
         code.Text = "OC-IN-0008"
-        PressEnter(code)
+        PressKey(code)
         Dim row = rows.Rows.Cast(Of DataRow)().Single()
         Assert.Equal(70008.0, row("TskId"))
         Assert.Equal("Muelle de recepcion I2", row("PTF_DESCRIPTION "))
@@ -442,7 +438,7 @@ Public Class InboundTests
 
         frm.TxtLpn.Text = "LPN0079008"
         frm.TxtCodigo.Text = "CA-200"
-        PressEnter(frm.TxtCodigo)
+        PressKey(frm.TxtCodigo)
         Assert.Equal("L2311", frm.TxtLote.Text)
         Assert.Equal("15/11/2026", frm.TxtFechaFabricacion.Text)
         Save(frm, "Entrada guardada con exito")
@@ -486,7 +482,7 @@ Public Class InboundTests
 
     Private Shared Sub Search(ByVal view As InboundOrderViewFrm, ByVal text As String)
         view.txtCriteria.Text = text
-        PressEnter(view.txtCriteria)
+        PressKey(view.txtCriteria)
     End Sub
 
     <Fact>
@@ -533,7 +529,7 @@ Public Class InboundTests
             Sub(f) Later(f,
                 Sub()
                     f.txtCriteria.Text = "Electronica"
-                    PressEnter(f.txtCriteria)
+                    PressKey(f.txtCriteria)
                     f.ListView1.Items(0).Selected = True
                     f.MitAceptar.PerformClick()
                 End Sub))
@@ -568,7 +564,7 @@ Public Class InboundTests
         Dim frm = Receive(task.TskId)
         frm.TxtLpn.Text = "LPN0079023"
         frm.TxtCodigo.Text = "IN-100"
-        PressEnter(frm.TxtCodigo)
+        PressKey(frm.TxtCodigo)
         Assert.Equal("6", frm.txtInboundQty.Text)
         frm.txtInboundQty.Text = "5"
         Save(frm, "Entrada guardada con exito")

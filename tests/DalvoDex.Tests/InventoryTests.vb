@@ -28,10 +28,6 @@ Public Class InventoryTests
         Return If(task Is Nothing, Nothing, task.TskState)
     End Function
 
-    Private Shared Sub Press(ByVal box As Control, ByVal key As Keys)
-        GetType(Control).GetMethod("OnKeyUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(box, {New KeyEventArgs(key)})
-    End Sub
-
     Private Shared Function Skus(ByVal frm As InventoryTask4Frm) As String()
         Return frm.ListView1.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).ToArray()
     End Function
@@ -71,7 +67,7 @@ Public Class InventoryTests
             d.OnForm(Of ScanItemCodesFrm)(Sub(f)
                                               For Each code As String In {"CA-100", "CA-100"}
                                                   f.TxtCodeReader.Text = code
-                                                  Press(f.TxtCodeReader, Keys.Enter)
+                                                  PressKey(f.TxtCodeReader, Keys.Enter)
                                               Next
                                               f.BtnOk.PerformClick()
                                           End Sub)
@@ -143,9 +139,9 @@ Public Class InventoryTests
         add.Initialize(task, frm, "U", 110004, frm.LblTaskLocation.Text)
         add.Show()
         add.TxtLpn.Text = "LPN0110001"
-        Press(add.TxtLpn, Keys.Enter)
+        PressKey(add.TxtLpn, Keys.Enter)
         add.TxtCodigo.Text = "VI-300"
-        Press(add.TxtCodigo, Keys.Enter)
+        PressKey(add.TxtCodigo, Keys.Enter)
         Assert.Equal("Leche en polvo 1 kg", add.TxtDescripcion.Text)
         Assert.True(add.PnlLote.Visible)
         add.txtQty.Text = "3"
@@ -295,7 +291,7 @@ Public Class InventoryTests
             add.Initialize(task, Nothing, "U", 110003, "V1-2-1")
             add.Show()
             add.TxtCodigo.Text = "VI-100"
-            Press(add.TxtCodigo, Keys.Enter)
+            PressKey(add.TxtCodigo, Keys.Enter)
             add.txtQty.Text = "0"
             Using d As New Dialogs()
                 add.MitAceptar.PerformClick()

@@ -35,15 +35,10 @@ Public Class PickingTests
     End Sub
 
     ''' <summary>Raises KeyUp (Enter) on a control, as a scanner's Enter does.</summary>
-    Private Shared Sub PressEnter(ByVal ctl As Control)
-        GetType(Control).GetMethod("OnKeyUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
-            Invoke(ctl, New Object() {New KeyEventArgs(Keys.Enter)})
-    End Sub
-
     Private Shared Function ScanLocation(ByVal code As String) As Action(Of InputBoxLocationFrm)
         Return Sub(f)
                    f.TxtInput.Text = code
-                   PressEnter(f.TxtInput)
+                   PressKey(f.TxtInput)
                End Sub
     End Function
 
@@ -178,7 +173,7 @@ Public Class PickingTests
             d.OnForm(Of InboundOrderSerialNumbersFrm)(Sub(f)
                                                            For Each serial In {"SN-K10", "SN-K12"}
                                                                f.TxtSerialNumber.Text = serial
-                                                               PressEnter(f.TxtSerialNumber)
+                                                               PressKey(f.TxtSerialNumber)
                                                            Next
                                                            f.BtnOk.PerformClick()
                                                        End Sub)
@@ -227,7 +222,7 @@ Public Class PickingTests
         ' Another LPN is refused and CONFIRM stays off.
         Using d As New Dialogs()
             frm.TxtLpnCode.Text = "LPN0090021"
-            PressEnter(frm.TxtLpnCode)
+            PressKey(frm.TxtLpnCode)
             Pump(Function() d.Messages.Count > 0)
             Assert.Equal({DalvoDex.My.Resources.MobileLang.PalletOrderFrmLpnAlertMessage}, d.Messages)
         End Using
@@ -235,7 +230,7 @@ Public Class PickingTests
 
         Using d As New Dialogs(DialogResult.OK, DialogResult.Yes)
             frm.TxtLpnCode.Text = "LPN0090024"
-            PressEnter(frm.TxtLpnCode)
+            PressKey(frm.TxtLpnCode)
             Pump(Function() d.Messages.Count > 0)
             ' A location other than the task's is refused, then the task's is taken.
             d.OnForm(Of InputBoxLocationFrm)(ScanLocation("KD-01"))
@@ -263,7 +258,7 @@ Public Class PickingTests
         Assert.Equal("0 / 20", frm.LblTaskQtyEa.Text)
 
         frm.TxtLpnCode.Text = "LPN0090025"
-        PressEnter(frm.TxtLpnCode)
+        PressKey(frm.TxtLpnCode)
         Pump(Function() frm.dsConsulta.Tables("materiales").Rows.Count > 0)
         Assert.Equal("15", frm.dsConsulta.Tables("materiales").Rows(0)("Unidades"))
         Using New Dialogs(DialogResult.Yes)
@@ -274,7 +269,7 @@ Public Class PickingTests
 
         ' Only 5 are still needed: an LPN of 8 proposes 5, and 6 is refused.
         frm.TxtLpnCode.Text = "LPN0090026"
-        PressEnter(frm.TxtLpnCode)
+        PressKey(frm.TxtLpnCode)
         Pump(Function() frm.dsConsulta.Tables("materiales").Rows.Count > 0)
         Assert.Equal("5", frm.dsConsulta.Tables("materiales").Rows(0)("Unidades"))
         frm.dsConsulta.Tables("materiales").Rows(0)("Unidades") = "6"
@@ -324,7 +319,7 @@ Public Class PickingTests
         _OutboundOrderFrm.Initialize(task)
         _OutboundOrderFrm.Show()
         _OutboundOrderFrm.TxtLpnCode.Text = "LPN0090012"
-        PressEnter(_OutboundOrderFrm.TxtLpnCode)
+        PressKey(_OutboundOrderFrm.TxtLpnCode)
         Pump(Function() _OutboundOrderFrm.dsConsulta.Tables("materiales").Rows.Count > 0)
 
         Dim frm As New OutboundOrderModifyItemFrm

@@ -20,6 +20,12 @@ Friend Module TestSetup
         End If
     End Sub
 
+    ''' <summary>Raises a key's KeyUp on a control, as a key of the handheld does (Enter unless told).</summary>
+    Sub PressKey(ByVal box As Control, Optional ByVal key As Keys = Keys.Enter)
+        GetType(Control).GetMethod("OnKeyUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+            Invoke(box, New Object() {New KeyEventArgs(key)})
+    End Sub
+
     ''' <summary>Signs in through the login screen's own Login, as its button does.</summary>
     Sub LogIn(ByVal user As String, ByVal password As String)
         UseOutputFolder()
