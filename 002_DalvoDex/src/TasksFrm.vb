@@ -484,7 +484,7 @@ Public Class TasksFrm
             PnlCentralT1.ResumeLayout(False)
             PnlLateralRight3.ResumeLayout(False)
             PnlTaskT.ResumeLayout(False)
-            Me.PnlTasks.ResumeLayout(False)
+            Me.PnlTasks.ResumeLayout(True)
 
 
             ' The CountPanel key is used only to dispose the rows on the next query.

@@ -77,6 +77,8 @@ Public Class InboundTests
         Dim first = Rows(tasks)
         Assert.Equal(5, first.Count)
         Assert.All(first, Sub(p) Assert.Equal("IB", CType(p.Tag, VmtTasksVo1SDO).TskTaskType))
+        ' The rows stand one below the other.
+        Assert.Equal(5, first.Select(Function(p) p.Top).Distinct().Count())
         Dim total As Long = ServiceMobile.getVmTaskVo1RowCount(AndinaOwner, CaliDepot, "admin", "IB")
         Assert.True(total > 5)
         Assert.Equal("1 - 5 de " & total, tasks.LblRangeLpn.Text)
