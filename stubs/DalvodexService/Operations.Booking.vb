@@ -6,11 +6,6 @@ Imports System.Globalization
 Imports DalvoDex.BrireRa
 
 Partial Public Class Operations
-    Private Const NoOrder As String = "OPK-002: No hay ordenes de picking!"
-    Private Const NoLpn As String = "PAL-002: Etiqueta no identificada!"
-    Private Const WrongItem As String = "PRD-002: Producto no identificado!"
-    Private Const TooMuch As String = "ENT-018: La cantidad recibida supera la cantidad total!"
-    Private Const LpnElsewhere As String = "ETQ-004: Etiqueta ya existe!"
 
     ' Units of an LPN item still free: not booked and not picked in place.
     Private Const FreeQty As String =
@@ -165,13 +160,13 @@ Partial Public Class Operations
         Dim qty As Decimal = CDec(pQty)
         Dim booked As Decimal = _db.Query("SELECT " & BookedQty & " FROM outbound_orderlines WHERE ool_id = @p0",
                                           Function(r) Convert.ToDecimal(r(0)), pOolId)(0)
-        If qty <= 0 OrElse qty > lpi("free") OrElse booked + qty > line("qty") Then Throw New Exception(TooMuch)
+        If qty <= 0 OrElse qty > lpi("free") OrElse booked + qty > line("qty") Then Throw New Exception(QtyOverTotal)
         Dim serials As String = Nothing
         If Not String.IsNullOrEmpty(lpi("serial")) Then
             Dim taken = _db.Query("SELECT lbk_serial FROM bookings WHERE lbk_lpi_id = @p0 AND lbk_serial IS NOT NULL",
                                   Function(r) r.GetString(0), pLpiId).SelectMany(Function(s) s.Split(","c))
             Dim free = CStr(lpi("serial")).Split(","c).Except(taken).ToList()
-            If qty <> Math.Floor(qty) OrElse qty > free.Count Then Throw New Exception(TooMuch)
+            If qty <> Math.Floor(qty) OrElse qty > free.Count Then Throw New Exception(QtyOverTotal)
             serials = String.Join(",", free.Take(CInt(qty)))
         End If
         _db.Execute("INSERT INTO bookings (lbk_ool_id, lbk_lpi_id, lbk_strategy_id, lbk_qty, lbk_serial, lbk_created_by) " &
@@ -187,7 +182,7 @@ Partial Public Class Operations
     End Function
 
     Public Sub deleteBooking(p_lbk_id As Long, uName As String)
-        If RemoveBookings("lbk_id = @p0", p_lbk_id) = 0 Then Throw New Exception(NoOrder)
+        If RemoveBookings("lbk_id = @p0", p_lbk_id) = 0 Then Throw New Exception(NoPickingOrders)
     End Sub
 
     ''' <summary>Removes every booking of the line, which must be of an order of the owner in the depot.</summary>
@@ -212,12 +207,12 @@ Partial Public Class Operations
     ''' </summary>
     Public Sub processPickingLineUfn(pOwnerId As Long, pDepotId As Long, pOboId As Long, pOolId As Long, pItemId As Long, pLpiId As Long, pDstLpnCode As String, pQty As Decimal, uName As String)
         Dim line = OrderLine(pOolId, pOwnerId, pDepotId)
-        If line("order") <> pOboId Then Throw New Exception(NoOrder)
-        If line("item") <> pItemId Then Throw New Exception(WrongItem)
+        If line("order") <> pOboId Then Throw New Exception(NoPickingOrders)
+        If line("item") <> pItemId Then Throw New Exception(ProductUnknown)
         Dim lpi = StockItem(pLpiId, pOwnerId, pDepotId, pItemId)
         Dim picked As Decimal = _db.Query("SELECT " & PickedQty & " FROM outbound_orderlines WHERE ool_id = @p0",
                                           Function(r) Convert.ToDecimal(r(0)), pOolId)(0)
-        If pQty <= 0 OrElse pQty > lpi("free") OrElse picked + pQty > line("qty") Then Throw New Exception(TooMuch)
+        If pQty <= 0 OrElse pQty > lpi("free") OrElse picked + pQty > line("qty") Then Throw New Exception(QtyOverTotal)
 
         Dim dstLpi As Long = pLpiId
         Dim code As String = If(pDstLpnCode, "").Trim()
@@ -230,7 +225,7 @@ Partial Public Class Operations
                 _db.Execute("INSERT INTO lpns (lpn_id, lpn_code, lpn_owner_id, lpn_depot_id, lpn_state_id, lpn_location_id) " &
                             "SELECT @p0, @p1, lpn_owner_id, lpn_depot_id, 1, lpn_location_id FROM lpns WHERE lpn_id = @p2", lpnId, code, lpi("lpn_id"))
             ElseIf lpns(0)(1) <> pOwnerId OrElse lpns(0)(2) <> pDepotId Then
-                Throw New Exception(LpnElsewhere)
+                Throw New Exception(LpnExists)
             Else
                 lpnId = lpns(0)(0)
             End If
@@ -272,7 +267,7 @@ Partial Public Class Operations
         Dim picks = _db.Query("SELECT pko_src_lpi_id, pko_dst_lpi_id, pko_qty FROM picks JOIN outbound_orders ON obo_id = pko_order_id " &
                               "WHERE pko_id = @p0 AND obo_owner_id = @p1 AND obo_depot_id = @p2",
                               Function(r) New Object() {r.GetInt64(0), r.GetInt64(1), Convert.ToDecimal(r(2))}, pPkoId, pOwnerId, pDepotId)
-        If picks.Count = 0 Then Throw New Exception(NoOrder)
+        If picks.Count = 0 Then Throw New Exception(NoPickingOrders)
         Dim src As Long = picks(0)(0), dst As Long = picks(0)(1), qty As Decimal = picks(0)(2)
         _db.Execute("DELETE FROM picks WHERE pko_id = @p0", pPkoId)
         If dst = src Then Return
@@ -294,7 +289,7 @@ Partial Public Class Operations
                                   {"order", r.GetInt64(0)}, {"owner", r.GetInt64(1)}, {"depot", r.GetInt64(2)},
                                   {"item", r.GetInt64(3)}, {"qty", Convert.ToDecimal(r(4))}},
                               oolId, ownerId, depotId)
-        If lines.Count = 0 Then Throw New Exception(NoOrder)
+        If lines.Count = 0 Then Throw New Exception(NoPickingOrders)
         Return lines(0)
     End Function
 
@@ -306,8 +301,8 @@ Partial Public Class Operations
                                   {"item", r.GetInt64(0)}, {"lpn_id", r.GetInt64(1)}, {"lpn_code", r.GetString(2)},
                                   {"serial", Store.Str(r, "lpi_serial")}, {"free", Convert.ToDecimal(r(4))}},
                               lpiId, ownerId, depotId)
-        If items.Count = 0 Then Throw New Exception(NoLpn)
-        If items(0)("item") <> itemId Then Throw New Exception(WrongItem)
+        If items.Count = 0 Then Throw New Exception(LpnUnknown)
+        If items(0)("item") <> itemId Then Throw New Exception(ProductUnknown)
         Return items(0)
     End Function
 

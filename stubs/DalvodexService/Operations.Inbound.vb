@@ -6,12 +6,6 @@ Imports System.Globalization
 Imports DalvoDex.BrireRa
 
 Partial Public Class Operations
-    Private Const ProductUnknown As String = "PRD-002: Producto no identificado!"
-    Private Const LpnUnknown As String = "PAL-002: Etiqueta no identificada!"
-    Private Const LpnExists As String = "ETQ-004: Etiqueta ya existe!"
-    Private Const LocationUnknown As String = "UBC-002: Ubicacion no identificada!"
-    Private Const NoInboundOrders As String = "OET-002: No hay ordenes de entrada!"
-    Private Const OverReceipt As String = "ENT-018: La cantidad recibida supera la cantidad total!"
 
 #Region "Tasks"
 
@@ -214,7 +208,7 @@ Partial Public Class Operations
                 Throw New Exception(ProductUnknown)
             End If
             Dim qty As Decimal = ParseNumber(f(2))
-            If qty <= 0 Then Throw New Exception(OverReceipt)
+            If qty <= 0 Then Throw New Exception(QtyOverTotal)
             Dim qaState As Object = If(f(3).Trim() = "", Nothing, CObj(CLng(ParseNumber(f(3)))))
             lines.Add(New Object() {If(f(0).Trim() = "", 0L, CLng(ParseNumber(f(0)))), itemId, qty, qaState, Blank(f(4)),
                                     DbDate(f(5)), DbDate(f(6)), Blank(f(7))})
@@ -334,7 +328,7 @@ Partial Public Class Operations
                               "WHERE tib_id = @p0 AND iol_item_id = @p1 ORDER BY iol_id",
                               Function(r) New Object() {Store.Lng(r, "iol_id"), CDec(Store.Dec(r, "pending"))}, tib_id, itemId)
         If lines.Count = 0 Then Throw New Exception(ProductUnknown)
-        If qty <= 0 OrElse qty > lines.Sum(Function(l) CDec(l(1))) Then Throw New Exception(OverReceipt)
+        If qty <= 0 OrElse qty > lines.Sum(Function(l) CDec(l(1))) Then Throw New Exception(QtyOverTotal)
         Dim code As String = If(lpnCode, "").Trim()
         If code = String.Empty Then Throw New Exception(LpnUnknown)
 

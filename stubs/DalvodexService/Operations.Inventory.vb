@@ -5,10 +5,6 @@ Imports System.Globalization
 Imports DalvoDex.BrireRa
 
 Partial Public Class Operations
-    Private Const NoInventory As String = "OIG-002: No hay ordenes de inventario!"
-    Private Const InventoryClosed As String = "OIG-011: Orden de inventario no disponible"
-    Private Const TaskIncomplete As String = "TAR-001: Tarea incompleta!"
-    Private Const QtyOverTotal As String = "ENT-018: La cantidad recibida supera la cantidad total!"
 
     ' The 22 headers of the line string ("name,width"); 0-2 are hidden by the client, width 0 hides a column.
     Private Const InvLineHeaders As String =
@@ -71,14 +67,14 @@ Partial Public Class Operations
         Dim invTaskId As Long = CLng(tasks(0)("tsk_ref_id"))
         OpenInventoryTask(invTaskId)
         If _db.Query("SELECT 1 FROM locations WHERE loc_id = @p0 AND loc_depot_id = @p1 AND loc_type = @p2", Function(r) 1, locationId, depotId, locationType).Count = 0 Then
-            Throw New Exception(LocationNotFound)
+            Throw New Exception(LocationUnknown)
         End If
-        If _db.Query("SELECT 1 FROM items WHERE mai_id = @p0 AND mai_owner_id = @p1", Function(r) 1, itemId, ownerId).Count = 0 Then Throw New Exception(ItemNotFound)
+        If _db.Query("SELECT 1 FROM items WHERE mai_id = @p0 AND mai_owner_id = @p1", Function(r) 1, itemId, ownerId).Count = 0 Then Throw New Exception(ProductUnknown)
         If lpnId <> 0 AndAlso _db.Query("SELECT 1 FROM lpns WHERE lpn_id = @p0 AND lpn_owner_id = @p1 AND lpn_depot_id = @p2", Function(r) 1, lpnId, ownerId, depotId).Count = 0 Then
-            Throw New Exception(LpnNotFound)
+            Throw New Exception(LpnUnknown)
         End If
         If lpiId <> 0 AndAlso _db.Query("SELECT 1 FROM lpn_items WHERE lpi_id = @p0 AND lpi_lpn_id = @p1 AND lpi_item_id = @p2", Function(r) 1, lpiId, lpnId, itemId).Count = 0 Then
-            Throw New Exception(LpnNotFound)
+            Throw New Exception(LpnUnknown)
         End If
         _db.Execute("INSERT INTO inventory_counts (invc_inv_task_id, invc_task_id, invc_location_type, invc_location_id, invc_lpn_id, invc_lpi_id, " &
                     "invc_item_id, invc_qty, invc_lot, invc_created_date, invc_expiry_date, invc_weight, invc_serial, invc_qa_state_id, invc_fields, invc_created_by) " &
@@ -115,7 +111,7 @@ Partial Public Class Operations
     ''' <summary>The same, at one location (its id as text).</summary>
     Public Function findVinInventoryCountsVo2ByTextCriteria2(findCriteria As FindCriteria, pInvTaskId As Long, pCriteria As String, pInvLocationId As String, findControl As FindControl) As VinInventoryCountsVo2SDO()
         Dim locationId As Long
-        If Not Long.TryParse(pInvLocationId, NumberStyles.Integer, CultureInfo.InvariantCulture, locationId) Then Throw New Exception(LocationNotFound)
+        If Not Long.TryParse(pInvLocationId, NumberStyles.Integer, CultureInfo.InvariantCulture, locationId) Then Throw New Exception(LocationUnknown)
         Return Page(CountsSql & " ORDER BY invc_id", findCriteria, AddressOf CountVo2, pInvTaskId, If(pCriteria, "").Trim(), locationId)
     End Function
 

@@ -5,12 +5,6 @@ Imports System.Globalization
 Imports DalvoDex.BrireRa
 
 Partial Public Class Operations
-    Private Const NoPickingOrders As String = "OPK-002: No hay ordenes de picking!"
-    Private Const NoPalletOrders As String = "OPC-002: No hay ordenes de paleta completa!"
-    Private Const UnknownLabel As String = "PAL-002: Etiqueta no identificada!"
-    Private Const UnknownLocation As String = "UBC-002: Ubicacion no identificada!"
-    Private Const QtyExceeded As String = "ENT-018: La cantidad recibida supera la cantidad total!"
-    Private Const DispatchIncomplete As String = "TAR-001: Tarea incompleta!"
 
 #Region "Picking tasks"
 
@@ -92,7 +86,7 @@ Partial Public Class Operations
                               pickingTaskLineId, pickingTaskId)
         If lines.Count = 0 Then Throw New Exception(NoPickingOrders)
         Dim line As Object() = lines(0)
-        If qty <= 0 OrElse CDec(line(1)) + qty > CDec(line(0)) OrElse qty > CDec(line(3)) Then Throw New Exception(QtyExceeded)
+        If qty <= 0 OrElse CDec(line(1)) + qty > CDec(line(0)) OrElse qty > CDec(line(3)) Then Throw New Exception(QtyOverTotal)
 
         Dim left As String = If(TypeOf line(4) Is String, CStr(line(4)), Nothing)
         If Not String.IsNullOrEmpty(serials) AndAlso left IsNot Nothing Then
@@ -137,7 +131,7 @@ Partial Public Class Operations
         If lines.Count = 0 Then Throw New Exception(NoPickingOrders)
         Dim targets = CheckTargets(targetData, ownerId, depotId, CLng(lines(0)(3)))
         Dim total As Decimal = targets.Sum(Function(t) t.Value)
-        If CDec(lines(0)(1)) - total < CDec(lines(0)(2)) Then Throw New Exception(QtyExceeded)
+        If CDec(lines(0)(1)) - total < CDec(lines(0)(2)) Then Throw New Exception(QtyOverTotal)
 
         _db.Execute("UPDATE picking_task_lines SET tpl_qty = tpl_qty - @p0 WHERE tpl_id = @p1", total, tplId)
         For Each t In targets
@@ -171,11 +165,11 @@ Partial Public Class Operations
                               Function(r) New Object() {r.GetInt64(0), r(1)}, palletTaskId)
         If tasks.Count = 0 Then Throw New Exception(NoPalletOrders)
         If _db.Query("SELECT 1 FROM locations WHERE loc_id = @p0 AND loc_type = @p1 AND loc_depot_id = @p2", Function(r) 1,
-                     locationId, locationType, depotId).Count = 0 Then Throw New Exception(UnknownLocation)
-        If Not IsDBNull(tasks(0)(1)) AndAlso Convert.ToInt64(tasks(0)(1)) <> locationId Then Throw New Exception(UnknownLocation)
+                     locationId, locationType, depotId).Count = 0 Then Throw New Exception(LocationUnknown)
+        If Not IsDBNull(tasks(0)(1)) AndAlso Convert.ToInt64(tasks(0)(1)) <> locationId Then Throw New Exception(LocationUnknown)
         Dim moved As Integer = _db.Execute("UPDATE lpns SET lpn_location_id = @p0 WHERE lpn_id = @p1 AND lpn_owner_id = @p2 AND lpn_depot_id = @p3",
                                            locationId, tasks(0)(0), ownerId, depotId)
-        If moved = 0 Then Throw New Exception(UnknownLabel)
+        If moved = 0 Then Throw New Exception(LpnUnknown)
         _db.Execute("UPDATE pallet_tasks SET tpc_process_date = @p0, tpc_processed_by = @p1 WHERE tpc_id = @p2", Stamp(Date.Now), uName, palletTaskId)
     End Sub
 
@@ -239,10 +233,10 @@ Partial Public Class Operations
                                   "AND oti_item_id = lpi_item_id) FROM lpn_items JOIN lpns ON lpn_id = lpi_lpn_id " &
                                   "WHERE lpi_id = @p0 AND lpn_owner_id = @p2 AND lpn_depot_id = @p3",
                                   Function(r) New Object() {r.GetInt64(0), r.GetDecimal(1), r(2)}, p.Key, outboundTaskId, ownerId, depotId)
-            If found.Count = 0 OrElse IsDBNull(found(0)(2)) Then Throw New Exception(UnknownLabel)
+            If found.Count = 0 OrElse IsDBNull(found(0)(2)) Then Throw New Exception(LpnUnknown)
             Dim item As Long = CLng(found(0)(0))
             taken(item) = If(taken.ContainsKey(item), taken(item), 0D) + p.Value
-            If p.Value < 0 OrElse p.Value > CDec(found(0)(1)) OrElse taken(item) > Convert.ToDecimal(found(0)(2)) Then Throw New Exception(QtyExceeded)
+            If p.Value < 0 OrElse p.Value > CDec(found(0)(1)) OrElse taken(item) > Convert.ToDecimal(found(0)(2)) Then Throw New Exception(QtyOverTotal)
             items.Add(item)
         Next
         For i As Integer = 0 To pairs.Count - 1
@@ -261,7 +255,7 @@ Partial Public Class Operations
                              "FROM outbound_tasks LEFT JOIN outbound_task_items ON oti_tob_id = tob_id LEFT JOIN items ON mai_id = oti_item_id " &
                              "WHERE tob_task_id = @p0 GROUP BY tob_id",
                              Function(r) r.GetInt64(0) & ";" & Cell(r(1)) & ";" & r.GetInt64(2) & ";" & r.GetInt64(3), pTaskId)
-        If rows.Count = 0 Then Throw New Exception(DispatchIncomplete)
+        If rows.Count = 0 Then Throw New Exception(TaskIncomplete)
         Return rows(0)
     End Function
 
@@ -270,7 +264,7 @@ Partial Public Class Operations
         Dim tasks = _db.Query("SELECT tob_task_id FROM outbound_tasks JOIN tasks ON tsk_id = tob_task_id " &
                               "WHERE tob_id = @p0 AND tsk_owner_id = @p1 AND tsk_depot_id = @p2 AND tob_process_date IS NULL",
                               Function(r) r.GetInt64(0), pTobId, ownerId, depotId)
-        If tasks.Count = 0 Then Throw New Exception(DispatchIncomplete)
+        If tasks.Count = 0 Then Throw New Exception(TaskIncomplete)
         _db.Execute("INSERT INTO outbound_dispatches (obd_tob_id, obd_item_id, obd_qty, obd_user) " &
                     "SELECT oti_tob_id, oti_item_id, oti_qty - (SELECT IFNULL(SUM(obd_qty), 0) FROM outbound_dispatches " &
                     "WHERE obd_tob_id = oti_tob_id AND obd_item_id = oti_item_id), @p1 FROM outbound_task_items WHERE oti_tob_id = @p0", pTobId, uName)
@@ -292,9 +286,9 @@ Partial Public Class Operations
         Dim sources = _db.Query("SELECT lpi_item_id, lpi_qty, lpi_lpn_id FROM lpn_items JOIN lpns ON lpn_id = lpi_lpn_id " &
                                 "WHERE lpi_id = @p0 AND lpn_owner_id = @p1 AND lpn_depot_id = @p2",
                                 Function(r) New Object() {r.GetInt64(0), r.GetDecimal(1), r.GetInt64(2)}, sourceLpnItem, ownerId, depotId)
-        If sources.Count = 0 Then Throw New Exception(UnknownLabel)
+        If sources.Count = 0 Then Throw New Exception(LpnUnknown)
         Dim targets = CheckTargets(targetData, ownerId, depotId, CLng(sources(0)(0)))
-        If targets.Sum(Function(t) t.Value) > Math.Min(sourceQty, CDec(sources(0)(1))) Then Throw New Exception(QtyExceeded)
+        If targets.Sum(Function(t) t.Value) > Math.Min(sourceQty, CDec(sources(0)(1))) Then Throw New Exception(QtyOverTotal)
         Dim faulty As Object = _db.Query("SELECT qst_id FROM quality_states WHERE qst_owner_id = @p0 AND qst_name = 'Averiado'",
                                          Function(r) CObj(r.GetInt64(0)), ownerId).FirstOrDefault()
 
@@ -411,7 +405,7 @@ Partial Public Class Operations
             Dim f = part.Split(","c)
             Dim id As Long, qty As Decimal
             If f.Length <> 2 OrElse Not Long.TryParse(f(0).Trim(), id) OrElse
-               Not Decimal.TryParse(f(1).Trim(), NumberStyles.Number, CultureInfo.InvariantCulture, qty) Then Throw New Exception(UnknownLabel)
+               Not Decimal.TryParse(f(1).Trim(), NumberStyles.Number, CultureInfo.InvariantCulture, qty) Then Throw New Exception(LpnUnknown)
             pairs.Add(New KeyValuePair(Of Long, Decimal)(id, qty))
         Next
         Return pairs
@@ -420,12 +414,12 @@ Partial Public Class Operations
     ''' <summary>Target LPN items of a swap: same item, owner and depot, each quantity positive and within its stock.</summary>
     Private Function CheckTargets(targetData As String, ownerId As Long, depotId As Long, itemId As Long) As List(Of KeyValuePair(Of Long, Decimal))
         Dim targets = ParsePairs(targetData)
-        If targets.Count = 0 Then Throw New Exception(UnknownLabel)
+        If targets.Count = 0 Then Throw New Exception(LpnUnknown)
         For Each t In targets
             Dim stock = _db.Query("SELECT lpi_qty FROM lpn_items JOIN lpns ON lpn_id = lpi_lpn_id WHERE lpi_id = @p0 AND lpi_item_id = @p1 " &
                                   "AND lpn_owner_id = @p2 AND lpn_depot_id = @p3", Function(r) r.GetDecimal(0), t.Key, itemId, ownerId, depotId)
-            If stock.Count = 0 Then Throw New Exception(UnknownLabel)
-            If t.Value <= 0 OrElse t.Value > stock(0) Then Throw New Exception(QtyExceeded)
+            If stock.Count = 0 Then Throw New Exception(LpnUnknown)
+            If t.Value <= 0 OrElse t.Value > stock(0) Then Throw New Exception(QtyOverTotal)
         Next
         Return targets
     End Function

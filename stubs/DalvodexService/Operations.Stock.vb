@@ -6,9 +6,6 @@ Imports System.Text.RegularExpressions
 Imports DalvoDex.BrireRa
 
 Partial Public Class Operations
-    Private Const LpnNotFound As String = "PAL-002: Etiqueta no identificada!"
-    Private Const LocationNotFound As String = "UBC-002: Ubicacion no identificada!"
-    Private Const ItemNotFound As String = "PRD-002: Producto no identificado!"
 
     ' Rows of an LPN as findTinLpnByCodeVOCriteria lists them; "Und" is the quantity.
     Private Const LpnItemsSql As String =
@@ -137,7 +134,7 @@ Partial Public Class Operations
     ''' <summary>Reopens the interface of an LPN closed to it ('CI' becomes 'OI').</summary>
     Public Sub lpnOpenInterface(lpnId As Long, uName As String)
         FindUserId(uName)
-        If _db.Execute("UPDATE lpns SET lpn_interface = 'OI' WHERE lpn_id = @p0", lpnId) = 0 Then Throw New Exception(LpnNotFound)
+        If _db.Execute("UPDATE lpns SET lpn_interface = 'OI' WHERE lpn_id = @p0", lpnId) = 0 Then Throw New Exception(LpnUnknown)
     End Sub
 
     ''' <summary>Records a print job of one label per item line of the LPN (the stand-in prints nothing).</summary>
@@ -218,8 +215,8 @@ Partial Public Class Operations
         FindUserId(uName)
         OpenPutaway(putawayTaskId, ownerId, depotId)
         Dim task = _db.Query(PutawayTaskSql, AddressOf Record, putawayTaskId)(0)
-        If CLng(task("pwt_lpn_id")) <> lpnId Then Throw New Exception(LpnNotFound)
-        If task("pwt_location_id") Is Nothing Then Throw New Exception(LocationNotFound)
+        If CLng(task("pwt_lpn_id")) <> lpnId Then Throw New Exception(LpnUnknown)
+        If task("pwt_location_id") Is Nothing Then Throw New Exception(LocationUnknown)
         MoveLpn(lpnId, CLng(task("pwt_location_id")), "PUTAWAY", uName)
         _db.Execute("UPDATE putaway_tasks SET pwt_state = 'C', pwt_modified_by = @p0, pwt_modified_on = datetime('now', 'localtime') WHERE pwt_id = @p1",
                     uName, putawayTaskId)
@@ -256,10 +253,10 @@ Partial Public Class Operations
             Dim found = _db.Query("SELECT lpi_lpn_id FROM lpn_items JOIN lpns ON lpn_id = lpi_lpn_id " &
                                   "WHERE lpi_id = @p0 AND lpn_owner_id = @p1 AND lpn_depot_id = @p2",
                                   Function(r) r.GetInt64(0), CLng(id.Trim()), ownerId, depotId)
-            If found.Count = 0 Then Throw New Exception(LpnNotFound)
+            If found.Count = 0 Then Throw New Exception(LpnUnknown)
             If Not lpns.Contains(found(0)) Then lpns.Add(found(0))
         Next
-        If lpns.Count = 0 Then Throw New Exception(LpnNotFound)
+        If lpns.Count = 0 Then Throw New Exception(LpnUnknown)
         For Each lpn As Long In lpns
             MoveLpn(lpn, locationId, "RELOCATE", uName)
         Next
@@ -290,7 +287,7 @@ Partial Public Class Operations
         FindUserId(uName)
         CheckLpn(ownerId, depotId, dstLpnId)
         CheckLocation(depotId, locationType, locationId)
-        If CheckQuantity(ownerId, depotId, srcLpnitemId, qty) <> srcLpnId Then Throw New Exception(LpnNotFound)
+        If CheckQuantity(ownerId, depotId, srcLpnitemId, qty) <> srcLpnId Then Throw New Exception(LpnUnknown)
         MoveLpn(dstLpnId, locationId, "RELOCATE", uName)
         MoveQuantity(srcLpnitemId, qty, dstLpnId, uName)
     End Sub
@@ -303,7 +300,7 @@ Partial Public Class Operations
     Private Function CheckLpn(ownerId As Long, depotId As Long, lpnId As Long) As String
         Dim codes = _db.Query("SELECT lpn_code FROM lpns WHERE lpn_id = @p0 AND lpn_owner_id = @p1 AND lpn_depot_id = @p2",
                               Function(r) r.GetString(0), lpnId, ownerId, depotId)
-        If codes.Count = 0 Then Throw New Exception(LpnNotFound)
+        If codes.Count = 0 Then Throw New Exception(LpnUnknown)
         Return codes(0)
     End Function
 
@@ -311,7 +308,7 @@ Partial Public Class Operations
     Private Function CheckLocation(depotId As Long, locationType As String, locationId As Long) As String
         Dim codes = _db.Query("SELECT loc_code FROM locations WHERE loc_id = @p0 AND loc_depot_id = @p1 AND loc_type = @p2",
                               Function(r) r.GetString(0), locationId, depotId, locationType)
-        If codes.Count = 0 Then Throw New Exception(LocationNotFound)
+        If codes.Count = 0 Then Throw New Exception(LocationUnknown)
         Return codes(0)
     End Function
 
@@ -322,7 +319,7 @@ Partial Public Class Operations
     Private Function CheckQuantity(ownerId As Long, depotId As Long, lpiId As Long, qty As Decimal) As Long
         Dim rows = _db.Query("SELECT lpi_lpn_id, lpi_qty - lpi_qty_booked AS free FROM lpn_items JOIN lpns ON lpn_id = lpi_lpn_id " &
                              "WHERE lpi_id = @p0 AND lpn_owner_id = @p1 AND lpn_depot_id = @p2", AddressOf Record, lpiId, ownerId, depotId)
-        If rows.Count = 0 Then Throw New Exception(LpnNotFound)
+        If rows.Count = 0 Then Throw New Exception(LpnUnknown)
         Dim free As Decimal = Convert.ToDecimal(rows(0)("free"), CultureInfo.InvariantCulture)
         If qty <= 0 OrElse qty > free Then
             Throw New Exception("ENT-018: La cantidad " & qty.ToString(CultureInfo.InvariantCulture) & " supera la cantidad disponible " &

@@ -7,6 +7,18 @@ Imports DalvoDex.BrireRa
 
 Partial Public Class Operations
     Friend Const NotAuthorized As String = "USR-010: Usuario no autorizado!"
+    ' The other faults the areas raise, with the codes and texts Excepciones.vb maps.
+    Friend Const ProductUnknown As String = "PRD-002: Producto no identificado!"
+    Friend Const LpnUnknown As String = "PAL-002: Etiqueta no identificada!"
+    Friend Const LpnExists As String = "ETQ-004: Etiqueta ya existe!"
+    Friend Const LocationUnknown As String = "UBC-002: Ubicacion no identificada!"
+    Friend Const NoInboundOrders As String = "OET-002: No hay ordenes de entrada!"
+    Friend Const QtyOverTotal As String = "ENT-018: La cantidad recibida supera la cantidad total!"
+    Friend Const NoPickingOrders As String = "OPK-002: No hay ordenes de picking!"
+    Friend Const NoPalletOrders As String = "OPC-002: No hay ordenes de paleta completa!"
+    Friend Const TaskIncomplete As String = "TAR-001: Tarea incompleta!"
+    Friend Const NoInventory As String = "OIG-002: No hay ordenes de inventario!"
+    Friend Const InventoryClosed As String = "OIG-011: Orden de inventario no disponible"
     Private ReadOnly _db As Store
     Private ReadOnly _port As Integer
 
