@@ -221,7 +221,7 @@ Partial Public Class Operations
                                  Function(r) New Long() {r.GetInt64(0), r.GetInt64(1), r.GetInt64(2)}, code)
             Dim lpnId As Long
             If lpns.Count = 0 Then
-                lpnId = NextBookingId("lpns", "lpn_id")
+                lpnId = NextId("lpns", "lpn_id", 109000, 109999)
                 _db.Execute("INSERT INTO lpns (lpn_id, lpn_code, lpn_owner_id, lpn_depot_id, lpn_state_id, lpn_location_id) " &
                             "SELECT @p0, @p1, lpn_owner_id, lpn_depot_id, 1, lpn_location_id FROM lpns WHERE lpn_id = @p2", lpnId, code, lpi("lpn_id"))
             ElseIf lpns(0)(1) <> pOwnerId OrElse lpns(0)(2) <> pDepotId Then
@@ -238,7 +238,7 @@ Partial Public Class Operations
                 dstLpi = same(0)
                 _db.Execute("UPDATE lpn_items SET lpi_qty = lpi_qty + @p0, lpi_modified_on = datetime('now', 'localtime') WHERE lpi_id = @p1", pQty, dstLpi)
             Else
-                dstLpi = NextBookingId("lpn_items", "lpi_id")
+                dstLpi = NextId("lpn_items", "lpi_id", 109000, 109999)
                 _db.Execute("INSERT INTO lpn_items (lpi_id, lpi_lpn_id, lpi_item_id, lpi_qty, lpi_qa_state_id, lpi_lot, lpi_created_date, lpi_expiry_date, lpi_weight) " &
                             "SELECT @p0, @p1, lpi_item_id, @p2, lpi_qa_state_id, lpi_lot, lpi_created_date, lpi_expiry_date, NULL FROM lpn_items WHERE lpi_id = @p3",
                             dstLpi, lpnId, pQty, pLpiId)
@@ -304,12 +304,6 @@ Partial Public Class Operations
         If items.Count = 0 Then Throw New Exception(LpnUnknown)
         If items(0)("item") <> itemId Then Throw New Exception(ProductUnknown)
         Return items(0)
-    End Function
-
-    ''' <summary>The next id of this area's run-time range (109001-109999) in a core table.</summary>
-    Private Function NextBookingId(table As String, column As String) As Long
-        Return _db.Query("SELECT COALESCE(MAX(" & column & "), 109000) + 1 FROM " & table & " WHERE " & column & " BETWEEN 109001 AND 109999",
-                         Function(r) r.GetInt64(0))(0)
     End Function
 
     ''' <summary>

@@ -136,7 +136,7 @@ Partial Public Class Operations
         _db.Execute("UPDATE picking_task_lines SET tpl_qty = tpl_qty - @p0 WHERE tpl_id = @p1", total, tplId)
         For Each t In targets
             _db.Execute("INSERT INTO picking_task_lines (tpl_id, tpl_pickingtask_id, tpl_sequence, tpl_lpnitem_id, tpl_qty) " &
-                        "SELECT " & RunTimeId("picking_task_lines", "tpl_id") & ", @p0, MAX(tpl_sequence) + 1, @p1, @p2 " &
+                        "SELECT " & NextIdSql("picking_task_lines", "tpl_id", 95000, 99999) & ", @p0, MAX(tpl_sequence) + 1, @p1, @p2 " &
                         "FROM picking_task_lines WHERE tpl_pickingtask_id = @p0", lines(0)(0), t.Key, t.Value)
             _db.Execute("INSERT INTO material_swaps (msw_source, msw_target, msw_qty, msw_tpl_id, msw_user) VALUES (@p0, @p1, @p2, @p3, @p4)",
                         lines(0)(4), t.Key, t.Value, tplId, uName)
@@ -294,10 +294,10 @@ Partial Public Class Operations
 
         For Each t In targets
             _db.Execute("INSERT INTO lpn_items (lpi_id, lpi_lpn_id, lpi_item_id, lpi_qty, lpi_qa_state_id, lpi_lot, lpi_created_date, lpi_expiry_date, lpi_serial, lpi_weight) " &
-                        "SELECT " & RunTimeId("lpn_items", "lpi_id") & ", @p0, lpi_item_id, @p1, lpi_qa_state_id, lpi_lot, lpi_created_date, lpi_expiry_date, NULL, NULL " &
+                        "SELECT " & NextIdSql("lpn_items", "lpi_id", 95000, 99999) & ", @p0, lpi_item_id, @p1, lpi_qa_state_id, lpi_lot, lpi_created_date, lpi_expiry_date, NULL, NULL " &
                         "FROM lpn_items WHERE lpi_id = @p2", sources(0)(2), t.Value, t.Key)
             _db.Execute("INSERT INTO lpn_items (lpi_id, lpi_lpn_id, lpi_item_id, lpi_qty, lpi_qa_state_id, lpi_lot, lpi_created_date, lpi_expiry_date) " &
-                        "SELECT " & RunTimeId("lpn_items", "lpi_id") & ", (SELECT lpi_lpn_id FROM lpn_items WHERE lpi_id = @p0), lpi_item_id, @p1, " &
+                        "SELECT " & NextIdSql("lpn_items", "lpi_id", 95000, 99999) & ", (SELECT lpi_lpn_id FROM lpn_items WHERE lpi_id = @p0), lpi_item_id, @p1, " &
                         "IFNULL(@p2, lpi_qa_state_id), lpi_lot, lpi_created_date, lpi_expiry_date FROM lpn_items WHERE lpi_id = @p3",
                         t.Key, t.Value, faulty, sourceLpnItem)
             _db.Execute("UPDATE lpn_items SET lpi_qty = lpi_qty - @p0, lpi_modified_on = datetime('now', 'localtime') WHERE lpi_id IN (@p1, @p2)",
@@ -332,11 +332,6 @@ Partial Public Class Operations
 
     Private Const ItemUomsSql As String =
         "SELECT item_uoms.*, uom_code, uom_description FROM item_uoms JOIN uoms ON uom_id = itu_uom_id JOIN items ON mai_id = itu_item_id"
-
-    ''' <summary>SQL for the next id of this area's run-time range (95001-99999) in a table.</summary>
-    Private Shared Function RunTimeId(table As String, column As String) As String
-        Return "(SELECT COALESCE(MAX(" & column & "), 95000) + 1 FROM " & table & " WHERE " & column & " BETWEEN 95001 AND 99999)"
-    End Function
 
     Private Function PickingCursor(pickingTaskId As Long) As Long?
         Dim rows = _db.Query("SELECT tpk_current_line_id FROM picking_tasks WHERE tpk_id = @p0",

@@ -180,8 +180,8 @@ Partial Public Class Operations
                              AddressOf Record, depotId)
         Dim locId As Object = If(free.Count = 0, Nothing, free(0)("loc_id"))
         Dim locCode As String = If(free.Count = 0, Nothing, CStr(free(0)("loc_code")))
-        Dim pwtId As Long = NextId("putaway_tasks", "pwt_id")
-        Dim taskId As Long = NextId("tasks", "tsk_id")
+        Dim pwtId As Long = NextId("putaway_tasks", "pwt_id", 80000, 89999)
+        Dim taskId As Long = NextId("tasks", "tsk_id", 80000, 89999)
         _db.Execute("INSERT INTO tasks (tsk_id, tsk_owner_id, tsk_depot_id, tsk_task_type, tsk_name, tsk_description, tsk_notes, tsk_order_id, tsk_user_id) " &
                     "VALUES (@p0, @p1, @p2, 'PW', @p3, @p4, @p5, @p6, @p7)",
                     taskId, ownerId, depotId, "Almacenamiento " & taskId, "Ubicar " & code & " en " & locCode, locCode, pwtId, userId)
@@ -357,18 +357,12 @@ Partial Public Class Operations
         Else
             _db.Execute("INSERT INTO lpn_items (lpi_id, lpi_lpn_id, lpi_item_id, lpi_qty, lpi_qa_state_id, lpi_lot, lpi_created_date, " &
                         "lpi_expiry_date, lpi_serial, lpi_weight) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8, @p9)",
-                        NextId("lpn_items", "lpi_id"), dstLpnId, src("lpi_item_id"), qty, src("lpi_qa_state_id"), src("lpi_lot"),
+                        NextId("lpn_items", "lpi_id", 80000, 89999), dstLpnId, src("lpi_item_id"), qty, src("lpi_qa_state_id"), src("lpi_lot"),
                         src("lpi_created_date"), src("lpi_expiry_date"), movedSerials, src("lpi_weight"))
         End If
         _db.Execute("INSERT INTO stock_movements (stm_kind, stm_lpn_id, stm_lpi_id, stm_dst_lpn_id, stm_qty, stm_user) " &
                     "VALUES ('TRANSFER', @p0, @p1, @p2, @p3, @p4)", src("lpi_lpn_id"), lpiId, dstLpnId, qty, uName)
     End Sub
-
-    ''' <summary>The next id of a table within this area's range (80000-89999).</summary>
-    Private Function NextId(table As String, column As String) As Long
-        Return _db.Query("SELECT COALESCE(MAX(" & column & "), 80000) + 1 FROM " & table & " WHERE " & column & " BETWEEN 80000 AND 89999",
-                         Function(r) r.GetInt64(0))(0)
-    End Function
 
     ''' <summary>The LPN of that code, owner and depot with its location code and state, or Nothing.</summary>
     Private Function FindLpn(ownerId As Long, depotId As Long, code As String) As Dictionary(Of String, Object)

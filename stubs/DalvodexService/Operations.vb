@@ -272,6 +272,18 @@ Partial Public Class Operations
         Return If(rows.Count = 0, Nothing, rows.ToArray())
     End Function
 
+    ''' <summary>
+    ''' SQL for the next free id of an area's run-time range (after floor, up to last) in a table, so
+    ''' rows made while running never take ids another area seeds.
+    ''' </summary>
+    Friend Shared Function NextIdSql(table As String, column As String, floor As Long, last As Long) As String
+        Return "(SELECT COALESCE(MAX(" & column & "), " & floor & ") + 1 FROM " & table & " WHERE " & column & " BETWEEN " & floor & " AND " & last & ")"
+    End Function
+
+    Friend Function NextId(table As String, column As String, floor As Long, last As Long) As Long
+        Return _db.Query("SELECT " & NextIdSql(table, column, floor, last), Function(r) r.GetInt64(0))(0)
+    End Function
+
     Friend Shared Function Stamp(d As Date) As String
         Return d.ToString("yyyy-MM-dd HH:mm:ss", CultureInfo.InvariantCulture)
     End Function
