@@ -267,6 +267,7 @@ Public Class BookingOrderDetailFrm
                     If _Definitions._BookingOrderFrm Is Nothing Then _Definitions._BookingOrderFrm = New BookingOrderFrm
                     _Definitions._BookingOrderFrm.Initialize(_RowOrderLines, Me, False)
                     _Definitions._BookingOrderFrm.Show()
+                    _Definitions._BookingOrderFrm.BringToFront()
                 Else
                     MessageBox.Show("Es necesario seleccionar un SKU", "Alerta", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
                 End If

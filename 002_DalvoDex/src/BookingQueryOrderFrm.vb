@@ -376,6 +376,7 @@ Public Class BookingQueryOrderFrm
                     End If
                     _Definitions._BookingOrderDetailFrm.Initialize(RowOrder, Me)
                     _Definitions._BookingOrderDetailFrm.Show()
+                    _Definitions._BookingOrderDetailFrm.BringToFront()
                 Else
                     MessageBox.Show("Es necesario seleccionar un pedido", "Alerta", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
                 End If

@@ -362,6 +362,7 @@ Public Class FuntionsMenuFrm
             _RecepcionTareasPorDocumentoFrm = New RecepcionTareasPorDocumentoFrm
         End If
         _RecepcionTareasPorDocumentoFrm.Show()
+        _RecepcionTareasPorDocumentoFrm.BringToFront()
         _RecepcionTareasPorDocumentoFrm.Refresh()
 
         _RecepcionTareasPorDocumentoFrm.Initialize(False)
@@ -398,6 +399,7 @@ Public Class FuntionsMenuFrm
             _RegulatoryFrm = New RegulatoryCodeFrm
         End If
         _RegulatoryFrm.Show()
+        _RegulatoryFrm.BringToFront()
         _RegulatoryFrm.Refresh()
 
         _RegulatoryFrm.Initialize(Nothing, Me, Nothing)
@@ -434,6 +436,7 @@ Public Class FuntionsMenuFrm
             _BtnBookingFrm = New BookingQueryOrderFrm
         End If
         _BtnBookingFrm.Show()
+        _BtnBookingFrm.BringToFront()
         _BtnBookingFrm.Refresh()
 
         _BtnBookingFrm.Initialize(False)
@@ -470,6 +473,7 @@ Public Class FuntionsMenuFrm
             _BtnInboundOrder = New InboundOrderViewFrm
         End If
         _BtnInboundOrder.Show()
+        _BtnInboundOrder.BringToFront()
         _BtnInboundOrder.Refresh()
 
         _BtnInboundOrder.Initialize(Me)
@@ -506,6 +510,7 @@ Public Class FuntionsMenuFrm
             _BtnPickingOrderViewList = New PickingOrderViewListFrm
         End If
         _BtnPickingOrderViewList.Show()
+        _BtnPickingOrderViewList.BringToFront()
         _BtnPickingOrderViewList.Refresh()
 
         _BtnPickingOrderViewList.Initialize(Me)

@@ -77,6 +77,7 @@ Public Class IndexFrm
             If _MainMenuFrm Is Nothing Then _MainMenuFrm = New MainMenuFrm
             _MainMenuFrm.Initialize()
             _MainMenuFrm.Show()
+            _MainMenuFrm.BringToFront()
             Me.Hide()
         Catch ex As Exception
             Excepciones.Show(ex.Message, MessageBoxButtons.OK, MessageBoxIcon.Error)

@@ -154,6 +154,7 @@ Public Class MainMenuFrm
         ' Clearing the password box keeps the previous entry from reappearing on the login form.
         _Definitions._IndexFrm.TxtPassword.Text = ""
         _Definitions._IndexFrm.Show()
+        _Definitions._IndexFrm.BringToFront()
         Me.Hide()
     End Sub
 

@@ -478,6 +478,7 @@ Public Class OutboundOrderCxSFrm_Mod
             ' With no current row in bsLpnItems this fails and is only logged.
             _Definitions._OutboundOrderModifyItemFrm.Initialize(Task, CType(bsLpnItems.Current, DataRowView).Row, CodeLpn)
             _Definitions._OutboundOrderModifyItemFrm.Show()
+            _Definitions._OutboundOrderModifyItemFrm.BringToFront()
         Catch ex As Exception
             System.Diagnostics.Debug.WriteLine(ex.Message)
         End Try

@@ -497,6 +497,7 @@ Public Class OutboundOrderFrm_Mod
             ' to debug output.
             _Definitions._OutboundOrderModifyItemFrm.Initialize(Me.Task, CType(bsLpnItems.Current, DataRowView).Row, Me.CodeLpn)
             _Definitions._OutboundOrderModifyItemFrm.Show()
+            _Definitions._OutboundOrderModifyItemFrm.BringToFront()
         Catch ex As Exception
             Debug.WriteLine(ex.Message)
         End Try

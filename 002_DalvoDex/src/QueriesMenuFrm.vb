@@ -279,6 +279,7 @@ Public Class QueriesMenuFrm
             _Definitions._ConsultamaterialFrm = New ConsultaMaterialFrm_Mod
         End If
         _Definitions._ConsultamaterialFrm.Show()
+        _Definitions._ConsultamaterialFrm.BringToFront()
         _Definitions._ConsultamaterialFrm.Refresh()
         _Definitions._ConsultamaterialFrm.Initialize()
 
@@ -335,6 +336,7 @@ Public Class QueriesMenuFrm
             _Definitions._QueryInventoryBySerialFrm = New QuerySerialFrm
         End If
         _Definitions._QueryInventoryBySerialFrm.Show()
+        _Definitions._QueryInventoryBySerialFrm.BringToFront()
         _Definitions._QueryInventoryBySerialFrm.Refresh()
         _Definitions._QueryInventoryBySerialFrm.Initialize()
 

@@ -475,6 +475,7 @@ Public Class RecepcionTareasPorDocumentoFrm
                     ' this form as its second argument.
                     _Definitions._InboundOrderLpnCodeFrm.Initialize(task, Me)
                     _Definitions._InboundOrderLpnCodeFrm.Show()
+                    _Definitions._InboundOrderLpnCodeFrm.BringToFront()
                 Else
                     MessageBox.Show("Es necesario seleccionar una tarea", "Alerta", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 End If

@@ -615,6 +615,7 @@ Public Class TasksFrm
 
                     _InboundOrderLpnCodeFrm.Initialize(Task, Me)
                     _InboundOrderLpnCodeFrm.Show()
+                    _InboundOrderLpnCodeFrm.BringToFront()
 
                 Case _Definitions.TaskTypes.PutawayTask
 
@@ -645,6 +646,7 @@ Public Class TasksFrm
 
                         _PalletOrderLineWcFrm.Initialize(Task, PickingOrder)
                         _PalletOrderLineWcFrm.Show()
+                        _PalletOrderLineWcFrm.BringToFront()
 
                     Else
 
@@ -654,6 +656,7 @@ Public Class TasksFrm
 
                         _PickingOrderFrm.Initialize(Task, PickingOrder)
                         _PickingOrderFrm.Show()
+                        _PickingOrderFrm.BringToFront()
 
                     End If
 
@@ -673,6 +676,7 @@ Public Class TasksFrm
 
                         _OutboundOrderFrm.Initialize(Task)
                         _OutboundOrderFrm.Show()
+                        _OutboundOrderFrm.BringToFront()
 
                     ElseIf Task.TskRefId = 2 Then
 
@@ -684,6 +688,7 @@ Public Class TasksFrm
 
                         _OutboundOrderCxSFrm_Mod.Initialize(Task)
                         _OutboundOrderCxSFrm_Mod.Show()
+                        _OutboundOrderCxSFrm_Mod.BringToFront()
 
                     End If
 
@@ -699,6 +704,7 @@ Public Class TasksFrm
 
                     _PalletOrderFrm.Initialize(Task, PalletTaskVO)
                     _PalletOrderFrm.Show()
+                    _PalletOrderFrm.BringToFront()
 
                 Case _Definitions.TaskTypes.PackingTask
 
@@ -718,6 +724,7 @@ Public Class TasksFrm
                         _InventoryTask4Frm.Initialize(Task, True)
 
                         _InventoryTask4Frm.Show()
+                        _InventoryTask4Frm.BringToFront()
 
 
                     Catch ex As Exception
@@ -741,6 +748,7 @@ Public Class TasksFrm
 
                     _InventoryTaskReCountFrm.Initialize(Task)
                     _InventoryTaskReCountFrm.Show()
+                    _InventoryTaskReCountFrm.BringToFront()
 
                 Case _Definitions.TaskTypes.ReplenishTask
 
@@ -752,6 +760,7 @@ Public Class TasksFrm
 
                     _ReplenishTaskFrm.Initialize(Task)
                     _ReplenishTaskFrm.Show()
+                    _ReplenishTaskFrm.BringToFront()
 
                 Case _Definitions.TaskTypes.InventoryTaskCycleCounting
 
@@ -763,6 +772,7 @@ Public Class TasksFrm
 
                     _InventoryTaskCycleCountingFrm.Initialize(Task)
                     _InventoryTaskCycleCountingFrm.Show()
+                    _InventoryTaskCycleCountingFrm.BringToFront()
 
                 Case Else
 
@@ -984,6 +994,7 @@ Public Class TasksFrm
         End If
 
         _QueryLpnFrm.Show()
+        _QueryLpnFrm.BringToFront()
         _QueryLpnFrm.Refresh()
         _QueryLpnFrm.Initialize()
 

@@ -200,6 +200,21 @@ Public Class InventoryTests
     End Sub
 
     <Fact>
+    Public Sub RecountStartedAgainFromTheTaskListComesToTheFront()
+        Dim task = Start(110004)
+        Dim startTask = GetType(TasksFrm).GetMethod("StartTask", BindingFlags.NonPublic Or BindingFlags.Instance)
+        For Each time In {1, 2}
+            startTask.Invoke(_TasksFrm, {task})
+            Assert.True(IsAbove(_InventoryTaskReCountFrm, _TasksFrm))
+            ' Atras pauses the task and brings the list back in front.
+            _InventoryTaskReCountFrm.MitBackForm.PerformClick()
+            Assert.True(IsAbove(_TasksFrm, _InventoryTaskReCountFrm))
+        Next
+        _InventoryTaskReCountFrm.Hide()
+        _TasksFrm.Hide()
+    End Sub
+
+    <Fact>
     Public Sub CycleCountCompletesItsTask()
         Dim task = Start(110007)
         Dim frm As New InventoryTaskCycleCountingFrm

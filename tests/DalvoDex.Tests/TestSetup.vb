@@ -26,6 +26,47 @@ Friend Module TestSetup
             Invoke(box, New Object() {New KeyEventArgs(key)})
     End Sub
 
+    Private Declare Function XOpenDisplay Lib "libX11" (ByVal name As IntPtr) As IntPtr
+    Private Declare Function XCloseDisplay Lib "libX11" (ByVal display As IntPtr) As Integer
+    Private Declare Function XDefaultRootWindow Lib "libX11" (ByVal display As IntPtr) As IntPtr
+    Private Declare Function XQueryTree Lib "libX11" (ByVal display As IntPtr, ByVal window As IntPtr, ByRef root As IntPtr, ByRef parent As IntPtr, ByRef children As IntPtr, ByRef count As Integer) As Integer
+    Private Declare Function XFree Lib "libX11" (ByVal data As IntPtr) As Integer
+
+    ''' <summary>
+    ''' Whether one form's window stands above another's on the X display, as the user sees them:
+    ''' the root window's children, bottom to top, are the forms' top-level windows.
+    ''' </summary>
+    Function IsAbove(ByVal upper As Form, ByVal lower As Form) As Boolean
+        Application.DoEvents()
+        Dim display = XOpenDisplay(IntPtr.Zero)
+        Try
+            Dim root = XDefaultRootWindow(display)
+            Dim stack = Children(display, root)
+            Return stack.IndexOf(TopLevel(display, root, upper.Handle)) > stack.IndexOf(TopLevel(display, root, lower.Handle))
+        Finally
+            XCloseDisplay(display)
+        End Try
+    End Function
+
+    Private Function TopLevel(ByVal display As IntPtr, ByVal root As IntPtr, ByVal window As IntPtr) As IntPtr
+        Dim parent, list As IntPtr, count As Integer
+        Do
+            XQueryTree(display, window, root, parent, list, count)
+            If list <> IntPtr.Zero Then XFree(list)
+            If parent = root Then Return window
+            window = parent
+        Loop
+    End Function
+
+    Private Function Children(ByVal display As IntPtr, ByVal window As IntPtr) As List(Of IntPtr)
+        Dim root, parent, list As IntPtr, count As Integer
+        XQueryTree(display, window, root, parent, list, count)
+        Dim windows(count - 1) As IntPtr
+        If count > 0 Then Runtime.InteropServices.Marshal.Copy(list, windows, 0, count)
+        If list <> IntPtr.Zero Then XFree(list)
+        Return windows.ToList()
+    End Function
+
     ''' <summary>Signs in through the login screen's own Login, as its button does.</summary>
     Sub LogIn(ByVal user As String, ByVal password As String)
         UseOutputFolder()
