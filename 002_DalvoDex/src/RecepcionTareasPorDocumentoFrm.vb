@@ -45,6 +45,7 @@ Public Class RecepcionTareasPorDocumentoFrm
     Dim lnLocationId As Long = 0
     Dim strNombreColumna As String = ""
     Dim RowRecepcion As ConsultaDataSet.recepciontareasRow = Nothing
+    Dim Tarea As VmtInboundTaskVo1SDO()
 
 #End Region
 
@@ -128,7 +129,6 @@ Public Class RecepcionTareasPorDocumentoFrm
             System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
 
             Dim strQuery As String
-            Dim Tarea As VmtInboundTaskVo1SDO()
             Dim strBuscaCodigo As String
 
             ' ponder el campo excluir a 'N'
@@ -445,7 +445,7 @@ Public Class RecepcionTareasPorDocumentoFrm
 
             ' A row counts as selected only while the grid has focus; otherwise the warning is
             ' shown.
-            If Me.dtgResultado.Focused() Then
+            If Me.dtgResultado.ContainsFocus Then
                 RowRecepcion = CType(bsResultado.Current, DataRowView).Row
                 If RowRecepcion IsNot Nothing Then
                     task = New BrireRa.VmtTasksVo1SDO
@@ -457,9 +457,8 @@ Public Class RecepcionTareasPorDocumentoFrm
                     task.TskOwnerId = ctx.TmtOwner.OwnId
                     task.TskState = RowRecepcion.TskState
                     task.TskRefId = RowRecepcion.TskRefId
-                    ' The grid row holds no order id; with 0 the receiving screen opens without the
-                    ' order's line list.
-                    task.TskOrderId = 0
+                    ' The grid row holds no order id; the search result of the same task has it.
+                    task.TskOrderId = Array.Find(Tarea, Function(t) t.TskId = RowRecepcion.TskId).TskOrderId
 
                     ' The task is resumed on the server before the LPN form opens; if this call
                     ' throws, the form is not shown and the error reaches the menu handler.

@@ -427,8 +427,12 @@ Public Class InboundTests
         Assert.Equal("Muelle de recepcion I2", row("PTF_DESCRIPTION "))
         Assert.Equal("1 al 1 de 1", doc.LblRange.Text)
 
+        ' A tap on the row's cell, which gives the focus to the cell's edit box.
         doc.Activate()
-        Field(Of DataGrid)(doc, "dtgResultado").Focus()
+        Dim grid = Field(Of DataGrid)(doc, "dtgResultado")
+        Dim cell = grid.GetCellBounds(0, 0)
+        GetType(Control).GetMethod("OnMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, {New MouseEventArgs(MouseButtons.Left, 1, cell.X + 2, cell.Y + 2, 0)})
+        Assert.False(grid.Focused)
         Using d As New Dialogs()
             doc.MitAbrir.PerformClick()
             Assert.Empty(d.Messages)
@@ -437,6 +441,10 @@ Public Class InboundTests
         Dim frm = _InboundOrderLpnCodeFrm
         Assert.True(frm.Visible)
         Assert.EndsWith("[70008]", frm.LblTitle.Text)
+        ' [*] lists the order's lines.
+        frm.btnFindLpnItems.PerformClick()
+        Assert.Equal({"CA-200"}, frm.lvItems.Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(3).Text))
+        frm.btnCancelItems.PerformClick()
 
         frm.TxtLpn.Text = "LPN0079008"
         frm.TxtCodigo.Text = "CA-200"
@@ -513,6 +521,7 @@ Public Class InboundTests
     Public Sub AnInboundOrderIsCreatedWithItsLinesAndCanThenBeReceived()
         Dim view = OpenOrders()
         Dim dialogs As New Dialogs(DialogResult.Yes, DialogResult.Yes)
+        Dim buttonsShown As Boolean
         dialogs.OnForm(Of InboundOrderCreateFrm)(
             Sub(f) Later(f,
                 Sub()
@@ -522,6 +531,7 @@ Public Class InboundTests
                     f.btnProveedor.PerformClick()
                     Dim page = CType(f.btnAgregar.Parent, TabPage)
                     CType(page.Parent, TabControl).SelectedTab = page
+                    buttonsShown = {f.btnAgregar, f.btnEliminar}.All(Function(b) page.ClientRectangle.Contains(b.Bounds))
                     f.btnAgregar.PerformClick()
                     f.ListView1.Items(1).Selected = True
                     f.btnEliminar.PerformClick()
@@ -551,6 +561,8 @@ Public Class InboundTests
             view.MitAgregar.PerformClick()
             Assert.Matches("^Pedido No \d+ guardado con exito$", dialogs.Messages.Last())
         End Using
+        ' The Detalle page shows its Agregar and Eliminar.
+        Assert.True(buttonsShown)
 
         Dim order = VibInboundOrders(0)
         Assert.Equal("OC-IN-T23", order.IboOrder)
