@@ -247,8 +247,8 @@ Public Class InventoryTask4Frm
                 Me.pbLocationEmty.BringToFront()
             End If
 
-            ' Selecting the first item raises ListView1_SelectedIndexChanged, which loads the unit
-            ' fields that LoadViewForm and MitAceptar use.
+            ' Selecting the first item raises ListView1_SelectedIndexChanged, which loads the first
+            ' record's unit fields.
             If ListView1.Items.Count > 0 Then
                 ListView1.Items(0).Focused = True
                 ListView1.Items(0).Selected = True
@@ -385,24 +385,7 @@ Public Class InventoryTask4Frm
         Try
             If (Me.ListView1.SelectedIndices.Count > 0) Then
 
-                UomHandlingId = Me.ListView1.Items.Item(CType(sender, ListView).SelectedIndices(0)).SubItems(3).Text
-                UomHandlingDescription = Me.ListView1.Items.Item(CType(sender, ListView).SelectedIndices(0)).SubItems(4).Text
-
-                UomInboundId = Me.ListView1.Items.Item(CType(sender, ListView).SelectedIndices(0)).SubItems(5).Text
-                UomInboundDescription = Me.ListView1.Items.Item(CType(sender, ListView).SelectedIndices(0)).SubItems(6).Text
-
-                ' A blank field leaves the previous row's value in place instead of clearing it.
-                If Not String.IsNullOrEmpty(Me.ListView1.Items.Item(CType(sender, ListView).SelectedIndices(0)).SubItems(7).Text) Then
-                    UomInboundEachValue = ListView1.Items.Item(CType(sender, ListView).SelectedIndices(0)).SubItems(7).Text
-                End If
-
-                UomPackingId = Me.ListView1.Items.Item(CType(sender, ListView).SelectedIndices(0)).SubItems(8).Text
-                UomPackingDescription = Me.ListView1.Items.Item(CType(sender, ListView).SelectedIndices(0)).SubItems(9).Text
-
-                ' obteniendo el valor de MaiPackaging
-                If Not String.IsNullOrEmpty(Me.ListView1.Items.Item(CType(sender, ListView).SelectedIndices(0)).SubItems(10).Text) Then
-                    MaiPackaging = Me.ListView1.Items.Item(CType(sender, ListView).SelectedIndices(0)).SubItems(10).Text
-                End If
+                LoadUnits(Me.ListView1.Items.Item(CType(sender, ListView).SelectedIndices(0)))
 
                 ' if solo se muestra la forma 1, if viceversa
                 If UomHandlingId = UomInboundId And UomHandlingId = UomPackingId Then
@@ -435,6 +418,31 @@ Public Class InventoryTask4Frm
         Catch ex As Exception
             MessageBox.Show(ex.Message, My.Resources.MobileLang.AppMsgBoxErrorTitle, MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' Loads the unit fields of one record: its units, the factor of its inbound unit and its
+    ''' packaging.
+    ''' </summary>
+    Private Sub LoadUnits(ByVal item As ListViewItem)
+        UomHandlingId = item.SubItems(3).Text
+        UomHandlingDescription = item.SubItems(4).Text
+
+        UomInboundId = item.SubItems(5).Text
+        UomInboundDescription = item.SubItems(6).Text
+
+        ' A blank field leaves the previous row's value in place instead of clearing it.
+        If Not String.IsNullOrEmpty(item.SubItems(7).Text) Then
+            UomInboundEachValue = item.SubItems(7).Text
+        End If
+
+        UomPackingId = item.SubItems(8).Text
+        UomPackingDescription = item.SubItems(9).Text
+
+        ' obteniendo el valor de MaiPackaging
+        If Not String.IsNullOrEmpty(item.SubItems(10).Text) Then
+            MaiPackaging = item.SubItems(10).Text
+        End If
     End Sub
 
     Private Sub chkLocationEmty_CheckStateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkLocationEmty.CheckedChanged, chkLocationEmptyFrm.CheckedChanged
@@ -810,6 +818,7 @@ Public Class InventoryTask4Frm
 
 
             strValuesFrm = ListView1.Items(index).Tag
+            LoadUnits(ListView1.Items(index))
 
             If Me.pnlForm.Visible Then
                 Me.txtQtyFrm.Focus()
@@ -1026,6 +1035,7 @@ Public Class InventoryTask4Frm
                     Exit Sub
 
             End Select
+            LoadUnits(lvItem)
 
             ' Fields 0, 1, 2, 15, 16, 17, 18 and 21 of the raw record go to CreateInventoryCount,
             ' so every record must carry at least 22 "^" fields.

@@ -59,6 +59,7 @@ Public Class InventoryTaskLocationsFrm
 
 
     Private Sub BackForm_Action()
+        BtnCancel_Click(Me, EventArgs.Empty)
     End Sub
 
 

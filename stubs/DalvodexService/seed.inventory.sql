@@ -55,22 +55,27 @@ INSERT INTO tasks (tsk_id, tsk_owner_id, tsk_depot_id, tsk_task_type, tsk_name, 
     (110007, 1001, 101, 'CC', 'Conteo ciclico prueba', 3, 'Conteo ciclico LPN0110005', 'V2-1-2', NULL, NULL),
     (110008, 1001, 101, 'RP', 'Reabastecer V3-1-2',   2, 'Reabastecimiento VI-100',   'V3-1-2', 110401, NULL),
     (110009, 1001, 101, 'RP', 'Reabastecer prueba',   3, 'Reabastecimiento VI-300',   'V3-1-2', 110402, NULL),
-    (110010, 2001, 201, 'WC', 'Inventario Bogota',    2, 'Conteo Bogota',             'V1-1-1', NULL, 110104);
+    (110010, 2001, 201, 'WC', 'Inventario Bogota',    2, 'Conteo Bogota',             'V1-1-1', NULL, 110104),
+    (110011, 1001, 101, 'WC', 'Inventario prueba V3', 3, 'Conteo de prueba',          'V1-1-1', NULL, 110105);
 
 -- Inventory tasks and their locations: 110101 (task 110001) for a user, 110102 (task 110002) for the count
--- test, 110103 (task 110003) for the unexpected-count test, 110104 (task 110010) in Bogota.
+-- test, 110103 (task 110003) for the unexpected-count test, 110104 (task 110010) in Bogota, 110105 (task 110011)
+-- for the unit test.
 INSERT INTO inventory_tasks (int_id, int_owner_id, int_depot_id, int_description) VALUES
     (110101, 1001, 101, 'Inventario estanterias V1'),
     (110102, 1001, 101, 'Inventario de prueba V1'),
     (110103, 1001, 101, 'Inventario de prueba V2'),
-    (110104, 2001, 201, 'Inventario Bogota V1');
+    (110104, 2001, 201, 'Inventario Bogota V1'),
+    (110105, 1001, 101, 'Inventario de prueba V3');
 INSERT INTO inventory_task_lines (intl_id, intl_inv_task_id, intl_location_id, intl_sequence) VALUES
     (110101, 110101, 110001, 1), (110102, 110101, 110002, 2), (110103, 110101, 110003, 3), (110104, 110101, 110004, 4),
     (110111, 110102, 110001, 1), (110112, 110102, 110002, 2), (110113, 110102, 110004, 3),
     (110121, 110103, 110004, 1), (110122, 110103, 110005, 2),
-    (110131, 110104, 110021, 1);
+    (110131, 110104, 110021, 1),
+    (110141, 110105, 110001, 1);
 
--- Recounts: 110201 (task 110004) for a user, 110202 (task 110005) for the recount test.
+-- Recounts: 110201 (task 110004) for a user and the test that starts it twice, 110202 (task 110005) for the
+-- recount test.
 INSERT INTO inventory_task_recounts (itrc_id, itrc_task_id, itrc_lpi_id) VALUES (110201, 110004, 110006), (110202, 110005, 110007);
 -- Cycle counts: 110301 (task 110006) for a user, 110302 (task 110007) for the cycle count test.
 INSERT INTO cycle_counting_tasks (cyct_id, cyct_task_id, cyct_lpi_id) VALUES (110301, 110006, 110008), (110302, 110007, 110009);

@@ -127,6 +127,41 @@ Public Class InventoryTests
     End Sub
 
     <Fact>
+    Public Sub CountIsConvertedWithTheUnitOfTheRecordCountedAndAtrasClosesTheLocationList()
+        Dim task = Start(110011)
+        ' Initialized before it is shown, as TasksFrm.StartTask does. The form view shows CA-100,
+        ' in boxes of 24.
+        Dim frm As New InventoryTask4Frm
+        frm.Initialize(task, True)
+        frm.Show()
+        frm.txtQtyFrm.Text = "5"
+        Using New Dialogs(DialogResult.Yes)
+            frm.MitAceptar.PerformClick()
+        End Using
+        ' VI-300 comes in boxes of 6, while CA-100 stays the list's selected row.
+        frm.BtnNextRangeLpn.PerformClick()
+        Assert.Equal("VI-300", frm.lblSkuFrm.Text)
+        frm.txtQtyFrm.Text = "2"
+        Using New Dialogs(DialogResult.Yes)
+            frm.MitAceptar.PerformClick()
+        End Using
+        Assert.Equal({"CA-100:120", "VI-300:12"}, Counts(110105, 110001D).Select(Function(c) c.MaiSku & ":" & c.InvcQty.Value.ToString("0")).OrderBy(Function(c) c))
+
+        ' Atras closes the location list as Cancelar does.
+        Dim closed As Boolean
+        Using d As New Dialogs()
+            d.OnForm(Of InventoryTaskLocationsFrm)(Sub(f)
+                                                      f.MitBackForm.PerformClick()
+                                                      closed = f.DialogResult = DialogResult.Cancel
+                                                      f.DialogResult = DialogResult.Cancel
+                                                  End Sub)
+            frm.MitLocationList.PerformClick()
+        End Using
+        Assert.True(closed)
+        frm.Close()
+    End Sub
+
+    <Fact>
     Public Sub UnexpectedCountIsSavedAtTheLocationAndTheCountScreenReloads()
         Dim task = Start(110003)
         Dim frm As New InventoryTask4Frm
