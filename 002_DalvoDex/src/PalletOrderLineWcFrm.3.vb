@@ -231,9 +231,9 @@ Partial Public Class PalletOrderLineWcFrm
             LblTaskPercent.Text = Math.Round(PickingLine.TaskComplete.Value * 100, 2) & " %"
 
             'Validations for manipuate UI
-            If Not boolConfirmLpn Then PnlLpnConfirm.Visible = False
-            If Not boolConfirmSku Then PnlSkuConfirm.Visible = False
-            If Not boolConfirmLocation Then PnlLocationConfirm.Visible = False
+            PnlLpnConfirm.Visible = boolConfirmLpn
+            PnlSkuConfirm.Visible = boolConfirmSku
+            PnlLocationConfirm.Visible = boolConfirmLocation
 
             'Focus according to operation's flow
             If boolConfirmLpn Then

@@ -69,6 +69,13 @@ Public Class PickingTests
 
         Assert.False(IsOpen(90021))
         Assert.Equal("KD-01", ServiceMobile.VinLpnsVo6GetList(AndinaOwner, CaliDepot, "LPN0090023").LpnLocation)
+
+        ' The screen is reused for a task that confirms the SKU too.
+        Dim nextTask = StartTask(90027)
+        frm.Initialize(nextTask, ServiceMobile.TobPickingTasksVOCriteriaByKey(nextTask.TskOrderId))
+        frm.Show()
+        Assert.True(frm.PnlSkuConfirm.Visible)
+        frm.Hide()
         _TasksFrm.Hide()
     End Sub
 
