@@ -284,14 +284,15 @@ Public Class PutawayTaskFrm
     End Sub
 
     Private Sub BackForm_Action(Optional ByVal EndTask As Boolean = False)
-        ' From TasksFrm the pause goes through _TasksFrm.PauseTask. Otherwise it is sent straight
-        ' to the service. EndTask skips the pause in both cases.
+        ' From TasksFrm the pause goes through _TasksFrm.PauseTask, and a finished task refreshes
+        ' the list. Otherwise it is sent straight to the service. EndTask skips the pause in both
+        ' cases.
         If TypeOf Me.ParentForm Is TasksFrm Then
             _TasksFrm.Enabled = False
             _TasksFrm.Show()
             _TasksFrm.Enabled = True
             If EndTask Then
-
+                _TasksFrm.RefreshTasks()
             Else
                 _TasksFrm.PauseTask(Me.Task)
             End If
@@ -481,7 +482,7 @@ Public Class PutawayTaskFrm
         End Try
     End Sub
 
-    Private Sub BtnInterface_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnInterface_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnInterface.Click
         Try
             If Lpn Is Nothing Then
                 Exit Sub

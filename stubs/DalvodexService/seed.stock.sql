@@ -31,7 +31,7 @@ INSERT INTO lpns (lpn_id, lpn_code, lpn_owner_id, lpn_depot_id, lpn_state_id, lp
     (80002, 'LPN0080002', 1001, 101, 2, 80001, 'CI'),    -- stock queries (S1-1-1), closed interface
     (80003, 'LPN0080003', 1001, 101, 2, 80002, NULL),
     (80004, 'LPN0080004', 1001, 101, 2, 80008, NULL),    -- on the reception dock
-    (80005, 'LPN0080005', 1001, 101, 2, 80008, NULL),    -- PW task 80001 (test J30)
+    (80005, 'LPN0080005', 1001, 101, 2, 80008, 'CI'),    -- PW task 80001 (test J30), closed interface
     (80006, 'LPN0080006', 1001, 101, 2, 80008, NULL),    -- manual putaway (test J31)
     (80007, 'LPN0080007', 1001, 101, 2, 80003, NULL),    -- relocate (test J40)
     (80008, 'LPN0080008', 1001, 101, 2, 80004, NULL),    -- transfer source (test J41)

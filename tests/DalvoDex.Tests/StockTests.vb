@@ -60,6 +60,10 @@ Public Class StockTests
         field.SetValue(source.ContextMenu, source)
     End Sub
 
+    Private Shared Function Listed(ByVal tasks As TasksFrm) As IEnumerable(Of VmtTasksVo1SDO)
+        Return tasks.PnlTasks.Controls.OfType(Of Panel)().Select(Function(p) p.Tag).OfType(Of VmtTasksVo1SDO)()
+    End Function
+
     Private Shared Function Lpn(ByVal code As String) As VinLpnsVo6SDO
         Return ServiceMobile.VinLpnsVo6GetList(AndinaOwner, CaliDepot, code)
     End Function
@@ -89,25 +93,35 @@ Public Class StockTests
 #Region "Putaway"
 
     <Fact>
-    Public Sub PutawayTaskPutsTheScannedLpnAtTheTaskLocation()
-        Dim task As New VmtTasksVo1SDO With {.TskId = 80001, .TskOrderId = 80001, .TskTaskType = "PW",
-                                             .TskNotes = "S1-2-1", .TskDescription = "Ubicar LPN0080005 en S1-2-1"}
-        ServiceMobile.TmtTasksResume(task.TskId, ctx.TscUser.UsrName)
-        Dim frm As New PutawayTaskFrm
-        frm.Initialize(task, New Form, Nothing)
-        frm.Show()
-        Using d As New Dialogs(DialogResult.Yes)
+    Public Sub PutawayTaskPutsTheScannedLpnAtTheTaskLocationAndLeavesTheTaskList()
+        ' Started from the task list, as its menu does.
+        Dim tasks As New TasksFrm
+        _TasksFrm = tasks
+        tasks.Show()
+        tasks.Initialize()
+        WaitFor(Function() tasks.CmbTaskType.DataSource IsNot Nothing)
+        tasks.CmbTaskType.SelectedValue = "PW"
+        Dim task = Listed(tasks).Single(Function(t) t.TskId = 80001)
+        GetType(TasksFrm).GetMethod("StartTask", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(tasks, {task})
+        Dim frm = _PutawayTaskFrm
+        Using d As New Dialogs(DialogResult.Yes, DialogResult.OK, DialogResult.Yes)
             d.OnForm(RackLabels("S1-2-1", "(91)1"))
             Scan(frm.TxtLpnCode, "LPN0080005")
             WaitFor(Function() frm.BtnPutaway.Enabled)
             Assert.Equal("SR-01", frm.LblLocationValue.Text)
+            ' The blue CI button reopens the LPN's closed interface.
+            frm.BtnInterface.PerformClick()
+            WaitFor(Function() frm.BtnInterface.Text = "OI")
+            Assert.Equal({Lang.LpnOIAlert, Lang.LpnDoItOIAlert}, d.Messages)
             frm.BtnSelectLocation.PerformClick()
             Assert.Equal("S1-2-1", frm.LblConfirmLocationDstValue.Text)
             frm.BtnPutaway.PerformClick()
-            Assert.Equal(2, d.Messages.Count)
+            Assert.Equal(4, d.Messages.Count)
         End Using
         Assert.True(frm.IsDisposed)
         Assert.Equal("S1-2-1", Lpn("LPN0080005").LpnLocation)
+        Assert.DoesNotContain(Listed(tasks), Function(t) t.TskId = 80001)
+        tasks.Close()
     End Sub
 
     <Fact>
