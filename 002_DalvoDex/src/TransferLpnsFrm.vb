@@ -528,6 +528,8 @@ Public Class TransferLpnsFrm
             ' The grid is bound again at load time to the same data set built in the designer.
             bsResultado.DataSource = dsConsulta
             dtgResultado.DataSource = bsResultado
+            ' Only the quantity box edits the grid. Set after the binding, which builds the grid's rows.
+            dtgResultado.ReadOnly = True
 
         Catch ex As Exception
             Debug.WriteLine(ex.Message)

@@ -463,19 +463,6 @@ Public Class InboundTests
         doc.Close()
     End Sub
 
-    ''' <summary>Runs a dialog's steps from its own modal loop, so the dialogs they open are answered too.</summary>
-    Private Shared Sub Later(ByVal form As Form, ByVal steps As Action)
-        form.BeginInvoke(New MethodInvoker(
-            Sub()
-                Try
-                    steps()
-                Catch ex As Exception
-                    Console.WriteLine(ex)
-                    form.DialogResult = DialogResult.Abort
-                End Try
-            End Sub))
-    End Sub
-
     ''' <summary>Opens the inbound orders as Funciones > Ped. Entrada does.</summary>
     Private Shared Function OpenOrders() As InboundOrderViewFrm
         Dim view As New InboundOrderViewFrm

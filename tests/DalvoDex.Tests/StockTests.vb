@@ -51,7 +51,7 @@ Public Class StockTests
     ''' answer opens are answered in turn.
     ''' </summary>
     Private Shared Function Later(Of T As Form)(ByVal action As Action(Of T)) As Action(Of T)
-        Return Sub(f) f.BeginInvoke(New MethodInvoker(Sub() action(f)))
+        Return Sub(f) TestSetup.Later(f, Sub() action(f))
     End Function
 
     ''' <summary>Gives a panel's context menu its source control, as showing it over the panel does.</summary>
@@ -323,7 +323,14 @@ Public Class StockTests
                                              Scan(f.TxtLpnDst, "LPN0080013")
                                              WaitFor(Function() f.BtnInterfaceDst.Visible)
                                              Assert.Equal("80", f.dsConsulta.Tables("materiales").Rows(0)(4))
-                                             f.dsConsulta.Tables("materiales").Rows(0)(4) = "30"
+                                             ' The quantity goes in through the box over the Cantidad cell, and the
+                                             ' Down key past the last line adds no empty line.
+                                             Dim grid = Find(Of DataGrid)(f, "dtgResultado")
+                                             grid.CurrentCell = New DataGridCell(0, 4)
+                                             f.txtCantidad.Text = "30"
+                                             PressKey(f.txtCantidad)
+                                             GetType(DataGrid).GetMethod("ProcessGridKey", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, {New KeyEventArgs(Keys.Down)})
+                                             Assert.Equal(1, f.dsConsulta.Tables("materiales").Rows.Count)
                                              f.MitAceptar.PerformClick()
                                          End Sub))
             frm.MitTransfer.PerformClick()

@@ -67,6 +67,22 @@ Friend Module TestSetup
         Return windows.ToList()
     End Function
 
+    ''' <summary>
+    ''' Runs a dialog's steps from its own modal loop, so the dialogs they open are answered too; a
+    ''' step that fails closes the dialog (Abort).
+    ''' </summary>
+    Sub Later(ByVal form As Form, ByVal steps As Action)
+        form.BeginInvoke(New MethodInvoker(
+            Sub()
+                Try
+                    steps()
+                Catch ex As Exception
+                    Console.WriteLine(ex)
+                    form.DialogResult = DialogResult.Abort
+                End Try
+            End Sub))
+    End Sub
+
     ''' <summary>Signs in through the login screen's own Login, as its button does.</summary>
     Sub LogIn(ByVal user As String, ByVal password As String)
         UseOutputFolder()
