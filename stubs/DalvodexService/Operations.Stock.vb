@@ -23,11 +23,11 @@ Partial Public Class Operations
 
     ''' <summary>
     ''' String set of an LPN: [0] "id,location|state|code", [1] item-row count, [2] titles, [3...] rows.
-    ''' An LPN not of this owner and depot gives no elements.
+    ''' An LPN not of this owner and depot is refused (PAL-002).
     ''' </summary>
     Public Function findTinLpnByCodeVOCriteria(pOwnerId As Long, pDepotId As Long, pLpnCode As String, pSortExpression As String, pSkip As Long, pTake As Long) As String()
         Dim lpn = FindLpn(pOwnerId, pDepotId, pLpnCode)
-        If lpn Is Nothing Then Return Nothing
+        If lpn Is Nothing Then Throw New Exception(LpnUnknown)
         Dim header As String = lpn("lpn_id") & "," & lpn("loc_code") & "|" & lpn("lps_description") & "|" & lpn("lpn_code")
         Return {header}.Concat(ResultSet(LpnItemsSql, pSortExpression, pSkip, pTake, CLng(lpn("lpn_id")))).ToArray()
     End Function
@@ -131,10 +131,13 @@ Partial Public Class Operations
 
 #Region "LPN interface and labels"
 
-    ''' <summary>Reopens the interface of an LPN closed to it ('CI' becomes 'OI').</summary>
+    ''' <summary>Reopens the interface of an LPN closed to it ('CI' becomes 'OI'); any other LPN is refused.</summary>
     Public Sub lpnOpenInterface(lpnId As Long, uName As String)
         FindUserId(uName)
-        If _db.Execute("UPDATE lpns SET lpn_interface = 'OI' WHERE lpn_id = @p0", lpnId) = 0 Then Throw New Exception(LpnUnknown)
+        Dim interfaces = _db.Query("SELECT COALESCE(lpn_interface, '') FROM lpns WHERE lpn_id = @p0", Function(r) r.GetString(0), lpnId)
+        If interfaces.Count = 0 Then Throw New Exception(LpnUnknown)
+        If interfaces(0) <> "CI" Then Throw New Exception("El contenedor no tiene la interfaz cerrada (" & interfaces(0) & "); no se puede abrir")
+        _db.Execute("UPDATE lpns SET lpn_interface = 'OI' WHERE lpn_id = @p0", lpnId)
     End Sub
 
     ''' <summary>Records a print job of one label per item line of the LPN (the stand-in prints nothing).</summary>

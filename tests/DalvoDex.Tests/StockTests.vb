@@ -229,7 +229,7 @@ Public Class StockTests
             frm.TabControl1.SelectedIndex = 1
             destination.btnBuscarUbicacion.PerformClick()
             frm.BtnRelocation.PerformClick()
-            Assert.Equal({Lang.InputBoxLocationFrmLocationsNotMatchAlert, Lang.RelocateNotValidAlert}, d.Messages)
+            Assert.Equal({"PAL-002: Etiqueta no identificada!", Lang.InputBoxLocationFrmLocationsNotMatchAlert, Lang.RelocateNotValidAlert}, d.Messages)
         End Using
         Assert.Equal(0L, source.ValueMember)
         Assert.Null(destination.ValueMember)
@@ -466,6 +466,12 @@ Public Class StockTests
             Assert.Equal({Lang.LpnOIAlert, Lang.LpnDoItOIAlert}, d.Messages)
         End Using
         Assert.Equal("OI", Lpn("LPN0080002").LpnInterface)
+        ' An LPN whose interface is not closed is refused.
+        Using d As New Dialogs(DialogResult.Yes)
+            frm.BtnInterfaceDst.PerformClick()
+            Assert.Equal(Lang.LpnOIAlert, d.Messages.First())
+            Assert.Contains("no se puede abrir", d.Messages.Last())
+        End Using
         frm.Close()
     End Sub
 
