@@ -256,7 +256,7 @@ Public Class ConsultaMaterialFrm_Mod
                     End If
                 Else
                     pnlFiltro.Visible = False
-
+                    ListView1.Items.Clear()
                 End If
                 If EstimateRowCount > 0 Then
                     If Skip = 1 Then

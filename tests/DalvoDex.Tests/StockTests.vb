@@ -392,6 +392,15 @@ Public Class StockTests
 
         Scan(frm.txtFiltro, "T-02")
         Assert.Equal({"LPN0080003"}, frm.ListView1.Items.Cast(Of ListViewItem)().Select(Function(r) r.SubItems(4).Text))
+
+        ' A search that finds nothing (no SK-510 on dispatch docks) leaves no old rows.
+        Find(Of CheckBox)(frm, "chkUbicacion").Checked = False
+        Find(Of CheckBox)(frm, "chkMuelleSalida").Checked = True
+        Using d As New Dialogs()
+            Scan(Find(Of TextBox)(frm, "txtCodigo"), "SK-510")
+            Assert.Equal({"No se encontro información para el item seleccionado"}, d.Messages)
+        End Using
+        Assert.Empty(frm.ListView1.Items)
         frm.Close()
     End Sub
 
