@@ -89,6 +89,7 @@ Public Class BookingQueryOrderFrm
 
     Private Sub BackForm_Action()
         _Definitions._FuntionsMenuFrm.Show()
+        _Definitions._FuntionsMenuFrm.BringToFront()
         Me.Hide()
     End Sub
 

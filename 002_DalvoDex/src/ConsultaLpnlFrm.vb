@@ -80,6 +80,7 @@ Public Class ConsultaLpnlFrm
 
     Private Sub BackForm_Action()
         _Definitions._QueriesMenuFrm.Show()
+        _Definitions._QueriesMenuFrm.BringToFront()
         Me.Hide()
     End Sub
 

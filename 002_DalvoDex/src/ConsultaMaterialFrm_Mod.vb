@@ -116,6 +116,7 @@ Public Class ConsultaMaterialFrm_Mod
     End Sub
     Private Sub BackForm_Action()
         _QueriesMenuFrm.Show()
+        _QueriesMenuFrm.BringToFront()
         Me.Hide()
     End Sub
     Public Sub Search()

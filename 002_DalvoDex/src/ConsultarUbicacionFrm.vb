@@ -87,6 +87,7 @@ Public Class ConsultarUbicacionFrm
 
     Private Sub BackForm_Action()
         _Definitions._QueriesMenuFrm.Show()
+        _Definitions._QueriesMenuFrm.BringToFront()
         Me.Hide()
     End Sub
 

@@ -53,6 +53,7 @@ Public Class CtlQueryLocation
     End Sub
     Private Sub BackForm_Action()
         _Definitions._QueriesMenuFrm.Show()
+        _Definitions._QueriesMenuFrm.BringToFront()
         Me.Hide()
     End Sub
     Private Sub Search()

@@ -108,6 +108,7 @@ Public Class CtlQueryLpn
     Private Sub BackForm_Action()
         ' The queries menu is shown before this control is hidden.
         _Definitions._QueriesMenuFrm.Show()
+        _Definitions._QueriesMenuFrm.BringToFront()
         Hide()
     End Sub
 

@@ -187,6 +187,7 @@ Public Class FuntionsMenuFrm
     ''' </summary>
     Private Sub BackForm_Action()
         _MainMenuFrm.Show()
+        _MainMenuFrm.BringToFront()
         Me.Hide()
     End Sub
 

@@ -170,6 +170,7 @@ Public Class QueriesMenuFrm
     ''' </summary>
     Private Sub BackForm_Action()
         _Definitions._MainMenuFrm.Show()
+        _Definitions._MainMenuFrm.BringToFront()
         Hide()
     End Sub
 

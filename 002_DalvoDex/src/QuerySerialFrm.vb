@@ -119,6 +119,7 @@ Public Class QuerySerialFrm
     ''' </summary>
     Private Sub MIBackForm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MIBackForm.Click
         _Definitions._QueriesMenuFrm.Show()
+        _Definitions._QueriesMenuFrm.BringToFront()
         Me.Hide()
     End Sub
 

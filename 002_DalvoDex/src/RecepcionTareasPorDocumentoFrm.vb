@@ -117,6 +117,7 @@ Public Class RecepcionTareasPorDocumentoFrm
 
     Private Sub BackForm_Action()
         _Definitions._FuntionsMenuFrm.Show()
+        _Definitions._FuntionsMenuFrm.BringToFront()
         Me.Hide()
     End Sub
 

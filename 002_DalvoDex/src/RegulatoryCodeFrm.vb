@@ -387,6 +387,7 @@ Public Class RegulatoryCodeFrm
     Private Sub BackForm_Action(ByVal IsPause As Boolean)
         If IsPause AndAlso Task IsNot Nothing Then ServiceMobile.TmtTasksPause(Task.TskId, ctx.TscUser.UsrName)
         _Definitions._FuntionsMenuFrm.Show()
+        _Definitions._FuntionsMenuFrm.BringToFront()
 
         Me.Hide()
 
