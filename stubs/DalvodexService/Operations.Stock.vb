@@ -136,7 +136,7 @@ Partial Public Class Operations
         FindUserId(uName)
         Dim interfaces = _db.Query("SELECT COALESCE(lpn_interface, '') FROM lpns WHERE lpn_id = @p0", Function(r) r.GetString(0), lpnId)
         If interfaces.Count = 0 Then Throw New Exception(LpnUnknown)
-        If interfaces(0) <> "CI" Then Throw New Exception("El contenedor no tiene la interfaz cerrada; no se puede abrir")
+        If interfaces(0) <> "CI" Then Throw New Exception(LpnNotClosed)
         _db.Execute("UPDATE lpns SET lpn_interface = 'OI' WHERE lpn_id = @p0", lpnId)
     End Sub
 

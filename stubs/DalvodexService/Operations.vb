@@ -19,6 +19,8 @@ Partial Public Class Operations
     Friend Const TaskIncomplete As String = "TAR-001: Tarea incompleta!"
     Friend Const NoInventory As String = "OIG-002: No hay ordenes de inventario!"
     Friend Const InventoryClosed As String = "OIG-011: Orden de inventario no disponible"
+    ' A refusal no code of Excepciones.vb stands for: reopening an LPN whose interface is not closed.
+    Friend Const LpnNotClosed As String = "El contenedor no tiene la interfaz cerrada; no se puede abrir"
     Private ReadOnly _db As Store
     Private ReadOnly _port As Integer
 
