@@ -328,6 +328,7 @@ Public Class ConsultaMaterialFrm_Mod
                     Select Case Temp.Count - 1
                         Case 0
                             SetGrid()
+                            ListView1.Items.Clear()
                             MessageBox.Show(My.Resources.MobileLang.TinItemCodeNotFound, My.Resources.MobileLang.AppMsgBoxNotValidAlert, MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
                             Exit Sub
 

@@ -39,6 +39,7 @@ Public Class QueryLpnFrm
 #Region "Eventos"
 
     Private Sub MIBackForm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MIBackForm.Click
+        _Definitions._QueryLpnFrm = Nothing
         Me.Close()
     End Sub
 

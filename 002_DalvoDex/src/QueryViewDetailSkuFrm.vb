@@ -256,6 +256,7 @@ Public Class QueryViewDetailSkuFrm
     ''' MenuItem1 is the back item on the menu this form displays, and it closes the form.
     ''' </summary>
     Private Sub MenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem1.Click
+        _Definitions._QueryViewDetailSkuFrm = Nothing
         Me.Close()
     End Sub
 End Class

@@ -136,6 +136,7 @@ Public Class TransferLpnsFrm
                     dtgResultado.TableStyles.Add(TableStyle)
                 End If
                 'LLenando la tabla con los valores seleccionados del ListView
+                dtgResultado.DataSource = Nothing
                 dsConsulta.materiales.Rows.Clear()
                 Dim row As DataRow = Nothing
                 Dim b As Integer = 0
@@ -153,6 +154,8 @@ Public Class TransferLpnsFrm
                         dsConsulta.materiales.Rows.Add(row)
                     End If
                 Next
+                ' Bound again, as in Load, the grid rebuilds its lines and stands on the first one.
+                dtgResultado.DataSource = bsResultado
             End If
         Catch ex As Exception
             Throw ex

@@ -168,6 +168,9 @@ Public Class InboundTests
     Public Sub TaskListShortcutsOpenTheLpnQueryAndManualPutaway()
         Dim tasks = OpenTasks()
         tasks.QueryLpn.PerformClick()
+        _QueryLpnFrm.MIBackForm.PerformClick()
+        ' Left with Atrás, it opens again.
+        tasks.QueryLpn.PerformClick()
         Assert.True(_QueryLpnFrm.Visible)
         _QueryLpnFrm.Hide()
         tasks.FnPutawayManual.PerformClick()

@@ -239,6 +239,14 @@ Public Class PickingTests
             frm.TxtLpnCode.Text = "LPN0090024"
             PressKey(frm.TxtLpnCode)
             Pump(Function() d.Messages.Count > 0)
+            ' The item's detail opens again after Atras.
+            Dim item = frm.PnlDetail.Controls.OfType(Of Panel)().Single()
+            For Each time In {1, 2}
+                OpenMenu(item)
+                item.ContextMenu.MenuItems(0).PerformClick()
+                Assert.True(_QueryViewDetailSkuFrm.Visible AndAlso Not _QueryViewDetailSkuFrm.IsDisposed)
+                _QueryViewDetailSkuFrm.MenuItem1.PerformClick()
+            Next
             ' A location other than the task's is refused, then the task's is taken.
             d.OnForm(Of InputBoxLocationFrm)(ScanLocation("KD-01"))
             frm.BtnSelectLocation.PerformClick()

@@ -54,12 +54,6 @@ Public Class StockTests
         Return Sub(f) TestSetup.Later(f, Sub() action(f))
     End Function
 
-    ''' <summary>Gives a panel's context menu its source control, as showing it over the panel does.</summary>
-    Private Shared Sub OpenMenu(ByVal source As Control)
-        Dim field = GetType(ContextMenu).GetFields(BindingFlags.NonPublic Or BindingFlags.Instance).First(Function(f) f.FieldType Is GetType(Control))
-        field.SetValue(source.ContextMenu, source)
-    End Sub
-
     Private Shared Function Listed(ByVal tasks As TasksFrm) As IEnumerable(Of VmtTasksVo1SDO)
         Return tasks.PnlTasks.Controls.OfType(Of Panel)().Select(Function(p) p.Tag).OfType(Of VmtTasksVo1SDO)()
     End Function
@@ -318,14 +312,25 @@ Public Class StockTests
     <Fact>
     Public Sub TransferSelectedLinesMovesTheGridQuantityIntoTheLpn()
         Dim frm = MaterialQuery("SK-520", "LPN0080012")
+        ' A first use on two lines, left on the second, then the transfer of one line.
+        Row(frm, "LPN0080011").Checked = True
+        Using d As New Dialogs()
+            d.OnForm(Of TransferLpnsFrm)(Later(Of TransferLpnsFrm)(Sub(f)
+                                             Find(Of DataGrid)(f, "dtgResultado").CurrentCell = New DataGridCell(1, 1)
+                                             f.MIBackForm.PerformClick()
+                                         End Sub))
+            frm.MitTransfer.PerformClick()
+        End Using
+        Row(frm, "LPN0080011").Checked = False
         Using d As New Dialogs(DialogResult.Yes)
             d.OnForm(Of TransferLpnsFrm)(Later(Of TransferLpnsFrm)(Sub(f)
+                                             Dim grid = Find(Of DataGrid)(f, "dtgResultado")
+                                             grid.Select()
                                              Scan(f.TxtLpnDst, "LPN0080013")
                                              WaitFor(Function() f.BtnInterfaceDst.Visible)
                                              Assert.Equal("80", f.dsConsulta.Tables("materiales").Rows(0)(4))
                                              ' The quantity goes in through the box over the Cantidad cell, and the
                                              ' Down key past the last line adds no empty line.
-                                             Dim grid = Find(Of DataGrid)(f, "dtgResultado")
                                              grid.CurrentCell = New DataGridCell(0, 4)
                                              f.txtCantidad.Text = "30"
                                              PressKey(f.txtCantidad)
@@ -401,6 +406,15 @@ Public Class StockTests
             Assert.Equal({"No se encontro información para el item seleccionado"}, d.Messages)
         End Using
         Assert.Empty(frm.ListView1.Items)
+
+        ' Nor does an unknown code.
+        Find(Of CheckBox)(frm, "chkUbicacion").Checked = True
+        Scan(Find(Of TextBox)(frm, "txtCodigo"), "SK-510")
+        Using d As New Dialogs()
+            Scan(Find(Of TextBox)(frm, "txtCodigo"), "ZZ-999")
+            Assert.Equal({Lang.TinItemCodeNotFound}, d.Messages)
+        End Using
+        Assert.Empty(frm.ListView1.Items)
         frm.Close()
     End Sub
 
@@ -459,7 +473,7 @@ Public Class StockTests
         Assert.Equal({"LPN0080001", "SK-520", "Arandela 5 mm", "1000", "A-01"},
                      {detail.LblLpnValue.Text, detail.LblSkuValue.Text, detail.TxtDescriptionValue.Text, detail.LblQuantityValue.Text, detail.LblLotValue.Text})
         Assert.False(detail.PnlSerial.Visible)
-        detail.Close()
+        detail.MenuItem1.PerformClick()
         frm.Close()
     End Sub
 

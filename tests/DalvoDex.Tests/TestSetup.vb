@@ -83,6 +83,12 @@ Friend Module TestSetup
             End Sub))
     End Sub
 
+    ''' <summary>Gives a panel's context menu its source control, as showing it over the panel does.</summary>
+    Sub OpenMenu(ByVal source As Control)
+        Dim field = GetType(ContextMenu).GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).First(Function(f) f.FieldType Is GetType(Control))
+        field.SetValue(source.ContextMenu, source)
+    End Sub
+
     ''' <summary>Signs in through the login screen's own Login, as its button does.</summary>
     Sub LogIn(ByVal user As String, ByVal password As String)
         UseOutputFolder()
