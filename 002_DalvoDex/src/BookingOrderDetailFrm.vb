@@ -382,6 +382,7 @@ Public Class BookingOrderDetailFrm
                     ' are reloaded.
                     Dim frmSerialsNumbers As New BookingSerialNumbersFrm(_RowOrderLines("oolIdField"), _RowOrderLines("maiSkuField"))
                     frmSerialsNumbers.ShowDialog()
+                    frmSerialsNumbers.Dispose()
                     Call Search()
                 Else
                     MitViewDetail.Enabled = False
