@@ -231,6 +231,7 @@ Public Class BookingOrderFrm
 
             dsConsulta.recepciontareas.Clear()
             aDatos = Nothing
+            EstimateRowCount = 0
             ' The strategy is parsed with CLng. Only index values above the placeholder reach this
             ' point through the combo handler.
             aDatos = DalvodexAMService.findLpnsByStrategyVOCriteria(ctx.TmtOwner.OwnId, ctx.TmtDepot.DptId, CLng(cmbStrategy.SelectedValue.ToString), _RowOrder("maiSkuField").ToString, txtCodigo.Text, "1 DESC", Skip, Take)
@@ -367,6 +368,8 @@ Public Class BookingOrderFrm
                     End If
                 End If
             Else
+                lvItems.Columns.Clear()
+                lvItems.Items.Clear()
                 MessageBox.Show("No se encontro información para el item seleccionado")
             End If
 
