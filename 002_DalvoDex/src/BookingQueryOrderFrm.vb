@@ -155,7 +155,7 @@ Public Class BookingQueryOrderFrm
             End If
             ' Both buttons are recomputed after the move so they match the new Skip.
             Me.BtnPreviousRange.Enabled = (Me.Skip - Me.Take >= 1)
-            Me.BtnNextRange.Enabled = (Me.Skip + Me.Take <= Me.EstimateRowCount)
+            Me.BtnNextRange.Enabled = (Me.Skip + Me.Take - 1 <= Me.EstimateRowCount)
         Catch ex As Exception
             System.Windows.Forms.Cursor.Current = Windows.Forms.Cursors.Default
             System.Windows.Forms.MessageBox.Show(ex.Message)
@@ -166,13 +166,13 @@ Public Class BookingQueryOrderFrm
 
     Private Sub BtnNextRange_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnNextRange.Click
         Try
-            ' Moving forward needs Skip + Take within the rows returned by the last search.
-            If Me.Skip + Me.Take <= Me.EstimateRowCount Then
+            ' Moving forward needs the last search to have filled its whole page.
+            If Me.Skip + Me.Take - 1 <= Me.EstimateRowCount Then
                 Me.Skip = Me.Skip + Me.Take
                 Me.Search()
             End If
             Me.BtnPreviousRange.Enabled = (Me.Skip - Me.Take >= 1)
-            Me.BtnNextRange.Enabled = (Me.Skip + Me.Take <= Me.EstimateRowCount)
+            Me.BtnNextRange.Enabled = (Me.Skip + Me.Take - 1 <= Me.EstimateRowCount)
         Catch ex As Exception
             System.Windows.Forms.Cursor.Current = Windows.Forms.Cursors.Default
             System.Windows.Forms.MessageBox.Show(ex.Message)
@@ -184,11 +184,10 @@ Public Class BookingQueryOrderFrm
     Private Sub btnOrdenAscendente_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
             numColumna = Me.dtgResultado.CurrentCell.ColumnNumber
-            ' A column is appended only when the first character of its number is absent from the
-            ' current text; CChar keeps one character, so column 12 is tested as "1".
-            If strOrdenamiento.Split(CChar(CStr(numColumna))).Length = 1 Or String.IsNullOrEmpty(strOrdenamiento) Then
-                ' A comma is added only when boolOrdenamiento is True.
-                If boolOrdenamiento Then strOrdenamiento += ","
+            ' A column is appended only when its number is not already in the current text.
+            If Not ColumnaOrdenada(numColumna) Or String.IsNullOrEmpty(strOrdenamiento) Then
+                ' A comma is added only when the text already holds a column.
+                If Not String.IsNullOrEmpty(strOrdenamiento) Then strOrdenamiento += ","
                 strOrdenamiento = strOrdenamiento & CStr(numColumna) & " ASC"
             End If
             Me.Search()
@@ -203,8 +202,8 @@ Public Class BookingQueryOrderFrm
     Private Sub btnOrdenDescendente_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
             numColumna = Me.dtgResultado.CurrentCell.ColumnNumber
-            If strOrdenamiento.Split(CChar(CStr(numColumna))).Length = 1 Or String.IsNullOrEmpty(strOrdenamiento) Then
-                If boolOrdenamiento Then strOrdenamiento += ","
+            If Not ColumnaOrdenada(numColumna) Or String.IsNullOrEmpty(strOrdenamiento) Then
+                If Not String.IsNullOrEmpty(strOrdenamiento) Then strOrdenamiento += ","
                 strOrdenamiento = strOrdenamiento & CStr(numColumna) & " DESC"
             End If
             Me.Search()
@@ -215,6 +214,13 @@ Public Class BookingQueryOrderFrm
             System.Windows.Forms.Cursor.Current = Windows.Forms.Cursors.Default
         End Try
     End Sub
+
+    Private Function ColumnaOrdenada(ByVal intColumna As Integer) As Boolean
+        For Each strParte As String In strOrdenamiento.Split(","c)
+            If strParte.Trim().Split(" "c)(0) = CStr(intColumna) Then Return True
+        Next
+        Return False
+    End Function
 
 #End Region
 
@@ -240,11 +246,11 @@ Public Class BookingQueryOrderFrm
                 FindCriteriaResultOutbound = New BrireRa.FindCriteria
                 FindCriteriaResultOutbound.fetchSize = Me.Take
                 ' Skip counts rows from 1, so the first page maps to offset 0; any other Skip is
-                ' passed as it stands, e.g. Skip 101 sends fetchStart 101.
+                ' passed less one, e.g. Skip 101 sends fetchStart 100.
                 If Skip = 1 Then
                     FindCriteriaResultOutbound.fetchStart = 0
                 Else
-                    FindCriteriaResultOutbound.fetchStart = Skip
+                    FindCriteriaResultOutbound.fetchStart = Skip - 1
                 End If
                 'Generar consulta
                 FindControlResultOutbound = New BrireRa.FindControl()
@@ -283,10 +289,10 @@ Public Class BookingQueryOrderFrm
                                                                           CInt(outbound.OboLines), _
                                                                           outbound.OboLinesSpecified)
                     Next
-                    ' EstimateRowCount is the number of rows this call returned, at most Take, not
-                    ' a total from the service. With Skip 1 and 100 rows the label reads "1 al 100
+                    ' EstimateRowCount counts the rows up to the end of this page, not a total
+                    ' from the service. With Skip 1 and 100 rows the label reads "1 al 100
                     ' de 100".
-                    EstimateRowCount = Me.dsConsulta.OutboundOrders.Count
+                    EstimateRowCount = Me.Skip - 1 + Me.dsConsulta.OutboundOrders.Count
                     If Me.Skip = 1 Then
                         Me.LblRange.Text = String.Format("{0} al {1} de {2}", Skip, Math.Min(Take, EstimateRowCount), EstimateRowCount)
                     Else
@@ -296,13 +302,13 @@ Public Class BookingQueryOrderFrm
 
                 ' Selecting the first row and focusing the grid lets AbrirPedido open an order at
                 ' once, since it only acts while the grid has focus.
-                If EstimateRowCount > 0 Then
+                If Me.dsConsulta.OutboundOrders.Count > 0 Then
                     Me.dtgResultado.Select(0)
                     Me.dtgResultado.Focus()
                     Me.bsResultado.ResetCurrentItem()
                     Me.bsResultado.ResetItem(0)
                 End If
-                Me.BtnNextRange.Enabled = (Me.Skip + Me.Take <= Me.EstimateRowCount)
+                Me.BtnNextRange.Enabled = (Me.Skip + Me.Take - 1 <= Me.EstimateRowCount)
             Catch ex As Exception
                 Cursor.Current = Windows.Forms.Cursors.Default
                 MessageBox.Show(ex.Message)
