@@ -30,8 +30,8 @@ Public Class BookingSerialNumbersFrm
 
     Private Function GetSerialNumbers() As List(Of String)
         Dim seriales As New List(Of String)
-        For Each serial As String In lvSeriales.Items
-            seriales.Add(serial)
+        For Each serial As ListViewItem In lvSeriales.Items
+            seriales.Add(serial.Text)
         Next
         Return seriales
     End Function
@@ -109,9 +109,12 @@ Public Class BookingSerialNumbersFrm
             End If
 
         Catch ex As Exception
-            ' A failed delete is only written to debug output; the reload is skipped, so the row
-            ' stays listed.
+            ' A failed delete is written to debug output and shown to the user; the reload is
+            ' skipped, so the row stays listed.
             Debug.WriteLine(ex.Message)
+            MessageBox.Show(ex.Message, My.Resources.MobileLang.AppMsgBoxErrorTitle, _
+            MessageBoxButtons.OK, MessageBoxIcon.Exclamation, _
+            MessageBoxDefaultButton.Button1)
         Finally
             Cursor.Current = Cursors.Default
         End Try
