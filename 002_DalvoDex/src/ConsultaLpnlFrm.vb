@@ -128,7 +128,7 @@ Public Class ConsultaLpnlFrm
                             ' unchanged. On success the text box is emptied, while strLpn keeps
                             ' the code for paging and sorting.
                             If res(j).Split(strDelimitador).Length > 1 Then
-                                lblCodigo.Text = txtCodigo.Text
+                                lblCodigo.Text = strLpn
                                 lblUbicacion.Text = res(j).Split(strDelimitador)(0).ToString
                                 lblEstado.Text = res(j).Split(strDelimitador)(1).ToString
                                 txtCodigo.Text = ""
@@ -207,7 +207,7 @@ Public Class ConsultaLpnlFrm
                         ' reads "1 al 20 de 45" and Skip 41 reads "41 al 45 de 45".
                         LblRange.Text = String.Format("{0} al {1} de {2}", Skip, Math.Min(Take, EstimateRowCount), EstimateRowCount)
                     Else
-                        LblRange.Text = String.Format("{0} al {1} de {2}", Skip, Math.Min(Skip + Take, EstimateRowCount), EstimateRowCount)
+                        LblRange.Text = String.Format("{0} al {1} de {2}", Skip, Math.Min(Skip + Take - 1, EstimateRowCount), EstimateRowCount)
                     End If
                 Else
                     MessageBox.Show("No se encontro información para el item seleccionado")
@@ -284,7 +284,7 @@ Public Class ConsultaLpnlFrm
     End Sub
 
     Private Sub BtnRefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnRefresh.Click
-        If Not String.IsNullOrEmpty(txtCodigo.Text) Then
+        If Not String.IsNullOrEmpty(strLpn) Then
             Restaurar()
         End If
     End Sub
@@ -305,7 +305,7 @@ Public Class ConsultaLpnlFrm
             contextMenu1.MenuItems(2).Enabled = False
         End If
 
-        numColumna = dtgResultado.CurrentCell.ColumnNumber + 1
+        numColumna = dtgResultado.CurrentCell.ColumnNumber
         ' When the sort clause already contains this column's number, both sort items are disabled
         ' so the column is not added twice.
         If strOrdenamiento.Split(CStr(numColumna)).Length > 1 Then
@@ -399,9 +399,9 @@ Public Class ConsultaLpnlFrm
 
     Private Sub txtCodigo_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtCodigo.KeyUp
         Try
-            strLpn = String.Empty
             ' Enter starts a new lookup from the first page. An empty box only shows a warning.
             If e.KeyCode = Keys.Enter Then
+                strLpn = String.Empty
                 If Not String.IsNullOrEmpty(txtCodigo.Text) Then
                     strLpn = txtCodigo.Text
                     Skip = 1
