@@ -224,13 +224,15 @@ Public Class ConsultarUbicacionFrm
                             ' gives "1 al 20 de 45".
                             LblRange.Text = String.Format("{0} al {1} de {2}", Skip, Math.Min(Take, EstimateRowCount), EstimateRowCount)
                         Else
-                            LblRange.Text = String.Format("{0} al {1} de {2}", Skip, Math.Min(Skip + Take, EstimateRowCount), EstimateRowCount)
+                            LblRange.Text = String.Format("{0} al {1} de {2}", Skip, Math.Min(Skip + Take - 1, EstimateRowCount), EstimateRowCount)
                         End If
                     Else
                         MessageBox.Show("No se encontro información para el item seleccionado")
                     End If
 
                 Else
+                    EstimateRowCount = 0
+                    LblRange.Text = "0 - 0 de 0"
                     MessageBox.Show("No se encontro información para el item seleccionado")
                 End If
 
@@ -295,12 +297,11 @@ Public Class ConsultarUbicacionFrm
             contextMenu1.MenuItems(2).Enabled = False
         End If
 
-        ' The column is compared as ColumnNumber + 1; a second piece from the split means that
-        ' number already appears in the sort text, so both sort items are turned off.
-        numColumna = dtgResultado.CurrentCell.ColumnNumber + 1
+        ' When this column's number is already a key in the sort text, both sort items are
+        ' turned off.
+        numColumna = dtgResultado.CurrentCell.ColumnNumber
 
-        Dim NumOrdenamientos As String() = strOrdenamiento.Split(CStr(numColumna))
-        If NumOrdenamientos.Length > 1 Then
+        If ("," & strOrdenamiento).Contains("," & CStr(numColumna) & " ") Then
             contextMenu1.MenuItems(0).Enabled = False
             contextMenu1.MenuItems(1).Enabled = False
         End If
@@ -367,8 +368,7 @@ Public Class ConsultarUbicacionFrm
 
             numColumna = dtgResultado.CurrentCell.ColumnNumber
 
-            Dim NumOrdenamientos As String() = strOrdenamiento.Split(CStr(numColumna))
-            If NumOrdenamientos.Length = 1 Or String.IsNullOrEmpty(strOrdenamiento) Then
+            If Not ("," & strOrdenamiento).Contains("," & CStr(numColumna) & " ") Then
 
                 If boolOrdenamiento = True Then
                     strOrdenamiento = strOrdenamiento + ","
@@ -393,8 +393,7 @@ Public Class ConsultarUbicacionFrm
 
             numColumna = dtgResultado.CurrentCell.ColumnNumber
 
-            Dim NumOrdenamientos As String() = strOrdenamiento.Split(CStr(numColumna))
-            If NumOrdenamientos.Length = 1 Or String.IsNullOrEmpty(strOrdenamiento) Then
+            If Not ("," & strOrdenamiento).Contains("," & CStr(numColumna) & " ") Then
 
                 If boolOrdenamiento = True Then
                     strOrdenamiento = strOrdenamiento + ","
