@@ -174,9 +174,11 @@ Public Class CtlQueryLocation
                             ' rows it reads "1 al 12 de 12".
                             Me.LblRange.Text = String.Format("{0} al {1} de {2}", Me.Skip, Math.Min(Me.Take, Me.EstimateRowCount), Me.EstimateRowCount)
                         Else
-                            Me.LblRange.Text = String.Format("{0} al {1} de {2}", Me.Skip, Math.Min(Me.Skip + Me.Take, Me.EstimateRowCount), Me.EstimateRowCount)
+                            Me.LblRange.Text = String.Format("{0} al {1} de {2}", Me.Skip, Math.Min(Me.Skip + Me.Take - 1, Me.EstimateRowCount), Me.EstimateRowCount)
                         End If
                     Else
+                        Me.EstimateRowCount = 0
+                        Me.LblRange.Text = "0 - 0 de 0"
                     End If
                 Else
                 End If
@@ -234,8 +236,8 @@ Public Class CtlQueryLocation
         Else
             contextMenu1.MenuItems(2).Enabled = False
         End If
-        numColumna = dtgResultado.CurrentCell.ColumnNumber + 1
-        If strOrdenamiento.Split(CChar(CStr(numColumna))).Length > 1 Then
+        numColumna = dtgResultado.CurrentCell.ColumnNumber
+        If ("," & strOrdenamiento).Contains("," & CStr(numColumna) & " ") Then
             contextMenu1.MenuItems(0).Enabled = False
             contextMenu1.MenuItems(1).Enabled = False
         End If
@@ -279,10 +281,9 @@ Public Class CtlQueryLocation
     Private Sub btnOrdenAscendente_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnOrdenAscendente.Click
         Try
             numColumna = dtgResultado.CurrentCell.ColumnNumber
-            ' A column counts as already sorted when the first digit of its number appears
-            ' anywhere in strOrdenamiento. In that case nothing is appended and the search just
-            ' reruns.
-            If strOrdenamiento.Split(CChar(CStr(numColumna))).Length = 1 Or String.IsNullOrEmpty(strOrdenamiento) Then
+            ' A column counts as already sorted when its number is a key in strOrdenamiento. In
+            ' that case nothing is appended and the search just reruns.
+            If Not ("," & strOrdenamiento).Contains("," & CStr(numColumna) & " ") Then
                 ' boolOrdenamiento reflects whether the last search used a custom order, and it
                 ' decides whether a "," separator goes before the new term.
                 If boolOrdenamiento Then
@@ -302,7 +303,7 @@ Public Class CtlQueryLocation
     Private Sub btnOrdenDescendente_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnOrdenDescendente.Click
         Try
             numColumna = dtgResultado.CurrentCell.ColumnNumber
-            If strOrdenamiento.Split(CChar(CStr(numColumna))).Length = 1 Or String.IsNullOrEmpty(strOrdenamiento) Then
+            If Not ("," & strOrdenamiento).Contains("," & CStr(numColumna) & " ") Then
                 If boolOrdenamiento Then
                     strOrdenamiento += ","
                 End If
