@@ -101,6 +101,7 @@ Public Class CtlQueryLpn
         lblCodigo.Text = String.Empty
         LblRange.Text = "0 - 0 de 0"
         strOrdenamiento = ""
+        boolOrdenamiento = False
         lblOrdenamiento.Text = "Por Defecto"
         txtCodigo.Focus()
     End Sub
@@ -343,7 +344,7 @@ Public Class CtlQueryLpn
     Private Sub Restaurar()
         Try
             strOrdenamiento = String.Empty
-            Search(txtCodigo.Text.Trim)
+            Search(strLpn)
         Catch ex As Exception
             Cursor.Current = Cursors.Default
             MessageBox.Show(ex.Message)
@@ -353,7 +354,7 @@ Public Class CtlQueryLpn
     End Sub
 
     Private Sub BtnRefresh_Click(ByVal sender As Object, ByVal e As EventArgs)
-        If Not String.IsNullOrEmpty(txtCodigo.Text) Then
+        If Not String.IsNullOrEmpty(strLpn) Then
             Restaurar()
         End If
     End Sub
@@ -433,7 +434,7 @@ Public Class CtlQueryLpn
 
     Private Sub btnOrdenAscendente_Click(ByVal sender As Object, ByVal e As EventArgs)
         Try
-            numColumna = dtgResultado.CurrentCell.ColumnNumber
+            numColumna = dtgResultado.CurrentCell.ColumnNumber + 1
             ' A column is treated as already sorted when its number appears anywhere in the
             ' string. In that case nothing is appended and the same order is searched again.
             If strOrdenamiento.Split(CStr(numColumna)).Length = 1 Or String.IsNullOrEmpty(strOrdenamiento) Then
@@ -443,7 +444,7 @@ Public Class CtlQueryLpn
                 strOrdenamiento = strOrdenamiento & numColumna & " ASC"
             End If
 
-            Search(txtCodigo.Text.Trim)
+            Search(strLpn)
         Catch ex As Exception
             Cursor.Current = Cursors.Default
             MessageBox.Show(ex.Message)
@@ -454,7 +455,7 @@ Public Class CtlQueryLpn
 
     Private Sub btnOrdenDescendente_Click(ByVal sender As Object, ByVal e As EventArgs)
         Try
-            numColumna = dtgResultado.CurrentCell.ColumnNumber
+            numColumna = dtgResultado.CurrentCell.ColumnNumber + 1
 
             If strOrdenamiento.Split(CStr(numColumna)).Length = 1 Or String.IsNullOrEmpty(strOrdenamiento) Then
                 If boolOrdenamiento Then
@@ -462,7 +463,7 @@ Public Class CtlQueryLpn
                 End If
                 strOrdenamiento = strOrdenamiento & numColumna & " DESC"
             End If
-            Search(txtCodigo.Text.Trim)
+            Search(strLpn)
         Catch ex As Exception
             Cursor.Current = Cursors.Default
             MessageBox.Show(ex.Message)
@@ -476,10 +477,8 @@ Public Class CtlQueryLpn
 #Region "Entrada por Teclado"
     Private Sub txtCodigo_KeyUp(ByVal sender As Object, ByVal e As KeyEventArgs) Handles txtCodigo.KeyUp
         Try
-            ' Any key other than Enter with text empties strLpn, and the paging buttons search
-            ' with strLpn.
-            strLpn = String.Empty
             If (e.KeyCode = Keys.Enter) Then
+                strLpn = String.Empty
                 If Not String.IsNullOrEmpty(txtCodigo.Text) Then
                     strLpn = txtCodigo.Text
                     Skip = 1
