@@ -8,11 +8,15 @@ Friend Module Excepciones
 
     Public Function GetMessage(ByVal message As String) As String
 
+        Dim mejor As String = Nothing
         For Each llave As String In HTExc.Keys
-            If message.IndexOf(llave) >= 0 Then
-                Return CType(HTExc(llave), String)
+            If message.IndexOf(llave) >= 0 AndAlso (mejor Is Nothing OrElse llave.Length > mejor.Length) Then
+                mejor = llave
             End If
         Next
+        If Not mejor Is Nothing Then
+            Return CType(HTExc(mejor), String)
+        End If
         Return message
 
     End Function
