@@ -386,7 +386,7 @@ Public Class FuntionsMenuFrm
         End If
     End Sub
 
-    Private Sub BtnRecepcion_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnPutawayManual.LostFocus, BtnRecepcion.GotFocus
+    Private Sub BtnRecepcion_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnRecepcion.LostFocus, BtnRecepcion.GotFocus
         Me.BtnRecepcion.Invalidate()
     End Sub
 
