@@ -81,7 +81,7 @@ Public Class GridColumnsShowControl
                     dr = dtColumnsDefault.Select("ColumnName = '" & ListViewPrincipal.Columns(i).Text.Trim.Replace("'", "''") & "'")
                     ' Nothing on an Integer compares as 0, so columns whose saved width was 0 are
                     ' never offered.
-                    If Not dr(0).Item("ColumnWidth") = Nothing Then
+                    If dr.Length = 0 OrElse Not dr(0).Item("ColumnWidth") = Nothing Then
                         lstItem = New ListViewItem
                         If ListViewPrincipal.Columns(i).Width = 0 Then
                             lstItem.Checked = False
