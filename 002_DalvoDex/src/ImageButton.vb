@@ -11,7 +11,7 @@ Public Class ImageButton
     Private _ImageDisable As Image
     Private _BPushed As Boolean = False
     ''' <summary>
-    ''' Sized from ClientSize on the first paint and kept for the control's lifetime.
+    ''' Sized from ClientSize on the first paint and recreated whenever ClientSize changes.
     ''' </summary>
     Private _M_bmpOffscreen As Bitmap  '// this bitmap is what we draw to
     Private _Caption As String
@@ -96,8 +96,11 @@ Public Class ImageButton
     Protected Overrides Sub OnPaint(ByVal e As System.Windows.Forms.PaintEventArgs)
         Try
 
-            '// only create our offscreen bitmap once
-            If _M_bmpOffscreen Is Nothing Then
+            '// create our offscreen bitmap when missing or when the size has changed
+            If _M_bmpOffscreen Is Nothing OrElse _M_bmpOffscreen.Size <> Me.ClientSize Then
+                If Not _M_bmpOffscreen Is Nothing Then
+                    _M_bmpOffscreen.Dispose()
+                End If
                 _M_bmpOffscreen = New Bitmap(Me.ClientSize.Width, Me.ClientSize.Height)
             End If
 
@@ -120,6 +123,7 @@ Public Class ImageButton
                     btnClientRect.Location = New Point(btnClientRect.Location.X + 1, btnClientRect.Location.Y + 1)
                 End If
                 g.FillRectangle(brush, btnClientRect)
+                brush.Dispose()
 
                 Dim imgButton As Image
 
@@ -272,6 +276,7 @@ Public Class ImageButton
                     Else
                         g.DrawString(_Caption, f, ns, XStringLocation + 1, YStringLocation + 1)
                     End If
+                    ns.Dispose()
 
                 End If
 
@@ -283,9 +288,13 @@ Public Class ImageButton
                 ' The black border shows only when Border is set and the control has focus;
                 ' otherwise a white rectangle is drawn.
                 If Me.Border And Me.Focused Then
-                    g.DrawRectangle(New Pen(Color.Black), btnClientRect)
+                    Using p As New Pen(Color.Black)
+                        g.DrawRectangle(p, btnClientRect)
+                    End Using
                 Else
-                    g.DrawRectangle(New Pen(Color.White), btnClientRect)
+                    Using p As New Pen(Color.White)
+                        g.DrawRectangle(p, btnClientRect)
+                    End Using
                 End If
 
                 '// Blt the buffer
@@ -322,9 +331,10 @@ Public Class ImageButton
     End Sub
 
     Protected Overrides Sub OnMouseUp(ByVal e As System.Windows.Forms.MouseEventArgs)
-        ' Only the flag is cleared; the raised look appears on the next repaint. MouseUp
+        ' The flag is cleared and the control repainted to show the raised look. MouseUp
         ' subscribers are not raised.
         _BPushed = False
+        Invalidate()
     End Sub
 
     Public Sub Me_OnKeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
@@ -367,8 +377,9 @@ Public Class ImageButton
     ''' </summary>
     Private Function BackgroundImageColor(ByVal _image As Image) As Color
 
-        Dim oBit As Bitmap = New Bitmap(_image)
-        Return oBit.GetPixel(0, 0)
+        Using oBit As Bitmap = New Bitmap(_image)
+            Return oBit.GetPixel(0, 0)
+        End Using
     End Function
 
     Public Property ImageEnable() As Image
@@ -395,6 +406,7 @@ Public Class ImageButton
         End Get
         Set(ByVal Value As String)
             _Caption = Value
+            Me.Invalidate()
         End Set
     End Property
 
