@@ -13,7 +13,7 @@ Public Class InboundOrder
     Private _Factura As String = String.Empty
     Private _FechaPedido As String = String.Empty
     Private _FechaServicio As String = String.Empty
-    Private _CodigoProveedor As String = String.Empty
+    Private _CodigoProveedor As String = "0"
     Private _Proveedor As String = String.Empty
     Private _CodigoEstado As String = String.Empty
     Private _Estado As String = String.Empty
