@@ -360,12 +360,27 @@ Public Class InboundOrderCreateDetailFrm
     Private Sub RefreshLpnItemList(ByVal CurrentIndex As Int32, ByVal LpnCode As String, Optional ByVal Sku As String = Nothing)
         Windows.Forms.Cursor.Current = Cursors.WaitCursor
 
+        For Each oldPanel As Control In HPanels.Values
+            DisposePanel(oldPanel)
+        Next
         PnlDetail.Controls.Clear()
         HPanels.Clear()
 
         CodeLpn = LpnCode
         SkuValue = Sku
         mBW.RunWorkerAsync(CurrentIndex)
+    End Sub
+    Private Sub DisposePanel(ByVal ctl As Control)
+        Dim fonts As New List(Of System.Drawing.Font)
+        For Each child As Control In ctl.Controls
+            If child.Name.EndsWith("CodeLblValue") OrElse child.Name.EndsWith("LineLbl") Then fonts.Add(child.Font)
+        Next
+        Dim menu As ContextMenu = ctl.ContextMenu
+        ctl.Dispose()
+        If menu IsNot Nothing Then menu.Dispose()
+        For Each f As System.Drawing.Font In fonts
+            f.Dispose()
+        Next
     End Sub
     ''' <summary>
     ''' The item page and the total row count use the same owner, depot, LPN and Sku filter, so the
@@ -395,6 +410,7 @@ Public Class InboundOrderCreateDetailFrm
     Private Sub mBW_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs)
         Try
 
+            If e.Error IsNot Nothing Then Throw e.Error
             If Lpn Is Nothing Then Exit Sub
             If LpnItems Is Nothing Then Exit Sub
 
@@ -428,11 +444,11 @@ Public Class InboundOrderCreateDetailFrm
 
     End Sub
     ''' <summary>
-    ''' Steps back one page of FetchSize: 10 becomes 5, and 0 becomes -5.
+    ''' Steps back one page of FetchSize: 10 becomes 5, and 0 stays at FetchStart.
     ''' </summary>
     Private Sub BtnPreviousRangeLpn_Click(ByVal sender As Object, _
                                           ByVal e As System.EventArgs)
-        RefreshLpnItemList(CurrentIndex - FetchSize, Lpn.LpnCode)
+        RefreshLpnItemList(Math.Max(FetchStart, CurrentIndex - FetchSize), Lpn.LpnCode)
 
     End Sub
 
@@ -788,9 +804,8 @@ Public Class InboundOrderCreateDetailFrm
                 End If
 
 
-                ' Split("/") must yield three parts. Text like "12/05" has two, so indexing part 2
-                ' throws, and the error reaches the caller's message box.
-                If Not (IsNumeric(TxtFechaFabricacion.Text.Split("/")(0))) Then
+                ' Split("/") must yield three parts; text like "12/05" is refused as invalid.
+                If TxtFechaFabricacion.Text.Split("/").Length < 3 OrElse Not (IsNumeric(TxtFechaFabricacion.Text.Split("/")(0))) Then
                     MessageBox.Show("Es necesario ingresar una fecha de fabricación valida", "Alerta", MessageBoxButtons.OK, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1)
 
                     TxtFechaFabricacion.Focus()
@@ -836,7 +851,7 @@ Public Class InboundOrderCreateDetailFrm
                     TxtFechaVencimiento.Focus()
                     Exit Sub
                 End If
-                If Not (IsNumeric(TxtFechaVencimiento.Text.Split("/")(0))) Then
+                If TxtFechaVencimiento.Text.Split("/").Length < 3 OrElse Not (IsNumeric(TxtFechaVencimiento.Text.Split("/")(0))) Then
                     MessageBox.Show("Es necesario ingresar una fecha de vencimiento valida", "Alerta", MessageBoxButtons.OK, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1)
 
                     TxtFechaVencimiento.Focus()
@@ -870,10 +885,13 @@ Public Class InboundOrderCreateDetailFrm
             ' Implicit string-to-Decimal conversion. Empty or non-numeric text throws here, before
             ' any row changes, and the error is shown by MitAceptar_Click or txtCantidad_KeyPress.
             cantidad = txtCantidad.Text
-            ' Merge key for an existing line: item from the last Sku lookup, quality state, lot
-            ' text, and both date texts. Apostrophes are doubled so a lot or date containing '
+            ' Merge key for an existing line: LPN code, item from the last Sku lookup, quality
+            ' state, lot text (a missing lot counts as empty), and both dates, compared as dates,
+            ' or absent when their panel is hidden. Apostrophes are doubled so a value containing '
             ' cannot end the quoted literal in the Select filter.
-            dr = dsConsulta.materiales.Select("maiid = " & _Definitions.VmtItemsVo5(0).MaiId & " and IolQaStateId = " & CmbQualityStates.SelectedValue & " and IolLot = '" & TxtLote.Text.Trim.Replace("'", "''") & "'" & " and IolCreatedDate = '" & TxtFechaFabricacion.Text.Trim.Replace("'", "''") & "'" & " and IolExpiryDate = '" & TxtFechaVencimiento.Text.Trim.Replace("'", "''") & "'" & "  ", "")
+            Dim filtroFab As String = If(PnlFabricacion.Visible, "IolCreatedDate = #" & Util.CTypeDate(TxtFechaFabricacion.Text, "dd/MM/yyyy").ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "#", "IolCreatedDate IS NULL")
+            Dim filtroVen As String = If(PnlVencimiento.Visible, "IolExpiryDate = #" & Util.CTypeDate(TxtFechaVencimiento.Text, "dd/MM/yyyy").ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "#", "IolExpiryDate IS NULL")
+            dr = dsConsulta.materiales.Select("IolLpnCode = '" & txtLpn.Text.Trim.Replace("'", "''") & "' and maiid = " & _Definitions.VmtItemsVo5(0).MaiId & " and IolQaStateId = " & CmbQualityStates.SelectedValue & " and ISNULL(IolLot, '') = '" & TxtLote.Text.Trim.Replace("'", "''") & "' and " & filtroFab & " and " & filtroVen, "")
             ' When a matching line exists, its quantity is increased and the whole list view is
             ' rebuilt. Otherwise a new row is added and only that row is appended to the list
             ' view.
@@ -950,6 +968,7 @@ Public Class InboundOrderCreateDetailFrm
             Throw ex
 
         Finally
+            boolValidandoFechas = False
             Windows.Forms.Cursor.Current = Cursors.Default
         End Try
     End Sub
@@ -1293,6 +1312,7 @@ Public Class InboundOrderCreateDetailFrm
                         pnlCantidad.Visible = True
                         pnlEstado.Visible = True
                         Sku = _Definitions.VmtItemsVo5(0).MaiSku
+                        ItemId = _Definitions.VmtItemsVo5(0).MaiId
                         lblSku.Text = _Definitions.VmtItemsVo5(0).MaiSku
                         TxtDescripcion.Text = _Definitions.VmtItemsVo5(0).MaiDescription
                         lblUom.Text = _Definitions.VmtItemsVo5(0).UomHandlingCode

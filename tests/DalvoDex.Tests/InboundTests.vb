@@ -539,7 +539,8 @@ Public Class InboundTests
             Sub(f) Later(f,
                 Sub()
                     f.txtLpn.Text = "LPN0079023"
-                    For Each line In {"IN-200:4", "CA-100:24", "IN-100:6"}
+                    ' The same item added twice on one LPN makes one line.
+                    For Each line In {"IN-200:4", "CA-100:24", "IN-100:2", "IN-100:4"}
                         f.txtSku.Text = line.Split(":"c)(0)
                         GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.txtSku, {New KeyPressEventArgs(ChrW(13))})
                         f.txtCantidad.Text = line.Split(":"c)(1)
