@@ -274,7 +274,7 @@ Public Class InboundOrderFrm
     End Sub
     Private Sub BtnAddItems_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnAddItems.Click
         Try
-            Dim frm As New InboundOrderItemFrm
+            Using frm As New InboundOrderItemFrm
             frm.Initialize(Task, Lpn)
 
             ' The code is read before the dialog opens, so the refresh reloads the same container
@@ -286,6 +286,7 @@ Public Class InboundOrderFrm
 
                 RefreshLpnItemList(FetchStart, LpnCode)
             End If
+            End Using
         Catch ex As Exception
             MessageBox.Show(ex.Message, My.Resources.MobileLang.AppMsgBoxErrorTitle, MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
         Finally
@@ -334,7 +335,12 @@ Public Class InboundOrderFrm
         Me.CodeLpn = LpnCode
         ' Omitting Sku passes Nothing, which drops any previous search filter.
         SkuValue = Sku
-        mBW.RunWorkerAsync(CurrentIndex)
+        Try
+            mBW.RunWorkerAsync(CurrentIndex)
+        Catch ex As Exception
+            Cursor.Current = Cursors.Default
+            MessageBox.Show(ex.Message, My.Resources.MobileLang.AppMsgBoxErrorTitle, MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
+        End Try
 
 
     End Sub
@@ -358,6 +364,7 @@ Public Class InboundOrderFrm
 
     Private Sub mBW_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs)
         Try
+            If Not e.Error Is Nothing Then Throw e.Error
 
 
             If Lpn Is Nothing Then Exit Sub
@@ -442,10 +449,16 @@ Public Class InboundOrderFrm
     Private Sub BtnPreviousRangeLpn_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnPreviousRangeLpn.Click
         ' Page indices always move in steps of FetchSize from 0, and Previous is enabled only
         ' above 0, so this never goes below 0.
-        RefreshLpnItemList(CurrentIndex - FetchSize, Lpn.LpnCode)
+        If Lpn Is Nothing Then
+            Exit Sub
+        End If
+        RefreshLpnItemList(CurrentIndex - FetchSize, Lpn.LpnCode, SkuValue)
     End Sub
     Private Sub BtnNextRangeLpn_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnNextRangeLpn.Click
-        RefreshLpnItemList(CurrentIndex + FetchSize, Lpn.LpnCode)
+        If Lpn Is Nothing Then
+            Exit Sub
+        End If
+        RefreshLpnItemList(CurrentIndex + FetchSize, Lpn.LpnCode, SkuValue)
     End Sub
     Private Sub BtnMoreLpn_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnMoreLpn.Click
         ' The designer text is " ^ " with spaces, so the first tap takes the Else branch and shows
@@ -531,6 +544,7 @@ Public Class InboundOrderFrm
             End If
         Catch ex As Exception
             Debug.WriteLine(ex.Message)
+            MessageBox.Show(ex.Message, My.Resources.MobileLang.AppMsgBoxErrorTitle, MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
         End Try
 
     End Sub
