@@ -291,6 +291,7 @@ Partial Public Class InboundOrderLpnCodeFrm
             If MessageBox.Show(My.Resources.MobileLang.AppCloseContainerQuestionMessage, My.Resources.MobileLang.AppMsgBoxConfirmTitle, MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = DialogResult.Yes Then
                 FrmLocation = New InputBoxLocationFrm(My.Resources.MobileLang.InboundOrderFrmOrderLocationConfirm & vbLf & Task.TskNotes, False, True, True)
                 SelectedLocation = FrmLocation.ShowDialog()
+                FrmLocation.Dispose()
                 ' Nothing means the operator left the location dialog, so no close request is
                 ' sent.
                 If SelectedLocation Is Nothing Then Exit Sub
@@ -314,7 +315,7 @@ Partial Public Class InboundOrderLpnCodeFrm
 
     Private Sub BtnAddItems_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
-            Dim FrmItem As New InboundOrderItemFrm
+            Using FrmItem As New InboundOrderItemFrm
             FrmItem.Initialize(Task, Lpn)
             ' The code is read before the dialog opens and is used to reload this container's
             ' items after a successful add.
@@ -324,6 +325,7 @@ Partial Public Class InboundOrderLpnCodeFrm
                 ' Index 0 reloads the list from its start.
                 RefreshLpnItemList(0, LpnCode, Nothing)
             End If
+            End Using
         Catch ex As Exception
             MessageBox.Show(ex.Message, My.Resources.MobileLang.AppMsgBoxErrorTitle, MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
         Finally
