@@ -34,6 +34,10 @@ Partial Public Class InboundOrderLpnCodeFrm
 
         Try
 
+            If e.Error IsNot Nothing Then
+                Throw e.Error
+            End If
+
             If Lpn Is Nothing Then
                 Exit Sub
             End If
@@ -156,8 +160,9 @@ Partial Public Class InboundOrderLpnCodeFrm
 
 
         Catch ex As Exception
-            ' Failures here only go to debug output, and the user sees no message.
+            ' Failures here go to debug output and are shown to the user.
             Debug.WriteLine(ex.Message)
+            MessageBox.Show(ex.Message, My.Resources.MobileLang.AppMsgBoxErrorTitle, MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
         End Try
     End Sub
 
@@ -171,6 +176,7 @@ Partial Public Class InboundOrderLpnCodeFrm
             End If
         Catch ex As Exception
             Debug.WriteLine(ex.Message)
+            MessageBox.Show(ex.Message, My.Resources.MobileLang.AppMsgBoxErrorTitle, MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
         End Try
     End Sub
 
