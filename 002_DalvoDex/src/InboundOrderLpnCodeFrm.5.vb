@@ -82,7 +82,7 @@ Partial Public Class InboundOrderLpnCodeFrm
                 Else
                     ' The date text must have three numeric parts separated by "/". Each part is
                     ' checked before any conversion.
-                    If Not IsNumeric(Me.TxtFechaFabricacion.Text.Split("/")(0)) Then
+                    If Me.TxtFechaFabricacion.Text.Split("/").Length < 3 OrElse Not IsNumeric(Me.TxtFechaFabricacion.Text.Split("/")(0)) Then
                         MessageBox.Show("Es necesario ingresar una fecha de fabricación valida", "Alerta", MessageBoxButtons.OK, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1)
                         Me.TxtFechaFabricacion.Focus()
                         Return
@@ -124,7 +124,7 @@ Partial Public Class InboundOrderLpnCodeFrm
                     Me.TxtFechaVencimiento.Focus()
                     Return
                 Else
-                    If Not IsNumeric(Me.TxtFechaVencimiento.Text.Split("/")(0)) Then
+                    If Me.TxtFechaVencimiento.Text.Split("/").Length < 3 OrElse Not IsNumeric(Me.TxtFechaVencimiento.Text.Split("/")(0)) Then
                         MessageBox.Show("Es necesario ingresar una fecha de fabricación valida", "Alerta", MessageBoxButtons.OK, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1)
                         Me.TxtFechaVencimiento.Focus()
                         Return
@@ -195,9 +195,9 @@ Partial Public Class InboundOrderLpnCodeFrm
                     ' The result is built as "Id:value" pairs joined by commas, with no trailing
                     ' comma. For example, ids 3 and 5 with values A and B give "3:A,5:B".
                     If UltimoIndice = i Then
-                        ConfigAttributes = ConfigAttributes & CmbControl.Id & ":" & CmbControl.Combobox.SelectedValue.ToString().Trim()
+                        ConfigAttributes = ConfigAttributes & CmbControl.Id & ":" & Convert.ToString(CmbControl.Combobox.SelectedValue).Trim()
                     Else
-                        ConfigAttributes = ConfigAttributes & CmbControl.Id & ":" & CmbControl.Combobox.SelectedValue.ToString().Trim() & ","
+                        ConfigAttributes = ConfigAttributes & CmbControl.Id & ":" & Convert.ToString(CmbControl.Combobox.SelectedValue).Trim() & ","
                     End If
                 Next
             End If
