@@ -138,8 +138,8 @@ Partial Public Class InboundOrderLpnCodeFrm
                 End If
             End If
         Catch ex As Exception
-            ' Failures here are only written to debug output; no message is shown to the user.
-            Debug.WriteLine(ex.Message)
+            ' Failures here are shown to the user.
+            MessageBox.Show(ex.Message, My.Resources.MobileLang.AppMsgBoxErrorTitle, MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
         Finally
             boolValidandoFechas = False
         End Try
