@@ -114,7 +114,7 @@ Public Class InboundOrderLpnItemFrm
                     ' missing value and "" leave the control untouched.
                     If Not LpnItem.LpiField1 = Nothing Then
                         If InboundOrderLine.MaiField1Type = "L" Then
-                            CmbField1.SelectedValue = LpnItem.LpiField1
+                            CmbField1.SelectedValue = Long.Parse(LpnItem.LpiField1)
                         Else
                             TxtField1.Text = LpnItem.LpiField1
                         End If
@@ -123,7 +123,7 @@ Public Class InboundOrderLpnItemFrm
                 If InboundOrderLine.MaiField2 = "Y" Then
                     If Not LpnItem.LpiField2 = Nothing Then
                         If InboundOrderLine.MaiField2Type = "L" Then
-                            CmbField2.SelectedValue = LpnItem.LpiField2
+                            CmbField2.SelectedValue = Long.Parse(LpnItem.LpiField2)
                         Else
                             TxtField2.Text = LpnItem.LpiField2
                         End If
@@ -132,7 +132,7 @@ Public Class InboundOrderLpnItemFrm
                 If InboundOrderLine.MaiField3 = "Y" Then
                     If Not LpnItem.LpiField3 = Nothing Then
                         If InboundOrderLine.MaiField3Type = "L" Then
-                            CmbField3.SelectedValue = LpnItem.LpiField3
+                            CmbField3.SelectedValue = Long.Parse(LpnItem.LpiField3)
                         Else
                             TxtField3.Text = LpnItem.LpiField3
                         End If
@@ -141,7 +141,7 @@ Public Class InboundOrderLpnItemFrm
                 If InboundOrderLine.MaiField4 = "Y" Then
                     If Not LpnItem.LpiField4 = Nothing Then
                         If InboundOrderLine.MaiField4Type = "L" Then
-                            CmbField4.SelectedValue = LpnItem.LpiField4
+                            CmbField4.SelectedValue = Long.Parse(LpnItem.LpiField4)
                         Else
                             TxtField4.Text = LpnItem.LpiField4
                         End If
@@ -150,7 +150,7 @@ Public Class InboundOrderLpnItemFrm
                 If InboundOrderLine.MaiField5 = "Y" Then
                     If Not LpnItem.LpiField5 = Nothing Then
                         If InboundOrderLine.MaiField5Type = "L" Then
-                            CmbField5.SelectedValue = LpnItem.LpiField5
+                            CmbField5.SelectedValue = Long.Parse(LpnItem.LpiField5)
                         Else
                             TxtField5.Text = LpnItem.LpiField5
                         End If
