@@ -69,8 +69,8 @@ Public Class InboundOrderProviderFrm
     Dim strNombreColumna As String = ""
     Dim strCriteria As String = String.Empty
     ''' <summary>
-    ''' Skip is a 1-based offset into the supplier search, not zero-based. Load and each new search
-    ''' reset it to 1, and the paging buttons move it in steps of Take.
+    ''' Skip is a 1-based offset into the supplier search, not zero-based. Initialize and each new
+    ''' search reset it to 1, and the paging buttons move it in steps of Take.
     ''' </summary>
     Dim Skip As Int32 = 1
     Dim Take As Int32 = 20
@@ -80,8 +80,8 @@ Public Class InboundOrderProviderFrm
     ''' </summary>
     Private _InboundProvider As New InboundOrderProvider
     ''' <summary>
-    ''' Holds the number of rows in the current result set, taken from ListView1 after each search.
-    ''' It drives the range label and the Next button.
+    ''' Rows up to the end of the last page loaded, plus one when that page was full; an estimate
+    ''' that drives the range label and the Next button.
     ''' </summary>
     Dim EstimateRowCount As Int64 = 0
 
@@ -130,6 +130,8 @@ Public Class InboundOrderProviderFrm
 
             ' Search reports its own errors in a message box and does not rethrow them, so a
             ' failed service call does not escape Initialize.
+            Me.Skip = 1
+            Me.EstimateRowCount = 0
             Search()
         Catch ex As Exception
             Throw ex
@@ -723,8 +725,9 @@ Public Class InboundOrderProviderFrm
 
 
                 End If
-                ' This counts only the rows of the result just loaded.
-                EstimateRowCount = Me.ListView1.Items.Count
+                ' This counts the rows up to the end of the page just loaded, plus one when the
+                ' page is full, so that a further page can be requested.
+                EstimateRowCount = (Skip - 1) + _Definitions.VibInboundOrdersProviders.Count + If(_Definitions.VibInboundOrdersProviders.Count >= Take, 1, 0)
                 If Skip = 1 Then
                     ' For example, the first page with 8 rows reads "1 al 8 de 8".
                     Me.LblRange.Text = String.Format("{0} al {1} de {2}", Skip, Math.Min(Take, EstimateRowCount), EstimateRowCount)
@@ -807,12 +810,10 @@ Public Class InboundOrderProviderFrm
     Private Sub InboundOrderCreateDetailFrm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Try
-            ' This resets paging each time the form loads, so reopening the form starts from the
-            ' first page with both paging buttons off.
-            Me.Skip = 1
-            Me.EstimateRowCount = 0
-            Me.BtnPreviousRange.Enabled = False
-            Me.BtnNextRange.Enabled = False
+            ' Paging is reset by Initialize before its search, so the paging buttons are set
+            ' here from that state.
+            Me.BtnPreviousRange.Enabled = Me.Skip - Me.Take >= 1
+            Me.BtnNextRange.Enabled = Me.Skip + Me.Take <= Me.EstimateRowCount
 
         Catch ex As Exception
             System.Diagnostics.Debug.WriteLine(ex.Message)
