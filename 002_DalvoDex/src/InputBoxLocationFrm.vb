@@ -88,6 +88,8 @@ Partial Public Class InputBoxLocationFrm
                 If IsRackPositionCode(RcpCode) Then
                     If AllowRackPosition Then
                         QueryRackPosition(RcpCode)
+                    Else
+                        TxtInput.Text = String.Empty
                     End If
                 Else
                     ' LECTURAS DE OTROS CODIGOS (ANALISIS DE ESTADOS, ETC...)
@@ -128,7 +130,7 @@ Partial Public Class InputBoxLocationFrm
     ''' Lectura1 and Lectura2 are not reset here, so a stored first rack reading is kept.
     ''' </summary>
     Private Sub ClearForm()
-        Me.Location = Nothing
+        VlyLocation = Nothing
         RcpCode = String.Empty
         EtiquetaAltura = String.Empty
         EtiquetaPosicion = String.Empty
@@ -154,7 +156,7 @@ Partial Public Class InputBoxLocationFrm
                 ' Removing the first reading from the combined text leaves the second label. If
                 ' the text no longer contains the first reading, the Else branch starts over with
                 ' this text as a new first reading.
-                Lectura2 = RcpCode.Replace(Lectura1, "")
+                Lectura2 = RcpCode.Remove(RcpCode.IndexOf(Lectura1), Lectura1.Length)
                 TxtInput.Text = String.Empty
             Else
                 Lectura1 = RcpCode

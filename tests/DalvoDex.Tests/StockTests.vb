@@ -534,7 +534,7 @@ Public Class StockTests
                                                  f.Cancel_Button.PerformClick()
                                              End Sub))
             found.Add(New InputBoxLocationFrm("", True, False, False).ShowDialog())
-            Assert.Equal({Lang.InputBoxLocationFrmRcp2NotMatchAlert}, d.Messages)
+            Assert.Equal({Lang.InputBoxLocationFrmDuplicateAlert}, d.Messages)
         End Using
         Assert.Equal({80006L, 80008L}, found.Take(2).Select(Function(l) l.LocReference.Value))
         Assert.Equal("P", found(1).LocType)
