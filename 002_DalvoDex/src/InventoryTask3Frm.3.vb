@@ -13,11 +13,11 @@ Partial Public Class InventoryTask3Frm
                 ' operator delete or step over a slash without it being added back at once.
                 If e.KeyCode <> 8 And e.KeyCode <> 37 And e.KeyCode <> 39 Then
                     ' Lengths 2, 5 and 10 are the points where "dd", "dd/mm" and "dd/mm/yyyy" are
-                    ' complete. At 2 and 5 a slash is appended, and only the full 10-character
-                    ' text reaches the date checks below.
+                    ' complete. At 2 and 5 a slash is appended unless the text already ends with
+                    ' one, and only the full 10-character text reaches the date checks below.
                     If TxtFechaFabricacion.Text.Length = 2 Or TxtFechaFabricacion.Text.Length = 5 Or TxtFechaFabricacion.Text.Length = 10 Then
 
-                        If TxtFechaFabricacion.Text.Length = 2 Or TxtFechaFabricacion.Text.Length = 5 Then
+                        If (TxtFechaFabricacion.Text.Length = 2 Or TxtFechaFabricacion.Text.Length = 5) And Not TxtFechaFabricacion.Text.EndsWith("/") Then
                             TxtFechaFabricacion.Text = TxtFechaFabricacion.Text & "/"
                             ' Assigning Text puts the caret back at the start, so it is moved to
                             ' the end for typing to continue after the slash.
@@ -99,7 +99,7 @@ Partial Public Class InventoryTask3Frm
                 ' is not compared with today.
                 If e.KeyCode <> 8 And e.KeyCode <> 37 And e.KeyCode <> 39 Then
                     If TxtFechaVencimiento.Text.Length = 2 Or TxtFechaVencimiento.Text.Length = 5 Or TxtFechaVencimiento.Text.Length = 10 Then
-                        If TxtFechaVencimiento.Text.Length = 2 Or TxtFechaVencimiento.Text.Length = 5 Then
+                        If (TxtFechaVencimiento.Text.Length = 2 Or TxtFechaVencimiento.Text.Length = 5) And Not TxtFechaVencimiento.Text.EndsWith("/") Then
                             TxtFechaVencimiento.Text = TxtFechaVencimiento.Text & "/"
                             TxtFechaVencimiento.Select(TxtFechaVencimiento.Text.Length, 0)
                         End If
@@ -351,6 +351,7 @@ Partial Public Class InventoryTask3Frm
 
                 TxtLpn.Focus()
             End If
+            OpenLocations.Dispose()
 
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Alerta", MessageBoxButtons.OK, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1)
@@ -373,6 +374,7 @@ Partial Public Class InventoryTask3Frm
             Dim frm As New InputBoxLocationFrm(My.Resources.MobileLang.TinInventoryTaskLineLocationIsBlank _
                                                + ControlChars.Lf + Task.TskNotes, True, False, False)
             Dim location = frm.ShowDialog
+            frm.Dispose()
 
             ' Nothing means the input box was closed without a location. The previous location
             ' values are kept.
