@@ -126,12 +126,13 @@ Partial Public Class InventoryTask3Frm
 
     Private Sub ScanItemCodes()
         Try
-            Dim SCFrm As New ScanItemCodesFrm(LblSku.Text, ItemSku2, TxtCodigo.Text)
+            Using SCFrm As New ScanItemCodesFrm(LblSku.Text, ItemSku2, TxtCodigo.Text)
             If SCFrm.ShowDialog = System.Windows.Forms.DialogResult.OK Then
                 ' Replacing the typed quantity raises TextChanged, which recomputes the pack
                 ' breakdown.
                 txtQty.Text = SCFrm.ItemCount
             End If
+            End Using
         Catch ex As Exception
             MessageBox.Show(ex.Message, My.Resources.MobileLang.AppMsgBoxErrorTitle, MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
         End Try
