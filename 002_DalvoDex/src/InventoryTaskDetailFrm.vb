@@ -107,7 +107,7 @@ Public Class InventoryTaskDetailFrm
 
             Dim TasksInfo As BrireRa.VinInventoryCountsVo2SDO()
 
-            TasksInfo = _Definitions.ServiceMobile.VinInventoryTaskCountsByText(Task.TskRefId, LocationId, TxtFindCriteria.Text)
+            TasksInfo = _Definitions.ServiceMobile.VinInventoryTaskCountsByText(Task.TskRefId, LocationId, Criteria)
 
             ' VB array bounds are upper limits, so (8, 2) gives 9 rows by 3 columns. Each row
             ' holds a property name, a header and a width, e.g. row 3 is MaiDescription at 100.
