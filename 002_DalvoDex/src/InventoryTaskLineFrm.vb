@@ -72,6 +72,7 @@ Public Class InventoryTaskLineFrm
 
     Private Sub ClearItem()
         Me.TxtItemCode.Text = String.Empty
+        Me.Item = Nothing
         Me.TxtDescriptionValue.Text = String.Empty
         ' A quantity belongs to the chosen item, so clearing the item clears it too.
         Me.ClearQty()
@@ -164,6 +165,7 @@ Public Class InventoryTaskLineFrm
                     Dim column(,) As String = {{"MaiSku", My.Resources.MobileLang.InboundOrderFrmSkuLbl, "30"}, {"MaiDescription", My.Resources.MobileLang.InboundOrderFrmDescriptionLbl, "200"}}
                     Dim frm As New SelectItemFrm(My.Resources.MobileLang.SelectItemFrmTitleLbl, My.Resources.MobileLang.SelectItemFrmTextLbl, Items.ToArray, column, "VmtItemsVo4SDO")
                     Me.Item = frm.ShowDialog
+                    frm.Dispose()
                     ' If the picker returns nothing, Item stays empty and the fields remain
                     ' cleared.
                     If Me.Item Is Nothing Then Exit Sub
