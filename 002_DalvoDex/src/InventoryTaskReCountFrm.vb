@@ -139,13 +139,15 @@ Public Class InventoryTaskReCountFrm
             pnlAltQty.Visible = False
             LblUom.Text = UomInboundDescription
             ' The alternate field is labelled with the handling unit when it differs from inbound,
-            ' otherwise with the packing unit. If all three ids are equal, LblAltUom keeps its
-            ' previous text.
+            ' otherwise with the packing unit. If all three ids are equal, LblAltUom is
+            ' cleared.
             If UomHandlingId <> UomInboundId Then
                 LblAltUom.Text = UomHandlingDescription
             Else
                 If UomInboundId <> UomPackingId Then
                     LblAltUom.Text = UomPackingDescription
+                Else
+                    LblAltUom.Text = String.Empty
                 End If
             End If
 
@@ -243,8 +245,8 @@ Public Class InventoryTaskReCountFrm
             ' The count is sent in base units. Packs typed in txtQty are multiplied by
             ' UomInboundEachValue, so 2 packs of 12 give 24.
             CantidadX = CTypeDecimal(txtQty.Text) * UomInboundEachValue
-            ' A value typed in txtAltQty is still added after the panel is hidden, because hiding
-            ' it does not clear the text.
+            ' Hiding the alternate panel clears txtAltQty, so only a value entered while it is
+            ' shown is added.
             CantidadAlt = CTypeDecimal(txtAltQty.Text)
 
 
@@ -339,6 +341,7 @@ Public Class InventoryTaskReCountFrm
             If pnlAltQty.Visible Then
                 pnlAltQty.Visible = False
                 txtAltQty.Visible = False
+                txtAltQty.Text = String.Empty
                 txtQty.Focus()
             Else
                 pnlAltQty.Visible = True

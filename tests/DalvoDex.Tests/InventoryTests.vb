@@ -225,12 +225,16 @@ Public Class InventoryTests
             Assert.Equal({"Es necesario ingresar la cantidad"}, d.Messages)
         End Using
         Assert.Equal("En proceso", StateOf(110005))
-        ' 2 boxes of 6.
+        ' 2 boxes of 6; an alternate quantity typed and then hidden again is not counted.
         frm.txtQty.Text = "2"
+        frm.btnPanelAltQty.PerformClick()
+        frm.txtAltQty.Text = "5"
+        frm.btnPanelAltQty.PerformClick()
         Using d As New Dialogs(DialogResult.Yes)
             frm.MitAceptar.PerformClick()
         End Using
         Assert.Null(StateOf(110005))
+        Assert.Equal(12D, ServiceMobile.VinInventoryTaskRcByTask(110005).ItrcQty)
         frm.Close()
     End Sub
 
