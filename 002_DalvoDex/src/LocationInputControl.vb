@@ -190,7 +190,7 @@ Public Class LocationInputControl
     End Function
 
     Private Sub ClearForm()
-        Me.Location = Nothing
+        Me.VlyLocation = Nothing
 
         ' Limpiar campos
         RcpCode = String.Empty
@@ -222,7 +222,7 @@ Public Class LocationInputControl
                 Lectura1 = RcpCode
                 Exit Sub
             ElseIf Me.Lectura2 = String.Empty And RcpCode.Contains(Lectura1) Then
-                Lectura2 = RcpCode.Replace(Lectura1, "")
+                Lectura2 = RcpCode.Remove(RcpCode.IndexOf(Lectura1), Lectura1.Length)
                 Me.TxtInput.Text = String.Empty
             Else
                 ' A read that does not extend the pending one starts a new pair.
@@ -317,6 +317,7 @@ Public Class LocationInputControl
         If VlyLocation Is Nothing Then 'Si el código no coincide en el listado de ubicaciones
             Cursor.Current = Cursors.Default
             MessageBox.Show(My.Resources.MobileLang.InputBoxLocationFrmLocationsNotMatchAlert, My.Resources.MobileLang.AppMsgBoxAlertTitle, MessageBoxButtons.OK, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1)
+            _LocationCode = String.Empty
             Me.TxtInput.Text = String.Empty
             Me.TxtInput.Focus()
         Else
