@@ -63,11 +63,11 @@ Public Class MobileConfiguration
                 sw.WriteLine("<?xml version=" + ChrW(q) + "1.0" + ChrW(q) + " encoding=" + ChrW(q) + "utf-8" + ChrW(q) + " ?>")
                 sw.WriteLine("<configuration>")
                 sw.WriteLine("<appSettings>")
-                ' Values go in unescaped, so a quote, < or & in a value leaves a file the next
-                ' load cannot parse.
-                sw.WriteLine("<add key=" + ChrW(q) + "NodesFile" + ChrW(q) + " value=" + ChrW(q) + nodesFile + ChrW(q) + "/>")
-                sw.WriteLine("<add key=" + ChrW(q) + "NodeName" + ChrW(q) + " value=" + ChrW(q) + nname + ChrW(q) + "/>")
-                sw.WriteLine("<add key=" + ChrW(q) + "NodeUrl" + ChrW(q) + " value=" + ChrW(q) + nodeUrl + ChrW(q) + "/>")
+                ' Values are escaped, so a quote, < or & in a value still leaves a file the next
+                ' load can parse.
+                sw.WriteLine("<add key=" + ChrW(q) + "NodesFile" + ChrW(q) + " value=" + ChrW(q) + XmlEscape(nodesFile) + ChrW(q) + "/>")
+                sw.WriteLine("<add key=" + ChrW(q) + "NodeName" + ChrW(q) + " value=" + ChrW(q) + XmlEscape(nname) + ChrW(q) + "/>")
+                sw.WriteLine("<add key=" + ChrW(q) + "NodeUrl" + ChrW(q) + " value=" + ChrW(q) + XmlEscape(nodeUrl) + ChrW(q) + "/>")
                 sw.WriteLine("</appSettings>")
                 sw.WriteLine("</configuration>")
             End Using
@@ -76,5 +76,9 @@ Public Class MobileConfiguration
             Throw ex
         End Try
     End Sub
+
+    Private Function XmlEscape(ByVal s As String) As String
+        Return s.Replace("&", "&amp;").Replace("<", "&lt;").Replace(">", "&gt;").Replace("""", "&quot;")
+    End Function
 
 End Class
