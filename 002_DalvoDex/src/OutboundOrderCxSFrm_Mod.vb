@@ -197,7 +197,7 @@ Public Class OutboundOrderCxSFrm_Mod
     ''' The answer is handed to the completed handler through the shared result field.
     ''' </summary>
     Private Sub mBW_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs)
-        CurrentIndex = CurrentIndex
+        CurrentIndex = CInt(e.Argument)
 
         ' Cleared first so a failed call never lets the completed handler rebuild an earlier list.
         result = Nothing
@@ -216,6 +216,9 @@ Public Class OutboundOrderCxSFrm_Mod
         Try
 
 
+            If e.Error IsNot Nothing Then
+                Throw e.Error
+            End If
             Dim renglon As ConsultaDataSet.materialesRow = Nothing
             Dim strValor As String = "|"
             Dim numeroColumna As Integer = 0
@@ -348,17 +351,27 @@ Public Class OutboundOrderCxSFrm_Mod
             Exit Sub
         End If
         SkuValue = ""
-        RefreshLpnItemList(CurrentIndex, Lpn.LpnCode, Nothing)
+        Try
+            RefreshLpnItemList(CurrentIndex, Lpn.LpnCode, Nothing)
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, My.Resources.MobileLang.AppMsgBoxErrorTitle, MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
+        End Try
 
     End Sub
 
     Private Sub BtnPreviousRangeLpn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' Pages move in steps of 5, the same as FetchSize.
+        If Lpn Is Nothing Then
+            Exit Sub
+        End If
         RefreshLpnItemList(CurrentIndex - 5, Lpn.LpnCode, Nothing)
 
     End Sub
 
     Private Sub BtnNextRangeLpn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If Lpn Is Nothing Then
+            Exit Sub
+        End If
         RefreshLpnItemList(CurrentIndex + 5, Lpn.LpnCode, Nothing)
 
     End Sub
@@ -462,9 +475,10 @@ Public Class OutboundOrderCxSFrm_Mod
                 BackForm_Action(False)
             End If
         Catch ex As Exception
-            ' Any failure here, including from the service, is only written to debug output and
-            ' the screen stays open.
+            ' Any failure here, including from the service, is written to debug output and shown
+            ' to the operator, and the screen stays open.
             System.Diagnostics.Debug.WriteLine(ex.Message)
+            MessageBox.Show(ex.Message, My.Resources.MobileLang.AppMsgBoxErrorTitle, MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
         End Try
     End Sub
     Private Sub MntCambiarMaterial_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MntCambiarMaterial.Click
