@@ -201,7 +201,7 @@ Public Class OutboundOrderFrm_Mod
 
     Private Sub mBW_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs)
 
-        CurrentIndex = CurrentIndex
+        CurrentIndex = CInt(e.Argument)
         result = Nothing
 
         ' Runs off the UI thread and only fills the result field, which RunWorkerCompleted reads.
@@ -214,12 +214,22 @@ Public Class OutboundOrderFrm_Mod
         dsConsulta.materiales.Rows.Clear()
     End Sub
 
+    Private Function MaxLongitudColumna(ByVal nombreColumna As String) As Integer
+        Dim numMax As Integer = 0
+        For Each fila As DataRow In dsConsulta.materiales.Rows
+            Dim valor As String = fila(nombreColumna).ToString
+            If valor.Length > numMax Then numMax = valor.Length
+        Next
+        Return numMax
+    End Function
+
     Private Sub mBW_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs)
         Dim Inventario As ConsultaDataSet.materialesRow = Nothing
         Dim Separador As String = "|"
         Try
             Dim Cnt As Integer = 0
             EstimateRowCount = 0
+            If e.Error IsNot Nothing Then Throw e.Error
             If Not result Is Nothing Then
                 ' The third pipe-separated field of row 0 is the key used to load the plate
                 ' header. Status, location and interface labels come from that lookup, not from
@@ -298,11 +308,11 @@ Public Class OutboundOrderFrm_Mod
                             ' Width is characters times numUnidadBase (7 px, 12 for Sku2). For
                             ' example, values at most 5 long under "Unidades" (8 characters) give
                             ' 8 * 7 = 56 px. "No." is fixed at 34 px.
-                            Dim numMaxLenght As Integer = dsConsulta.materiales.Compute("max(" & strNombreColumna & ")", "").ToString.Length
+                            Dim numMaxLenght As Integer = MaxLongitudColumna(strNombreColumna)
                             If numMaxLenght < TextCol.HeaderText.Length.ToString Then
                                 TextCol.Width = sNomColumnaActual.Length.ToString * numUnidadBase
                             Else
-                                TextCol.Width = dsConsulta.materiales.Compute("max(" & strNombreColumna & ")", "").ToString.Length.ToString * numUnidadBase
+                                TextCol.Width = numMaxLenght * numUnidadBase
                             End If
                         Else
                             TextCol.Width = 34
@@ -323,7 +333,7 @@ Public Class OutboundOrderFrm_Mod
                 Dim TotalRows As Integer = dsConsulta.materiales.Count
                 ' With CurrentIndex 0, FetchSize 5 and 12 rows this shows "1 - 5 de 12". Next is
                 ' enabled because 5 < 12, and Previous is disabled.
-                Dim Hasta As Int32 = CurrentIndex + Math.Min(Me.FetchSize, TotalRows)
+                Dim Hasta As Int32 = Math.Min(CurrentIndex + Me.FetchSize, TotalRows)
                 Me.LblRangeLpn.Text = String.Format("{0} - {1} de {2}", CurrentIndex + 1, Hasta, TotalRows)
                 Me.BtnPreviousRangeLpn.Enabled = CurrentIndex > 0
                 Me.BtnNextRangeLpn.Enabled = (CurrentIndex + Me.FetchSize) < TotalRows
@@ -440,7 +450,7 @@ Public Class OutboundOrderFrm_Mod
 
 
         Catch ex As Exception
-            Debug.WriteLine(ex.Message)
+            Windows.Forms.MessageBox.Show(ex.Message, My.Resources.MobileLang.AppMsgBoxErrorTitle, MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
         End Try
     End Sub
 
