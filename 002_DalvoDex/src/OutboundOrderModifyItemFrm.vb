@@ -24,6 +24,8 @@ Public Class OutboundOrderModifyItemFrm
     Private numCantidadSeleccionada As Integer = 0
 
     Dim mBW As BackgroundWorker
+    Private blnBuscando As Boolean = False
+    Private blnRepetirBusqueda As Boolean = False
     Dim Lpn As VinLpnsVo6SDO
     Dim LpnItems As VinLpnItemsVo4SDO()
     Dim LpnItemsCount As Long
@@ -162,9 +164,11 @@ Public Class OutboundOrderModifyItemFrm
     End Sub
 
     Private Sub RefreshLpnItemList()
+        If blnBuscando Then
+            blnRepetirBusqueda = True
+            Exit Sub
+        End If
         System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
-
-        InitCantidadSeleccionada()
 
         If (Me.DalvodexAMService Is Nothing) Then
             Me.DalvodexAMService = New BrireRa.DalvodexAMService
@@ -183,6 +187,8 @@ Public Class OutboundOrderModifyItemFrm
             strBusinessRules = "Y"
         End If
         Me.SetGrid()
+        InitCantidadSeleccionada()
+        blnBuscando = True
         Me.mBW.RunWorkerAsync(CurrentIndex)
     End Sub
 
@@ -209,10 +215,15 @@ Public Class OutboundOrderModifyItemFrm
 
     Private Sub mBW_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs)
         Try
+            If e.Error IsNot Nothing Then
+                MessageBox.Show(e.Error.Message, My.Resources.MobileLang.AppMsgBoxErrorTitle, MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
+                Exit Sub
+            End If
             Dim row As ConsultaDataSet.materialesRow = Nothing
             Dim Delimitador As String = "|"
             Dim i As Integer = 0
             If result IsNot Nothing Then 'Procesa el resultado
+                EstimateRowCount = 0
 
                 If result.Length > 0 Then
                     SetGrid()
@@ -317,6 +328,11 @@ Public Class OutboundOrderModifyItemFrm
             MessageBox.Show(ex.Message, My.Resources.MobileLang.AppMsgBoxErrorTitle, MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
         Finally
             System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
+            blnBuscando = False
+            If blnRepetirBusqueda Then
+                blnRepetirBusqueda = False
+                RefreshLpnItemList()
+            End If
         End Try
     End Sub
 
