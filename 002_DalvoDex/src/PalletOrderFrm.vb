@@ -364,6 +364,7 @@ Public Class PalletOrderFrm
         Me.mBW.WorkerSupportsCancellation = True
     End Sub
     Private Sub RefreshLpnItemList(ByVal CurrentIndex As Integer, ByVal LpnCode As String, Optional ByVal Sku As String = Nothing)
+        If Me.mBW.IsBusy Then Exit Sub
 #If PocketPC Then
         Cursor.Current = Cursors.WaitCursor
 #ElseIf Desktop Then
@@ -394,6 +395,11 @@ Public Class PalletOrderFrm
     End Sub
     Private Sub mBW_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs)
         Try
+            If e.Error IsNot Nothing Then
+                MessageBox.Show(e.Error.Message, My.Resources.MobileLang.AppMsgBoxErrorTitle, MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
+                Me.ClearForm()
+                Exit Sub
+            End If
             ' No pallet found: nothing is shown. This Return is inside Try, so Finally still
             ' resets the cursor.
             If Me.Lpn Is Nothing Then Return
@@ -484,9 +490,15 @@ Public Class PalletOrderFrm
         Me.RefreshLpnItemList(Me.CurrentIndex, Me.Lpn.LpnCode)
     End Sub
     Private Sub BtnPreviousRange_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPreviousRangeLpn.Click
+        If Me.Lpn Is Nothing Then
+            Exit Sub
+        End If
         Me.RefreshLpnItemList(Me.CurrentIndex - FetchSize, Me.Lpn.LpnCode)
     End Sub
     Private Sub BtnNextRange_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnNextRangeLpn.Click
+        If Me.Lpn Is Nothing Then
+            Exit Sub
+        End If
         Me.RefreshLpnItemList(Me.CurrentIndex + FetchSize, Me.Lpn.LpnCode)
     End Sub
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnMoreLpn.Click
