@@ -119,11 +119,11 @@ Partial Public Class PalletOrderLineWcFrm
 
             LblQtyPickedValue.Text = String.Empty
 
-            ' Pallet format of the ordered quantity; this is also reused in the pending text of
-            ' both branches.
+            ' Pallet format of the ordered quantity; the pending text uses it only while nothing is
+            ' selected (pending = ordered).
             Dim QtyOrderFormat As String = GetFormatQty(PickingLine.TplQty, PickingLine.MaiPackaging)
             ' Without a secondary unit code, the ordered, picked and remaining quantities show in
-            ' the primary unit only, but the pending text still appends the pallet format with the
+            ' the primary unit only, but the pending text still appends its pallet format with the
             ' secondary description.
             If PickingLine.UomScCode = Nothing Then
                 LblQtyOrderValue.Text = PickingLine.TplQty.Value & " " & PickingLine.UomPrDescription
@@ -131,7 +131,7 @@ Partial Public Class PalletOrderLineWcFrm
                     LblQtyPickedValue.Text = QtySelected & " " & PickingLine.UomPrDescription
                     ' Pending is ordered minus selected, e.g. 100 - 40 = 60.
                     Dim DecQtyPending As Decimal = Decimal.Subtract(Decimal.Parse(PickingLine.TplQty), Decimal.Parse(PickingLine.TplQtySelected))
-                    LblQtyPendigValue.Text = DecQtyPending & " " & PickingLine.UomPrDescription & " / " & QtyOrderFormat & " " & PickingLine.UomScDescription
+                    LblQtyPendigValue.Text = DecQtyPending & " " & PickingLine.UomPrDescription & " / " & GetFormatQty(DecQtyPending, PickingLine.MaiPackaging) & " " & PickingLine.UomScDescription
                 Else
                     LblQtyPendigValue.Text = PickingLine.TplQty.Value & " " & PickingLine.UomPrDescription & " / " & QtyOrderFormat & " " & PickingLine.UomScDescription
                 End If
@@ -144,7 +144,7 @@ Partial Public Class PalletOrderLineWcFrm
                     Dim QtyPickedFormat As String = GetFormatQty(QtySelected, PickingLine.MaiPackaging)
                     LblQtyPickedValue.Text = QtySelected & " " & PickingLine.UomPrCode & " / " & QtyPickedFormat & " " & PickingLine.UomScCode
                     Dim DecQtyPending As Decimal = Decimal.Subtract(Decimal.Parse(PickingLine.TplQty), Decimal.Parse(PickingLine.TplQtySelected))
-                    LblQtyPendigValue.Text = DecQtyPending & " " & PickingLine.UomPrDescription & " / " & QtyOrderFormat & " " & PickingLine.UomScDescription
+                    LblQtyPendigValue.Text = DecQtyPending & " " & PickingLine.UomPrDescription & " / " & GetFormatQty(DecQtyPending, PickingLine.MaiPackaging) & " " & PickingLine.UomScDescription
                 Else
                     LblQtyPendigValue.Text = PickingLine.TplQty.Value & " " & PickingLine.UomPrDescription & " / " & QtyOrderFormat & " " & PickingLine.UomScDescription
                 End If
