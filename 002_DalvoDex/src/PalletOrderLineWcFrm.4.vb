@@ -56,10 +56,9 @@ Partial Public Class PalletOrderLineWcFrm
                 Me.LblQtyPickedValue.Text = QtyQ1 & " " + PickingLine.UomPrDescription
 
                 ' Pending is ordered minus selected. For example, 12 ordered and 5 selected shows
-                ' 7. The second figure is still the packing-unit value of the full ordered
-                ' quantity.
+                ' 7.
                 Dim QtyPending = Decimal.Parse(PickingLine.TplQty.Value) - Decimal.Parse(PickingLine.TplQtySelected.Value)
-                LblQtyPendigValue.Text = QtyPending & " " & PickingLine.UomPrDescription & " / " & QtyOrderByPacking & " " & PickingLine.UomScDescription
+                LblQtyPendigValue.Text = QtyPending & " " & PickingLine.UomPrDescription & " / " & GetFormatQty(QtyPending, PickingLine.MaiPackaging.Value) & " " & PickingLine.UomScDescription
 
             Else
                 LblQtyPendigValue.Text = PickingLine.TplQty.Value & " " & PickingLine.UomPrDescription & " / " & QtyOrderByPacking & " " & PickingLine.UomScDescription
@@ -77,7 +76,7 @@ Partial Public Class PalletOrderLineWcFrm
                 Me.LblQtyPickedValue.Text = QtyQ1 & " " + PickingLine.UomPrCode & " / " & QtyPickedByPacking & " " & PickingLine.UomScCode
 
                 Dim QtyPending = Decimal.Parse(PickingLine.TplQty.Value) - Decimal.Parse(PickingLine.TplQtySelected.Value)
-                LblQtyPendigValue.Text = QtyPending & " " & PickingLine.UomPrDescription & " / " & QtyOrderByPacking & " " & PickingLine.UomScDescription
+                LblQtyPendigValue.Text = QtyPending & " " & PickingLine.UomPrDescription & " / " & GetFormatQty(QtyPending, PickingLine.MaiPackaging.Value) & " " & PickingLine.UomScDescription
             Else
                 LblQtyPendigValue.Text = PickingLine.TplQty.Value & " " & PickingLine.UomPrDescription & " / " & QtyOrderByPacking & " " & PickingLine.UomScDescription
             End If
@@ -235,6 +234,9 @@ Partial Public Class PalletOrderLineWcFrm
 
     Private Sub mBW_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs)
         Try
+            If e.Error IsNot Nothing Then
+                Throw e.Error
+            End If
             ' Runs on the UI thread after DoWork. Lines are added in reverse of the order the
             ' service returned them.
             For Each itm In Me.PickingTaskLines.Reverse()
