@@ -375,6 +375,7 @@ Partial Public Class PalletOrderLineWcFrm
             Dim PickingOrderLineWcAsignLpnFrm As New PickingOrderLineWcAsignLpnFrm
             PickingOrderLineWcAsignLpnFrm.Initialize(Task, PickingTask, LpnId, PickingLine, True)
             PickingOrderLineWcAsignLpnFrm.ShowDialog()
+            PickingOrderLineWcAsignLpnFrm.Dispose()
 
         Catch ex As Exception
             MessageBox.Show(ex.Message, My.Resources.MobileLang.AppMsgBoxErrorTitle, MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
@@ -459,9 +460,8 @@ Partial Public Class PalletOrderLineWcFrm
             End If
 
         Catch ex As Exception
-            ' Errors in this handler are only written to debug output, so the user sees no message
-            ' and the form stays as it was.
-            Debug.WriteLine(ex.Message)
+            ' Errors in this handler are shown to the user, and the form stays as it was.
+            MessageBox.Show(ex.Message, My.Resources.MobileLang.AppMsgBoxErrorTitle, MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
         End Try
 
     End Sub
