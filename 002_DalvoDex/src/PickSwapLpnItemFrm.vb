@@ -150,7 +150,7 @@ Public Class PickSwapLpnItemFrm
                 Dim ListItem As String = String.Empty
                 Dim Count As Integer = dsConsulta.materiales.Count - 1
                 For i As Integer = 0 To Count
-                    ListItem = CType(dsConsulta.materiales(i).Item("LpnItemId"), String).Trim + "," + CType(dsConsulta.materiales(i).Item("Unidades"), String)
+                    ListItem = ListItem + CType(dsConsulta.materiales(i).Item("LpnItemId"), String).Trim + "," + CType(dsConsulta.materiales(i).Item("Unidades"), String)
                     If i <> Count Then
                         ListItem = ListItem + ";"
                     End If
@@ -184,8 +184,6 @@ Public Class PickSwapLpnItemFrm
 
         Windows.Forms.Cursor.Current = Cursors.WaitCursor
 
-        InitCantidadSeleccionada()
-
         If DalvodexAMService Is Nothing Then
             DalvodexAMService = New BrireRa.DalvodexAMService
         End If
@@ -205,6 +203,7 @@ Public Class PickSwapLpnItemFrm
         End If
 
         SetGrid()
+        InitCantidadSeleccionada()
         ' RunWorkerAsync throws while a load is still running. Callers catch it, so the second
         ' request is dropped.
         mBW.RunWorkerAsync(CurrentIndex)
@@ -243,6 +242,9 @@ Public Class PickSwapLpnItemFrm
         Dim numColumna As Integer = 0
 
         Try
+            If Not e.Error Is Nothing Then
+                Throw e.Error
+            End If
             If Not result Is Nothing Then
 
 
