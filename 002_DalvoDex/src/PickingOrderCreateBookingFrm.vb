@@ -345,6 +345,9 @@ Public Class PickingOrderCreateBookingFrm
             Dim Max As Integer
             Try
 
+                If e.Error IsNot Nothing Then
+                    Throw e.Error
+                End If
                 If Me.Lpn Is Nothing Then
                     Exit Try
                 End If
