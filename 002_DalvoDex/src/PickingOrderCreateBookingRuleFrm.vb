@@ -251,6 +251,7 @@ Public Class PickingOrderCreateBookingRuleFrm
             dsConsulta.recepciontareas.Clear()
 
             valores = Nothing
+            Me.EstimateRowCount = 0
 
             If String.IsNullOrEmpty(strOrdenamiento) Then
                 ' si el ordenamiento esta vacio buscamos por el identificador del pedido
@@ -503,6 +504,8 @@ Public Class PickingOrderCreateBookingRuleFrm
                 Me.Search()
             Else
                 Me.dsConsulta.recepciontareas.Clear()
+                Me.boolColumnsCreated = False
+                _Definitions.dtOrdenamiento.Rows.Clear()
                 Me.lvItems.Columns.Clear()
                 Me.lvItems.Items.Clear()
 
