@@ -223,7 +223,7 @@ Public Class PickingOrderLineWcAsignLpnFrm
                             ' A total of 12 shows "1 al 12 de 12".
                             LblRange.Text = String.Format("{0} al {1} de {2}", Skip, Math.Min(Take, EstimateRowCount), EstimateRowCount)
                         Else
-                            LblRange.Text = String.Format("{0} al {1} de {2}", Skip, Math.Min(Skip + Take, EstimateRowCount), EstimateRowCount)
+                            LblRange.Text = String.Format("{0} al {1} de {2}", Skip, Math.Min(Skip + Take - 1, EstimateRowCount), EstimateRowCount)
                         End If
                     End If
                 End If
@@ -276,7 +276,7 @@ Public Class PickingOrderLineWcAsignLpnFrm
             Dim TplId As Decimal = PickingLine.TplId
             If PickingLine.TplQtySelected IsNot Nothing Then Qty = PickingLine.TplQtySelected
 
-            If MessageBox.Show(String.Format(My.Resources.MobileLang.PickingOrderLineFrmQtyConfirm, GetFormatQty(1)), My.Resources.MobileLang.AppMsgBoxConfirmTitle, MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = DialogResult.Yes Then
+            If MessageBox.Show(String.Format(My.Resources.MobileLang.PickingOrderLineFrmQtyConfirm, GetFormatQty(Qty)), My.Resources.MobileLang.AppMsgBoxConfirmTitle, MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = DialogResult.Yes Then
                 Cursor.Current = Cursors.WaitCursor
 
                 ' Counter is increased only after the user answers Yes.
@@ -286,7 +286,7 @@ Public Class PickingOrderLineWcAsignLpnFrm
                 Dim nextPickingOrderLine As Long = _Definitions.ServiceMobile.nextPickingOrderLine(PickingTask.TpkId, _Definitions.ctx.TscUser.UsrName)
                 ' The list refresh runs here, so the Initialize calls below pass False and do not
                 ' start a second refresh.
-                RefreshPickingList(CurrentIndex)
+                If Not mBW.IsBusy Then RefreshPickingList(CurrentIndex)
 
                 If nextPickingOrderLine > 0 Then
                     Dim pickingTaskLine As VobPickingTasklinesVo2SDO = _Definitions.ServiceMobile.VobPickingTasklinesVo2ByLine(PickingTask.TpkId, nextPickingOrderLine)
@@ -350,11 +350,15 @@ Public Class PickingOrderLineWcAsignLpnFrm
     ''' </summary>
     Private Sub RefreshPickingList(ByVal CurrentIndex As Integer)
         Cursor.Current = Cursors.WaitCursor
+        For Each OldPanel As Panel In HPanels.Values
+            OldPanel.Dispose()
+        Next
         HPanels.Clear()
         mBW.RunWorkerAsync(CurrentIndex)
     End Sub
     Private Sub mBW_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs)
         Try
+            If e.Error IsNot Nothing Then Throw e.Error
             ' Lines are added in reverse of the order the service returned them. HPanels keys come
             ' from CountPanel, which is never reset, so keys keep growing across refreshes: 0-4
             ' first, then 5-9.
