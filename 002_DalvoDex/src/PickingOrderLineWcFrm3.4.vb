@@ -194,9 +194,10 @@ Partial Public Class PickingOrderLineWcFrm3
             Dim Cmenu As ContextMenu = Mi.Parent
             Dim LblObj As Panel = Cmenu.SourceControl
             ' The context menu is attached to the outer line panel and its three inner panels.
-            ' This cast expects the source to be an inner panel, whose Parent is the outer panel
-            ' that carries the line in Tag.
+            ' The source may be the outer panel itself, which carries the line in Tag, or an inner
+            ' panel, whose Parent is that outer panel.
             Dim PnlObj As Panel = LblObj.Parent
+            If TypeOf LblObj.Tag Is VobPickingTasklinesVo1SDO Then PnlObj = LblObj
             Dim TaskLine As VobPickingTasklinesVo1SDO = PnlObj.Tag
 
             Debug.WriteLine(TaskLine.MaiSku)
@@ -447,6 +448,7 @@ Partial Public Class PickingOrderLineWcFrm3
             Dim fm As New PickingOrderLineWcAsignLpnFrm
             fm.Initialize(Me.Task, Me.PickingTask, CStr(Me.LpnId), Me.PickingLine, True)
             fm.ShowDialog()
+            fm.Dispose()
         Catch ex As Exception
             MessageBox.Show(ex.Message, My.Resources.MobileLang.AppMsgBoxErrorTitle, MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
         End Try
