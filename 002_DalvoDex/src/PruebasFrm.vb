@@ -72,6 +72,7 @@ Public Class PruebasFrm
 
 
             If codigosTinMd IsNot Nothing Then
+                Me.EstimateRowCount = 0
                 If codigosTinMd.Length > 0 Then
                     SetGrid()
                 End If
@@ -99,6 +100,7 @@ Public Class PruebasFrm
 
 
                             columnas = codigosTinMd(i).Split(DataSplit)
+                            dsConsulta.materiales.Columns.Clear()
                             For Each colName In columnas
                                 ' Spaces are dropped and slashes and dashes become underscores, so
                                 ' "Sku / Lote-1" becomes "Sku_Lote_1". This gives a name usable as
@@ -124,8 +126,8 @@ Public Class PruebasFrm
                     End Select
                 Next
 
-                ' This count is a field, so an array shorter than two entries leaves the value
-                ' from the previous search in place.
+                ' This count is a field, reset for each search, so an array shorter than two
+                ' entries leaves it at zero.
                 If Me.EstimateRowCount > 0 Then
 
                     Dim tblStyle As New DataGridTableStyle
@@ -191,7 +193,7 @@ Public Class PruebasFrm
 #Region "Custom Functions"
 
     Private Sub SetGrid()
-        ' Only rows are cleared; columns added by earlier searches stay in the table.
+        ' Only rows are cleared here; columns are replaced when the names entry is read.
         dsConsulta.materiales.Rows.Clear()
     End Sub
 
