@@ -61,6 +61,13 @@ Public Class PutawayRsTaskFrm
         Try
             Windows.Forms.Cursor.Current = Cursors.WaitCursor
 
+            ' A task resumed by an earlier lookup is paused before another label is taken over.
+            If Task IsNot Nothing Then
+                _Definitions.ServiceMobile.TmtTasksPause(Task.TskId, _Definitions.ctx.TscUser.UsrName)
+                Task = Nothing
+            End If
+            RackPosition = Nothing
+
             ' The task must be reassigned to this user before it is fetched and resumed. The
             ' putaway record is then read by the task's order id.
             Dim TskId As Long = _Definitions.ServiceMobile.reassignPutawayTask(Me.PnlConsultaLpn.ValueMember, _Definitions.ctx.TmtOwner.OwnId, _Definitions.ctx.TmtDepot.DptId, _Definitions.ctx.TscUser.UsrName)

@@ -171,6 +171,13 @@ Public Class StockTests
             d.OnForm(RackLabels("S2-1-1", "(91)1"))
             GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm.LnkLocationValue, {EventArgs.Empty})
             Assert.Equal("S2-1-1", frm.LnkLocationValue.Text)
+            ' Another label needs its own location before it can be put away.
+            Scan(query.TextBoxCodigo, "LPN0080014")
+            frm.MitPutaway.PerformClick()
+            Assert.Empty(d.Messages)
+            Scan(query.TextBoxCodigo, "LPN0080006")
+            d.OnForm(RackLabels("S2-1-1", "(91)1"))
+            GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm.LnkLocationValue, {EventArgs.Empty})
             d.OnForm(RackLabels("S1-1-1", "(91)1"))
             frm.BtnSelectLocation.PerformClick()
             frm.MitPutaway.PerformClick()
