@@ -2,6 +2,7 @@ Imports Microsoft.VisualBasic
 Imports System
 Imports System.Windows.Forms
 Imports System.Linq
+Imports System.Collections.Generic
 Imports System.Drawing
 Imports DalvoDex.BrireRa
 ''' <summary>
@@ -67,7 +68,7 @@ Public Class PutawayTaskFrm
             ' The destination text in TskNotes is cut out of the description so that only the LPN
             ' part is left for the check in the completed handler. For example, "Relocate P1 to
             ' A-01" with notes "A-01" becomes "Relocate P1 to ".
-            Me.LblTaskDescription.Text = Me.Task.TskDescription.Replace(Me.Task.TskNotes, "")
+            Me.LblTaskDescription.Text = If(Me.Task.TskNotes = "", Me.Task.TskDescription, Me.Task.TskDescription.Replace(Me.Task.TskNotes, ""))
         Else
             Me.LblTaskDescription.Text = My.Resources.MobileLang.PutawayFrmLocationEmpyAlert
         End If
@@ -328,9 +329,11 @@ Public Class PutawayTaskFrm
     ''' argument.
     ''' </summary>
     Private Sub RefreshLpnItemList(ByVal CurrentIndex As Integer, ByVal LpnCode As String, Optional ByVal Sku As String = Nothing)
+        If mBW.IsBusy Then Return
         Cursor.Current = Cursors.WaitCursor
         ' The list is emptied before loading, so it stays blank while the worker runs and if it
         ' finds no LPN.
+        Me.DisposeRowPanels()
         Me.PnlDetail.Controls.Clear()
         Me.HPanels.Clear()
         Me.LpnCode = LpnCode
@@ -338,9 +341,24 @@ Public Class PutawayTaskFrm
         mBW.RunWorkerAsync(CurrentIndex)
     End Sub
 
+    Private Sub DisposeRowPanels()
+        For Each RowPanel As Panel In Me.HPanels.Values
+            Dim RowMenu As ContextMenu = RowPanel.ContextMenu
+            Dim RowFonts As New List(Of Font)
+            For Each RowControl As Control In RowPanel.Controls
+                If Not RowControl.Font Is RowPanel.Font Then RowFonts.Add(RowControl.Font)
+            Next
+            RowPanel.Dispose()
+            If Not RowMenu Is Nothing Then RowMenu.Dispose()
+            For Each RowFont As Font In RowFonts
+                RowFont.Dispose()
+            Next
+        Next
+    End Sub
+
     ''' <summary>
     ''' This runs on the worker. It only fills fields that the completed handler reads. Errors are
-    ''' written to debug output only, so a failed call leaves that field holding its previous value.
+    ''' written to debug output and passed on to the completed handler, which shows them.
     ''' </summary>
     Private Sub mBW_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs)
         Try
@@ -355,12 +373,16 @@ Public Class PutawayTaskFrm
             PutawayTask = ServiceMobile.TinPutawayTasksVOGetByKey(Me.Task.TskOrderId)
         Catch e1 As Exception
             Debug.WriteLine("Thread.DoWork: " & e1.Message)
+            Throw
         End Try
     End Sub
 
     Private Sub mBW_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs)
         Try
             Try
+                If Not e.Error Is Nothing Then
+                    Throw e.Error
+                End If
                 ' With no LPN loaded the handler returns silently. The panel cleared by
                 ' RefreshLpnItemList stays empty.
                 If Lpn Is Nothing Then
@@ -449,10 +471,16 @@ Public Class PutawayTaskFrm
         ' The Sku argument is left at Nothing, so paging after a SKU search moves through the
         ' unfiltered list. Previous is enabled only when CurrentIndex > 0, which keeps the index
         ' at 0 or above.
+        If Lpn Is Nothing Then
+            Exit Sub
+        End If
         Me.RefreshLpnItemList(Me.CurrentIndex - FetchSize, Me.Lpn.LpnCode)
     End Sub
 
     Private Sub BtnNextRange_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnNextRangeLpn.Click
+        If Lpn Is Nothing Then
+            Exit Sub
+        End If
         Me.RefreshLpnItemList(Me.CurrentIndex + FetchSize, Me.Lpn.LpnCode)
     End Sub
 
