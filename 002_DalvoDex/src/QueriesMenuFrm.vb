@@ -145,7 +145,7 @@ Public Class QueriesMenuFrm
         )
         BtnQueryLpn = New ImageButton(size, location, "LPN", True, font, "DalvoDex.Stock_Enabled.jpg", "DalvoDex.Stock_Disabled.jpg")
         BtnQueryLpn.Tag = count + 1
-        Me.Controls.Add(BtnQueryItem)
+        Me.Controls.Add(BtnQueryLpn)
         BtnQueryLpn.Parent = Me
         count = count + 1
 
@@ -297,7 +297,7 @@ Public Class QueriesMenuFrm
         End If
     End Sub
 
-    Private Sub BtnReferencia_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnQueryLocation.GotFocus, BtnQueryLocation.LostFocus
+    Private Sub BtnReferencia_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnQueryItem.GotFocus, BtnQueryItem.LostFocus
         BtnQueryItem.Invalidate()
     End Sub
 
@@ -323,7 +323,7 @@ Public Class QueriesMenuFrm
         End If
     End Sub
 
-    Private Sub BtnQueryLpn_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnQueryLocation.LostFocus, BtnQueryLpn.GotFocus
+    Private Sub BtnQueryLpn_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnQueryLpn.GotFocus, BtnQueryLpn.LostFocus
         BtnQueryLpn.Invalidate()
     End Sub
 
