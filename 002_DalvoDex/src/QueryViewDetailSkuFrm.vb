@@ -246,10 +246,14 @@ Public Class QueryViewDetailSkuFrm
 
     ''' <summary>
     ''' Reloads with the keys kept by Initialize, which are zero before Initialize runs. Unlike in
-    ''' Initialize, errors from this call are not caught here.
+    ''' Initialize, errors from this call are shown to the user in a message box.
     ''' </summary>
     Private Sub MenuRefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuRefresh.Click
-        Me.LoadLpi(Me.OwnerId, Me.DepotId, Me.LpiId, Me.LpnCode)
+        Try
+            Me.LoadLpi(Me.OwnerId, Me.DepotId, Me.LpiId, Me.LpnCode)
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
     End Sub
 
     ''' <summary>
