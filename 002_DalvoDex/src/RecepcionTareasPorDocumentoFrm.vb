@@ -146,12 +146,12 @@ Public Class RecepcionTareasPorDocumentoFrm
             Dim criteria As BrireRa.FindCriteria
             Dim _findCriteria As New BrireRa.FindCriteria
             _findCriteria.fetchSize = take
-            ' A Skip of 1 maps to fetchStart 0; any other value is passed unchanged, e.g. Skip 21
-            ' gives fetchStart 21.
+            ' The one-based Skip maps to the zero-based fetchStart, e.g. Skip 21 gives fetchStart
+            ' 20.
             If Me.skip = 1 Then
                 _findCriteria.fetchStart = 0
             Else
-                _findCriteria.fetchStart = Me.skip
+                _findCriteria.fetchStart = Me.skip - 1
             End If
             criteria = _findCriteria
             Dim findCtrl As New BrireRa.FindControl
@@ -208,7 +208,7 @@ Public Class RecepcionTareasPorDocumentoFrm
             End If
 
             'enable/disable buttons
-            Me.BtnNextRange.Enabled = ((Me.skip + Me.take) <= Me.EstimateRowCount)
+            Me.BtnNextRange.Enabled = (Me.EstimateRowCount >= Me.take)
 
         Catch ex As Exception
             System.Windows.Forms.Cursor.Current = Cursors.Default
@@ -309,7 +309,7 @@ Public Class RecepcionTareasPorDocumentoFrm
 
             'enable/disable buttons
             Me.BtnPreviousRange.Enabled = ((Me.Skip - Me.Take) >= 1)
-            Me.BtnNextRange.Enabled = ((Me.skip + Me.take) <= Me.EstimateRowCount)
+            Me.BtnNextRange.Enabled = (Me.EstimateRowCount >= Me.take)
 
         Catch ex As Exception
             System.Windows.Forms.Cursor.Current = Cursors.Default
@@ -323,15 +323,15 @@ Public Class RecepcionTareasPorDocumentoFrm
     Private Sub BtnNextRange_Click(sender As Object, e As EventArgs) Handles BtnNextRange.Click
 
         Try
-            ' Moves forward only while Skip + Take fits within EstimateRowCount.
-            If ((Me.skip + Me.take) <= Me.EstimateRowCount) Then
+            ' Moves forward only while the last page loaded was full.
+            If (Me.EstimateRowCount >= Me.take) Then
                 Me.skip += Me.take
                 Me.Search()
             End If
 
             'enable/disable buttons
             Me.BtnPreviousRange.Enabled = ((Me.skip - Me.take) >= 1)
-            Me.BtnNextRange.Enabled = ((Me.skip + Me.take) <= Me.EstimateRowCount)
+            Me.BtnNextRange.Enabled = (Me.EstimateRowCount >= Me.take)
 
         Catch ex As Exception
             System.Windows.Forms.Cursor.Current = Cursors.Default
@@ -447,7 +447,8 @@ Public Class RecepcionTareasPorDocumentoFrm
             ' A row counts as selected only while the grid has focus; otherwise the warning is
             ' shown.
             If Me.dtgResultado.ContainsFocus Then
-                RowRecepcion = CType(bsResultado.Current, DataRowView).Row
+                RowRecepcion = Nothing
+                If bsResultado.Current IsNot Nothing Then RowRecepcion = CType(bsResultado.Current, DataRowView).Row
                 If RowRecepcion IsNot Nothing Then
                     task = New BrireRa.VmtTasksVo1SDO
                     task.TskId = RowRecepcion.TskId
