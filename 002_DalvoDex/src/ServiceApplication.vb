@@ -34,6 +34,7 @@ Public Class ServiceApplication
             'Creating the dalvodex key
             OpenKey = Registry.CurrentUser.CreateSubKey("SOFTWARE\\DalvoDex")
         End If
+        OpenKey.Close()
         OpenKey = Registry.CurrentUser.OpenSubKey("SOFTWARE\\DalvoDex", True)
         ' Each default applies only when that value name is missing from the key.
         _Definitions.UseProxy = OpenKey.GetValue("UseProxy", False)
