@@ -274,9 +274,9 @@ Public Class ServiceRemote
     End Function
     ''' <summary>
     ''' Signs in through the Dao, then sets the device's system date and time to the Date it
-    ''' returns, using the current culture's short date and time formats. If the Dao throws, the
-    ''' clock is left unchanged. Returns True on success; every failure is rethrown, so False is
-    ''' never returned.
+    ''' returns, using the en-US short date pattern and the current culture's short time format.
+    ''' If the Dao throws, the clock is left unchanged. Returns True on success; every failure is
+    ''' rethrown, so False is never returned.
     ''' </summary>
     Public Function Login(ByVal UName As String, ByVal UPassword As String, ByVal DepotId As Long, ByVal OwnerId As Long, ByVal Uid As String, ByVal AppVersion As String) As Boolean
         Try
@@ -284,7 +284,7 @@ Public Class ServiceRemote
                 TscUsersDao = New TscUsersDao
             End If
             Dim OldDate As Date = TscUsersDao.Login(UName, UPassword, DepotId, OwnerId, Uid, AppVersion)
-            DateString = OldDate.ToShortDateString
+            DateString = OldDate.ToString("d", System.Globalization.CultureInfo.CreateSpecificCulture("en-US"))
             TimeString = OldDate.ToShortTimeString
             Return True
         Catch ex As Exception
@@ -307,22 +307,17 @@ Public Class ServiceRemote
 
             ' The reply is split on commas, and field 1 must parse as a date in the device's
             ' current culture. A reply with no comma makes index 1 throw, and that exception is
-            ' logged and rethrown like any other. The parsed value is moved back 12 hours before
-            ' the time-zone step below.
-            Dim OldDate As Date = Convert.ToDateTime(strReturn.Split(New [Char]() {","c})(1)).AddHours(-12)
-            ' The date part comes from the unshifted value. It is formatted with the en-US short
-            ' pattern, which gives month/day/year, the order the VB DateString setter accepts.
-            ' Assigning DateString changes the device's system date.
+            ' logged and rethrown like any other. The parsed value is used as the device's local
+            ' time.
+            Dim OldDate As Date = Convert.ToDateTime(strReturn.Split(New [Char]() {","c})(1))
+            ' The date part is formatted with the en-US short pattern, which gives month/day/year,
+            ' the order the VB DateString setter accepts. Assigning DateString changes the
+            ' device's system date.
             DateString = Convert.ToDateTime(strReturn.Split(New [Char]() {","c})(1)).ToString("d", System.Globalization.CultureInfo.CreateSpecificCulture("en-US"))
 
-            Dim zone As TimeZone = TimeZone.CurrentTimeZone
-            Dim local As Date = zone.ToLocalTime(OldDate)
-            ' Only the universal value feeds TimeString. With the device at UTC-5 and a reply time
-            ' of 15:00, OldDate is 03:00, ToUniversalTime gives 08:00, and the clock is set to
-            ' 08:00. At UTC+2 the same reply gives 01:00. Date and time are set from different
-            ' values, so a shift that crosses midnight does not move the date set above.
-            Dim universal As Date = zone.ToUniversalTime(OldDate)
-            TimeString = universal.ToShortTimeString
+            ' TimeString is fed from the reply value as is, so a reply time of 15:00 sets the
+            ' clock to 15:00.
+            TimeString = OldDate.ToShortTimeString
 
             ' The whole reply string is returned so the caller can read its other comma-separated
             ' fields.
