@@ -38,6 +38,9 @@ Public Class TasksFrm
     Dim CurrentIndex As Integer
     Dim mBW As BackgroundWorker
     Dim _TaskTypes() As DalvoDex.BrireRa.TmtTaskTypesVOSDO
+    Private ReadOnly RowFontBold9 As New Font("Tahoma", 9.0!, FontStyle.Bold)
+    Private ReadOnly RowFontBold8 As New Font("Tahoma", 8.0!, FontStyle.Bold)
+    Private ReadOnly RowFontRegular8 As New Font("Tahoma", 8.0!, FontStyle.Regular)
 
 #End Region
 
@@ -189,7 +192,9 @@ Public Class TasksFrm
             ' HPanels, so the hidden designer template survives every reload.
             For Each P As Panel In HPanels.Values
                 Try
+                    Dim RowMenu As ContextMenu = P.ContextMenu
                     P.Dispose()
+                    If Not RowMenu Is Nothing Then RowMenu.Dispose()
                 Catch ex As Exception
                     Debug.WriteLine(ex.Message)
                 End Try
@@ -408,7 +413,7 @@ Public Class TasksFrm
             PnlLateralRight3.Size = PnlTask1_3.Size
 
             LblTaskName2.Dock = DockStyle.Fill
-            LblTaskName2.Font = New Font("Tahoma", 9.0!, FontStyle.Bold)
+            LblTaskName2.Font = RowFontBold9
             LblTaskName2.Location = LblTaskName1.Location
             LblTaskName2.Name = "LblTaskName1"
             LblTaskName2.Size = LblTaskName1.Size
@@ -422,7 +427,7 @@ Public Class TasksFrm
             LblTaskPriority2.Text = "(" & o.TskPriority & ")"
 
             LblTaskState2.Dock = DockStyle.Right
-            LblTaskState2.Font = New Font("Tahoma", 9.0!, FontStyle.Bold)
+            LblTaskState2.Font = RowFontBold9
             LblTaskState2.Location = LblTaskState1.Location
             LblTaskState2.Name = "LblTaskState1"
             LblTaskState2.Size = LblTaskState1.Size
@@ -435,7 +440,7 @@ Public Class TasksFrm
             LblTaskSpacer.Size = LblPnlTask2.Size
 
             LblTaskDescription2.Dock = DockStyle.Fill
-            LblTaskDescription2.Font = New Font("Tahoma", 8.0!, FontStyle.Regular)
+            LblTaskDescription2.Font = RowFontRegular8
             LblTaskDescription2.ForeColor = Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
             LblTaskDescription2.Location = LblTaskDescription1.Location
             LblTaskDescription2.Name = "LblTaskDescription1"
@@ -444,7 +449,7 @@ Public Class TasksFrm
 
 
             LblTaskDate.Dock = DockStyle.Left
-            LblTaskDate.Font = New Font("Tahoma", 8.0!, FontStyle.Regular)
+            LblTaskDate.Font = RowFontRegular8
             LblTaskDate.ForeColor = Color.DimGray
             LblTaskDate.Location = LblTaskdate1.Location
             LblTaskDate.Name = "LblTaskdate1"
@@ -455,7 +460,7 @@ Public Class TasksFrm
             End If
 
             LblElapsedTime.Dock = DockStyle.Left
-            LblElapsedTime.Font = New Font("Tahoma", 8.0!, FontStyle.Bold)
+            LblElapsedTime.Font = RowFontBold8
             LblElapsedTime.ForeColor = Color.Maroon
             LblElapsedTime.Location = LblElapsedTime1.Location
             LblElapsedTime.Name = "LblElapsedTime1"
@@ -464,7 +469,7 @@ Public Class TasksFrm
             LblElapsedTime.TextAlign = ContentAlignment.TopRight
 
             LblTaskNotes.Dock = DockStyle.Fill
-            LblTaskNotes.Font = New Font("Tahoma", 8.0!, FontStyle.Regular)
+            LblTaskNotes.Font = RowFontRegular8
             LblTaskNotes.ForeColor = Color.DimGray
             LblTaskNotes.Location = LblTaskNotes1.Location
             LblTaskNotes.Name = "LblTaskNotes1"
@@ -473,7 +478,7 @@ Public Class TasksFrm
             LblTaskNotes.TextAlign = ContentAlignment.TopRight
 
             LblTaskLine2.Dock = DockStyle.Bottom
-            LblTaskLine2.Font = New Font("Tahoma", 8.0!, FontStyle.Bold)
+            LblTaskLine2.Font = RowFontBold8
             LblTaskLine2.Location = LblTaskLine.Location
             LblTaskLine2.Name = "LblTaskLine"
             LblTaskLine2.Size = LblTaskLine.Size
@@ -730,8 +735,9 @@ Public Class TasksFrm
                     Catch ex As Exception
 
                         ' Opening the inventory screen failed, so the task is paused again to undo
-                        ' the resume sent above. This inner catch handles the error, so the outer
-                        ' catch never re-enables the timer.
+                        ' the resume sent above. This inner catch handles the error, so it
+                        ' re-enables the timer itself.
+                        TimerQueryTask.Enabled = True
                         ServiceMobile.TmtTasksPause(Task.TskId, ctx.TscUser.UsrName)
 
                         MessageBox.Show(ex.Message)
