@@ -16,12 +16,14 @@ Public Class TlyRackPositionsSQLDao
 
             mstrSQL = String.Format("DELETE FROM TLY_RACK_POSITIONS WHERE RCP_DEPOT_ID = {0}", DepotId)
             mSqlCommand = New SqlCeCommand(mstrSQL, connection)
+            Using mSqlCommand
 
-            If transaction IsNot Nothing Then
-                mSqlCommand.Transaction = transaction
-            End If
+                If transaction IsNot Nothing Then
+                    mSqlCommand.Transaction = transaction
+                End If
 
-            mSqlCommand.ExecuteNonQuery()
+                mSqlCommand.ExecuteNonQuery()
+            End Using
         Catch e As Exception
             System.Diagnostics.Debug.WriteLine("Excepcion en 'TlyRackPositionsSQLDao.DeleteAll'" & vbLf & e.Message)
             Throw e

@@ -91,6 +91,8 @@ Namespace System.Data.SqlServerCe
     End Class
 
     Public Class SqlCeCommand
+        Implements IDisposable
+
         Private ReadOnly _sql As String
         Private ReadOnly _connection As SqlCeConnection
 
@@ -123,6 +125,10 @@ Namespace System.Data.SqlServerCe
                 Return cmd.ExecuteNonQuery()
             End Using
         End Function
+
+        ' Each call builds and releases its own SQLite command, so nothing is held here.
+        Public Sub Dispose() Implements IDisposable.Dispose
+        End Sub
     End Class
 
     ''' <summary>Wraps an SqliteDataReader. Item returns DBNull.Value for NULL.</summary>
