@@ -46,10 +46,13 @@ Public Class TmtItemsSQLDao
             Dim cmd As New SqlCeCommand(lsSQL, connection)
             Dim ret As New List(Of VmtItemsVo5SDO)
             Dim reader As SqlCeDataReader = cmd.ExecuteReader()
-            While reader.Read()
-                ret.Add(CTypeSDOValue(reader))
-            End While
-            reader.Close()
+            Try
+                While reader.Read()
+                    ret.Add(CTypeSDOValue(reader))
+                End While
+            Finally
+                reader.Close()
+            End Try
             Return ret
         Catch ex As Exception
             Debug.WriteLine("Excepcion en 'TmtItemsSQLDao.GetList'" & vbLf & ex.Message)
@@ -72,10 +75,13 @@ Public Class TmtItemsSQLDao
             cmd.Parameters("@MAI_SKU2").Value = If(Code, String.Empty)
             Dim ret As New List(Of VmtItemsVo5SDO)
             Dim reader As SqlCeDataReader = cmd.ExecuteReader()
-            While reader.Read()
-                ret.Add(CTypeSDOValue(reader))
-            End While
-            reader.Close()
+            Try
+                While reader.Read()
+                    ret.Add(CTypeSDOValue(reader))
+                End While
+            Finally
+                reader.Close()
+            End Try
             Return ret.ToArray()
         Catch ex As Exception
             Debug.WriteLine("Excepcion en 'TmtItemsSQLDao.GetList'" & vbLf & ex.Message)
@@ -91,14 +97,18 @@ Public Class TmtItemsSQLDao
             Dim lsSQL As String = String.Format("SELECT * FROM TMT_ITEMS WHERE MAI_ID = {0}", Id)
             Dim cmd As New SqlCeCommand(lsSQL, connection)
             Dim reader As SqlCeDataReader = cmd.ExecuteReader()
-            If reader.Read() Then
-                Dim ret As VmtItemsVo5SDO = CTypeSDOValue(reader)
-                ' The reader is closed on both the found and not-found paths before returning.
+            Try
+                If reader.Read() Then
+                    Dim ret As VmtItemsVo5SDO = CTypeSDOValue(reader)
+                    ' The reader is closed on both the found and not-found paths before returning.
+                    reader.Close()
+                    Return ret
+                End If
                 reader.Close()
-                Return ret
-            End If
-            reader.Close()
-            Return Nothing
+                Return Nothing
+            Finally
+                reader.Close()
+            End Try
         Catch ex As Exception
             Debug.WriteLine("Excepcion en 'TmtItemsSQLDao.GetById'" & vbLf & ex.Message)
             Throw ex
