@@ -13,8 +13,8 @@ Partial Public Class TransactionLpnFrm
 
   Const FetchStartSrc As Integer = 0
   ''' <summary>
-  ''' This is the step for the previous and next buttons and the range label. Each query still
-  ''' fetches up to Take rows.
+  ''' This is the step for the previous and next buttons and the range label, and the rows each
+  ''' query fetches.
   ''' </summary>
   Const FetchSizeSrc As Integer = 5
   Private CurrentIndexSrc As Integer
@@ -36,11 +36,6 @@ Partial Public Class TransactionLpnFrm
   Dim DalvodexAMService As BrireRa.DalvodexAMService
   Dim boolOrdenamiento As Boolean = False
   Dim strOrdenamiento As String = ""
-  Dim Skip As Integer
-  ''' <summary>
-  ''' This is the row limit passed to every plate query. Skip stays at its default of 0.
-  ''' </summary>
-  Dim Take As Integer = 50
   Private resultLpnSrc() As String = Nothing
 
   Private mBWDst As System.ComponentModel.BackgroundWorker
@@ -84,16 +79,35 @@ Partial Public Class TransactionLpnFrm
   Private Sub ClearForm()
     TxtLpnSrc.Text = ""
 
-    PnlDetailSrc.Controls.Clear()
+    ClearItemPanels(PnlDetailSrc)
     LpnItemSelect = Nothing
     LblSelectSrc.Text = ""
     TxtQtySrc.Text = ""
     TxtQtySrc.Visible = False
     TxtLpnDst.Text = ""
-    PnlDetailDst.Controls.Clear()
+    ClearItemPanels(PnlDetailDst)
     ClearPanel(TypeSection.SRC)
     ClearPanel(TypeSection.DST)
     TxtLpnSrc.Focus()
+  End Sub
+  Private Sub ClearItemPanels(Container As Panel)
+    Dim Items As New ArrayList
+    For Each Ctl As Control In Container.Controls
+      If TypeOf Ctl.Tag Is BrireRa.VinLpnItemsVo4SDO Then Items.Add(Ctl)
+    Next
+    Container.Controls.Clear()
+    For Each Pnl As Control In Items
+      Dim Menu As ContextMenu = Pnl.ContextMenu
+      Dim Fonts As New ArrayList
+      For Each Child As Control In Pnl.Controls
+        If Child.Name = "ItemInfoCodeLblValue" OrElse Child.Name = "ItemInfoLineLbl" Then Fonts.Add(Child.Font)
+      Next
+      Pnl.Dispose()
+      If Menu IsNot Nothing Then Menu.Dispose()
+      For Each F As Font In Fonts
+        F.Dispose()
+      Next
+    Next
   End Sub
   ''' <summary>
   ''' Callers pass TypeSection values. They arrive as "0" or "1" and are matched numerically against
@@ -105,7 +119,7 @@ Partial Public Class TransactionLpnFrm
         TxtLpnSrc.Text = ""
         LblLpnLocationSrc.Text = ""
         LblLpnStatusSrc.Text = ""
-        PnlDetailSrc.Controls.Clear()
+        ClearItemPanels(PnlDetailSrc)
         LpnItemSelect = Nothing
         LblSelectSrc.Text = ""
         TxtQtySrc.Text = ""
@@ -118,7 +132,7 @@ Partial Public Class TransactionLpnFrm
         TxtLpnDst.Text = ""
         LblLpnLocationDst.Text = ""
         LblLpnStatusDst.Text = ""
-        PnlDetailDst.Controls.Clear()
+        ClearItemPanels(PnlDetailDst)
 
         LblRangeLpnDst.Text = String.Format("{0} - {1} de {2}", 0, 0, 0)
         BtnInterfaceDst.Visible = False
@@ -404,7 +418,7 @@ Partial Public Class TransactionLpnFrm
   End Sub
   Private Sub RefreshLpnItemListSrc(ByVal CurrentIndex As Integer, ByVal LpnCode As String, Optional ByVal Sku As String = Nothing)
     Cursor.Current = Cursors.WaitCursor
-    PnlDetailSrc.Controls.Clear()
+    ClearItemPanels(PnlDetailSrc)
     ' HPanels is shared by both sections, so reloading either side drops the stored panels of the
     ' other as well.
     HPanels.Clear()
@@ -423,21 +437,22 @@ Partial Public Class TransactionLpnFrm
     Dim CurrentIndex As Integer = CType(e.Argument, Integer)
     CurrentIndexSrc = CurrentIndex
     ' This is reset before the call, so a call that throws leaves it Nothing. The completed
-    ' handler then exits without showing anything.
+    ' handler then shows the error.
     resultLpnSrc = Nothing
     If String.IsNullOrEmpty(strOrdenamiento) Then
       boolOrdenamiento = False
-      ' The query pages with Skip and Take, not with CurrentIndex. CurrentIndex only drives the
-      ' range label and the buttons. An empty strOrdenamiento falls back to the "1 DESC" order.
-      resultLpnSrc = DalvodexAMService.findTinLpnByCodeVOCriteria(_Definitions.ctx.TmtOwner.OwnId, _Definitions.ctx.TmtDepot.DptId, CodeLpnSrc, "1 DESC", Skip, Take)
+      ' The query pages from row CurrentIndex + 1 with FetchSizeSrc rows. An empty strOrdenamiento
+      ' falls back to the "1 DESC" order.
+      resultLpnSrc = DalvodexAMService.findTinLpnByCodeVOCriteria(_Definitions.ctx.TmtOwner.OwnId, _Definitions.ctx.TmtDepot.DptId, CodeLpnSrc, "1 DESC", CurrentIndex + 1, FetchSizeSrc)
     Else
       boolOrdenamiento = True
-      resultLpnSrc = DalvodexAMService.findTinLpnByCodeVOCriteria(_Definitions.ctx.TmtOwner.OwnId, _Definitions.ctx.TmtDepot.DptId, CodeLpnSrc, strOrdenamiento, Skip, Take)
+      resultLpnSrc = DalvodexAMService.findTinLpnByCodeVOCriteria(_Definitions.ctx.TmtOwner.OwnId, _Definitions.ctx.TmtDepot.DptId, CodeLpnSrc, strOrdenamiento, CurrentIndex + 1, FetchSizeSrc)
     End If
   End Sub
 
   Private Sub mBW_RunWorkerCompletedSrc(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs)
     Try
+      If e.Error IsNot Nothing Then Throw e.Error
       If resultLpnSrc Is Nothing Then Exit Sub
 
       Dim numRows As Integer = 0
@@ -500,7 +515,7 @@ Partial Public Class TransactionLpnFrm
       ' numRows is the total from row 1, not the rows on this page. For example, with
       ' CurrentIndexSrc 5, a total of 12 and FetchSizeSrc 5, this gives 10 and the label "6 - 10
       ' de 12". Next stays enabled because 10 < 12.
-      Dim intEndRange As Integer = CurrentIndexSrc + Math.Min(FetchSizeSrc, numRows)
+      Dim intEndRange As Integer = CurrentIndexSrc + Math.Min(FetchSizeSrc, numRows - CurrentIndexSrc)
       LblRangeLpnSrc.Text = String.Format("{0} - {1} de {2}", CurrentIndexSrc + 1, intEndRange, Me.LpnItemsCountSrc)
       BtnPreviousRangeLpnSrc.Enabled = (CurrentIndexSrc > 0)
       BtnNextRangeLpnSrc.Enabled = (CurrentIndexSrc + FetchSizeSrc) < Me.LpnItemsCountSrc
@@ -593,7 +608,7 @@ Partial Public Class TransactionLpnFrm
   End Sub
   Private Sub RefreshLpnItemListDst(ByVal CurrentIndex As Integer, ByVal LpnCode As String, Optional ByVal Sku As String = Nothing)
     Cursor.Current = Cursors.WaitCursor
-    PnlDetailDst.Controls.Clear()
+    ClearItemPanels(PnlDetailDst)
     HPanels.Clear()
     CodeLpnDst = LpnCode
     SkuValueDst = Sku
@@ -605,15 +620,16 @@ Partial Public Class TransactionLpnFrm
     resultLpnDst = Nothing
     If String.IsNullOrEmpty(strOrdenamiento) Then
       boolOrdenamiento = False
-      resultLpnDst = DalvodexAMService.findTinLpnByCodeVOCriteria(_Definitions.ctx.TmtOwner.OwnId, _Definitions.ctx.TmtDepot.DptId, CodeLpnDst, "1 DESC", Skip, Take)
+      resultLpnDst = DalvodexAMService.findTinLpnByCodeVOCriteria(_Definitions.ctx.TmtOwner.OwnId, _Definitions.ctx.TmtDepot.DptId, CodeLpnDst, "1 DESC", CurrentIndex + 1, FetchSizeDst)
     Else
       boolOrdenamiento = True
-      resultLpnDst = DalvodexAMService.findTinLpnByCodeVOCriteria(_Definitions.ctx.TmtOwner.OwnId, _Definitions.ctx.TmtDepot.DptId, CodeLpnDst, strOrdenamiento, Skip, Take)
+      resultLpnDst = DalvodexAMService.findTinLpnByCodeVOCriteria(_Definitions.ctx.TmtOwner.OwnId, _Definitions.ctx.TmtDepot.DptId, CodeLpnDst, strOrdenamiento, CurrentIndex + 1, FetchSizeDst)
     End If
   End Sub
 
   Private Sub mBW_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs)
     Try
+      If e.Error IsNot Nothing Then Throw e.Error
       If resultLpnDst Is Nothing Then Exit Sub
 
       Dim numRows As Integer = 0
@@ -660,7 +676,7 @@ Partial Public Class TransactionLpnFrm
         AddRef(Row, TypeSection.DST, strLpnDstCode, numLpnDstId)
       Next
 
-      Dim intEndRange As Integer = CurrentIndexDst + Math.Min(FetchSizeDst, numRows)
+      Dim intEndRange As Integer = CurrentIndexDst + Math.Min(FetchSizeDst, numRows - CurrentIndexDst)
       LblRangeLpnDst.Text = String.Format("{0} - {1} de {2}", CurrentIndexDst + 1, intEndRange, Me.LpnItemsCountDst)
       BtnPreviousRangeLpnDst.Enabled = (CurrentIndexDst > 0)
       BtnNextRangeLpnDst.Enabled = (CurrentIndexDst + FetchSizeDst) < LpnItemsCountDst
@@ -785,8 +801,9 @@ Partial Public Class TransactionLpnFrm
       _Definitions._QueryViewDetailSkuFrm.Refresh()
       _Definitions._QueryViewDetailSkuFrm.Initialize(LpnItemInfo.LpnOwnerId, LpnItemInfo.LpnDepotId, LpnItemInfo.LpiId, LpnItemInfo.LpnCode)
     Catch ex As Exception
-      ' Failures here go only to the debug output, so the operator sees nothing.
+      ' Failures here are shown to the operator.
       System.Diagnostics.Debug.WriteLine(ex.Message)
+      System.Windows.Forms.MessageBox.Show(ex.Message, MobileLang.AppMsgBoxErrorTitle, System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Exclamation, System.Windows.Forms.MessageBoxDefaultButton.Button1)
     End Try
   End Sub
 #End Region

@@ -259,6 +259,17 @@ Public Class StockTests
             WaitFor(Function() PanelQty(frm.PnlDetailDst, "SK-510") = "5" AndAlso PanelQty(frm.PnlDetailSrc, "SK-510") = "35")
             Assert.Equal("S2-1-1-2", frm.LblLpnLocationDst.Text)
         End Using
+        ' A long source LPN is paged five lines at a time.
+        Dim sourceLines = Function() frm.PnlDetailSrc.Controls.OfType(Of Panel)().SelectMany(Function(p) p.Controls.OfType(Of Button)()).Select(Function(b) CStr(b.Tag)).ToList()
+        frm.TabControl1.SelectedIndex = 0
+        Scan(frm.TxtLpnSrc, "LPN0080018")
+        WaitFor(Function() frm.LblRangeLpnSrc.Text = "1 - 5 de 22")
+        Dim firstPage = sourceLines()
+        frm.BtnNextRangeLpnSrc.PerformClick()
+        WaitFor(Function() frm.LblRangeLpnSrc.Text = "6 - 10 de 22")
+        Assert.Equal(5, firstPage.Count)
+        Assert.Equal(5, sourceLines().Count)
+        Assert.Empty(firstPage.Intersect(sourceLines()))
         frm.Close()
     End Sub
 
