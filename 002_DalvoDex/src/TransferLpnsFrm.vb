@@ -234,7 +234,7 @@ Public Class TransferLpnsFrm
             Dim QuantitySelected As Decimal = 0.0
             Dim FinalQuantity As Decimal = 0.0
             'Comprobemos primero si hay un LPN Destino
-            If Not String.IsNullOrEmpty(CodeLpnDst) Then
+            If LpnDst IsNot Nothing Then
                 Dim MsgConfirmRc_Normal As String = My.Resources.MobileLang.TinInventoryTaskRcConfirm
                 If MessageBox.Show("Esta seguro que desea trasladas los registros seleccionados", My.Resources.MobileLang.AppMsgBoxConfirmTitle, _
                                        MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1) = Windows.Forms.DialogResult.Yes Then
@@ -426,6 +426,7 @@ Public Class TransferLpnsFrm
         ' CodeLpnDst keeps the last code looked up, whether or not it was found.
         CodeLpnDst = LpnCode
         SkuValueDst = Sku
+        LpnDst = Nothing
         mBWDst.RunWorkerAsync(CurrentIndex)
     End Sub
 
@@ -445,6 +446,7 @@ Public Class TransferLpnsFrm
     Private Sub mBW_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs)
 
         Try
+            If e.Error IsNot Nothing Then Throw e.Error
             ' Nothing from the service leaves the panel as ClearPanel left it.
             If LpnDst Is Nothing Then Exit Sub
             BtnInterfaceDst.Visible = True

@@ -332,13 +332,21 @@ Public Class StockTests
         Dim frm = MaterialQuery("SK-520", "LPN0080012")
         ' A first use on two lines, left on the second, then the transfer of one line.
         Row(frm, "LPN0080011").Checked = True
+        Dim unknownDestination As String() = Nothing
         Using d As New Dialogs()
             d.OnForm(Of TransferLpnsFrm)(Later(Of TransferLpnsFrm)(Sub(f)
                                              Find(Of DataGrid)(f, "dtgResultado").CurrentCell = New DataGridCell(1, 1)
+                                             ' An unknown destination code leaves no destination to transfer to.
+                                             Scan(f.TxtLpnDst, "LPN0099999")
+                                             Dim worker = CType(GetType(TransferLpnsFrm).GetField("mBWDst", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), ComponentModel.BackgroundWorker)
+                                             WaitFor(Function() Not worker.IsBusy)
+                                             f.MitAceptar.PerformClick()
+                                             unknownDestination = d.Messages.ToArray()
                                              f.MIBackForm.PerformClick()
                                          End Sub))
             frm.MitTransfer.PerformClick()
         End Using
+        Assert.Equal({"Es necesario ingresar un LPN Destino"}, unknownDestination)
         Row(frm, "LPN0080011").Checked = False
         Using d As New Dialogs(DialogResult.Yes)
             d.OnForm(Of TransferLpnsFrm)(Later(Of TransferLpnsFrm)(Sub(f)
