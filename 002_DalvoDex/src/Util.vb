@@ -88,9 +88,9 @@ Public Class Util
         Try
             ' Throws for a month outside 1 to 12, which the catch turns into False.
             Dim DiasFeb As Integer = System.DateTime.DaysInMonth(Anio, Mes)
-            'Buscamos los días del mes; si el día es menor o igual a los días del
+            'Buscamos los días del mes; si el día está entre 1 y los días del
             'mes, entonces es válido. Sino devuelve falso.
-            If Dia <= DiasFeb Then
+            If Dia >= 1 AndAlso Dia <= DiasFeb Then
                 Return True
             Else
                 Return False
