@@ -855,15 +855,15 @@ Public Class InboundOrderViewFrm
                         ListView1.Items.Add(lvItem)
                     Next
 
-                    ' EstimateRowCount is the number of rows on the page just loaded, not a total
-                    ' from the service. The range label and the Next button see only this page.
-                    ' For example, Skip = 1 with 7 rows shows "1 al 7 de 7".
-                    EstimateRowCount = ListView1.Items.Count
+                    ' EstimateRowCount counts the rows up to the end of the page just loaded, plus
+                    ' one when the page is full, so that a further page can be requested. For
+                    ' example, Skip = 1 with 7 rows shows "1 al 7 de 7".
+                    EstimateRowCount = (Skip - 1) + ListView1.Items.Count + If(ListView1.Items.Count >= Take, 1, 0)
 
                     If Skip = 1 Then
                         LblRange.Text = String.Format("{0} al {1} de {2}", Skip, Math.Min(Take, EstimateRowCount), EstimateRowCount)
                     Else
-                        LblRange.Text = String.Format("{0} al {1} de {2}", Skip, Math.Min(Skip + Take, EstimateRowCount), EstimateRowCount)
+                        LblRange.Text = String.Format("{0} al {1} de {2}", Skip, Math.Min(Skip + Take - 1, EstimateRowCount), EstimateRowCount)
                     End If
                     BtnNextRange.Enabled = ((Skip + Take) <= EstimateRowCount)
                 End If

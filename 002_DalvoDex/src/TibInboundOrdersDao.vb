@@ -120,7 +120,7 @@ Public Class TibInboundOrdersDao
             If (Skip = 1) Then
                 fc.fetchStart = 0
             Else
-                fc.fetchStart = Skip
+                fc.fetchStart = Skip - 1
             End If
             Dim fcr As New BrireRa.FindControl
             fcr.retrieveAllTranslations = False
@@ -142,7 +142,7 @@ Public Class TibInboundOrdersDao
             If (Skip = 1) Then
                 fc.fetchStart = 0
             Else
-                fc.fetchStart = Skip
+                fc.fetchStart = Skip - 1
             End If
             Dim fcr As New BrireRa.FindControl
             fcr.retrieveAllTranslations = False
