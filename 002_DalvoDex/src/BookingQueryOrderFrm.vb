@@ -296,7 +296,7 @@ Public Class BookingQueryOrderFrm
                     If Me.Skip = 1 Then
                         Me.LblRange.Text = String.Format("{0} al {1} de {2}", Skip, Math.Min(Take, EstimateRowCount), EstimateRowCount)
                     Else
-                        Me.LblRange.Text = String.Format("{0} al {1} de {2}", Skip, Math.Min(Skip + Take, EstimateRowCount), EstimateRowCount)
+                        Me.LblRange.Text = String.Format("{0} al {1} de {2}", Skip, Math.Min(Skip + Take - 1, EstimateRowCount), EstimateRowCount)
                     End If
                 End If
 

@@ -264,7 +264,7 @@ Public Class ConsultaMaterialFrm_Mod
                         ' Skip 1, Take 20 and 45 rows give "1 al 20 de 45".
                         LblRange.Text = String.Format("{0} al {1} de {2}", Skip, Math.Min(Take, EstimateRowCount), EstimateRowCount)
                     Else
-                        LblRange.Text = String.Format("{0} al {1} de {2}", Skip, Math.Min(Skip + Take, EstimateRowCount), EstimateRowCount)
+                        LblRange.Text = String.Format("{0} al {1} de {2}", Skip, Math.Min(Skip + Take - 1, EstimateRowCount), EstimateRowCount)
                     End If
                 Else
                     MessageBox.Show("No se encontro información para el item seleccionado")

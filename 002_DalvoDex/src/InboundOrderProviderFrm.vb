@@ -732,7 +732,7 @@ Public Class InboundOrderProviderFrm
                     ' For example, the first page with 8 rows reads "1 al 8 de 8".
                     Me.LblRange.Text = String.Format("{0} al {1} de {2}", Skip, Math.Min(Take, EstimateRowCount), EstimateRowCount)
                 Else
-                    Me.LblRange.Text = String.Format("{0} al {1} de {2}", Skip, Math.Min(Skip + Take, EstimateRowCount), EstimateRowCount)
+                    Me.LblRange.Text = String.Format("{0} al {1} de {2}", Skip, Math.Min(Skip + Take - 1, EstimateRowCount), EstimateRowCount)
                 End If
 
                 Me.BtnNextRange.Enabled = (Me.Skip + Me.Take) <= EstimateRowCount

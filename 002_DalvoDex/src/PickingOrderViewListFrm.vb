@@ -817,7 +817,7 @@ Public Class PickingOrderViewListFrm
                     ' For example, with Skip 1, Take 20 and 12 rows, this shows "1 al 12 de 12".
                     Me.LblRange.Text = String.Format("{0} al {1} de {2}", Me.Skip, Math.Min(Me.Take, Me.EstimateRowCount), Me.EstimateRowCount)
                 Else
-                    Me.LblRange.Text = String.Format("{0} al {1} de {2}", Me.Skip, Math.Min(Me.Skip + Me.Take, Me.EstimateRowCount), Me.EstimateRowCount)
+                    Me.LblRange.Text = String.Format("{0} al {1} de {2}", Me.Skip, Math.Min(Me.Skip + Me.Take - 1, Me.EstimateRowCount), Me.EstimateRowCount)
                 End If
 
                 ' Next stays enabled only while another page can start within EstimateRowCount.
