@@ -344,6 +344,7 @@ Public Class ConsultaMaterialFrm_Mod
                             columns(1, 2) = "200"
                             Dim INFO As New SelectItemFrm(My.Resources.MobileLang.SelectItemFrmTitleLbl, My.Resources.MobileLang.SelectItemFrmTextLbl, Temp.Skip(1).Select(Function(t) New DalvoDex.BrireRa.VmtItemsVo4SDO With {.MaiId = t.Split("|")(0), .MaiSku = t.Split("|")(1), .MaiDescription = t.Split("|")(3)}).ToArray, columns, "VmtItemsVo4SDO")
                             Item = INFO.ShowDialog
+                            INFO.Dispose()
                             If Item Is Nothing Then
                                 Exit Sub
                             End If

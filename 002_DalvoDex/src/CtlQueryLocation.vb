@@ -322,6 +322,7 @@ Public Class CtlQueryLocation
         Try
             Dim inputCategoryLevel1FRM As New InputBoxLocationFrm(My.Resources.MobileLang.AppInputTextLocationConfirmLbl, True, True, True)
             _Location = inputCategoryLevel1FRM.ShowDialog
+            inputCategoryLevel1FRM.Dispose()
             If Not _Location Is Nothing Then
                 If TypeOf _Location Is DalvoDex.BrireRa.VlyLocationsVo1SDO Then
 

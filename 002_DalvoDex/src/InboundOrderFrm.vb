@@ -243,6 +243,7 @@ Public Class InboundOrderFrm
                 If MessageBox.Show(My.Resources.MobileLang.AppCloseContainerQuestionMessage, My.Resources.MobileLang.AppMsgBoxConfirmTitle, MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.Yes Then
                     Dim frmLoc As New InputBoxLocationFrm(My.Resources.MobileLang.InboundOrderFrmOrderLocationConfirm & vbLf & Task.TskNotes, False, True, True)
                     Dim Location As BrireRa.VlyLocationsVo1SDO = frmLoc.ShowDialog()
+                    frmLoc.Dispose()
 
 
                     ' Nothing means the location dialog was cancelled, and no service call is

@@ -93,6 +93,7 @@ Partial Public Class InboundOrderLpnCodeFrm
                 Dim frmLocation As New InputBoxLocationFrm(My.Resources.MobileLang.InboundOrderFrmOrderLocationConfirm & vbLf & Task.TskNotes, False, True, True)
 
                 Dim locationSelected As VlyLocationsVo1SDO = frmLocation.ShowDialog
+                frmLocation.Dispose()
 
                 ' Cancelling the location dialog returns Nothing and leaves the container open.
                 If IsNothing(locationSelected) Then Exit Sub

@@ -376,6 +376,7 @@ Partial Public Class InboundOrderLpnCodeFrm
             If form.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 Me.txtInboundQty.Text = form.ItemCount
             End If
+            form.Dispose()
         Catch ex As Exception
             MessageBox.Show(ex.Message, My.Resources.MobileLang.AppMsgBoxErrorTitle, MessageBoxButtons.OK, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1)
         End Try

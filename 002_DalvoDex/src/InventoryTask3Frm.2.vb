@@ -220,6 +220,7 @@ Partial Public Class InventoryTask3Frm
 
                     Dim locationdialog As New InputBoxLocationFrm(String.Concat(My.Resources.MobileLang.InboundOrderFrmOrderLocationConfirm, ControlChars.Lf, Task.TskNotes), False, True, True)
                     Dim selectedLocation As BrireRa.VlyLocationsVo1SDO = locationdialog.ShowDialog()
+                    locationdialog.Dispose()
 
                     ' A cancelled location dialog returns Nothing, and the container is left open.
                     If (selectedLocation IsNot Nothing) Then
@@ -301,6 +302,7 @@ Partial Public Class InventoryTask3Frm
             SerialNumbers = serials
             txtQty.Text = SerialNumbers.Count
         End If
+        frm.Dispose()
     End Sub
 
     Private Sub TxtFechaFabricacion_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TxtFechaFabricacion.KeyPress

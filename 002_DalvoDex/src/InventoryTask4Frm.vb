@@ -1219,6 +1219,7 @@ Public Class InventoryTask4Frm
                 Me.SetFilter()
 
             End If
+            TaskLocationsFrm.Dispose()
 
         Catch ex As Exception
             MessageBox.Show(ex.Message, My.Resources.MobileLang.AppMsgBoxErrorTitle, MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
@@ -1240,6 +1241,7 @@ Public Class InventoryTask4Frm
                 txtQtyFrm.Text = form.ItemCount
 
             End If
+            form.Dispose()
 
         Catch ex As Exception
             MessageBox.Show(ex.Message, My.Resources.MobileLang.AppMsgBoxErrorTitle, MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)

@@ -14,6 +14,7 @@ Partial Public Class PickingOrderLineWcFrm3
             If _frm.ShowDialog = Windows.Forms.DialogResult.OK Then
                 Me.TxtQtyPack.Text = _frm.ItemCount
             End If
+            _frm.Dispose()
 
         Catch ex As Exception
             MessageBox.Show(ex.Message, My.Resources.MobileLang.AppMsgBoxErrorTitle, MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)

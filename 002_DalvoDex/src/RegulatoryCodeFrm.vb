@@ -313,6 +313,7 @@ Public Class RegulatoryCodeFrm
                 'UBICAR EL CONTENEDOR 
                 Dim LocationFrm As New InputBoxLocationFrm(My.Resources.MobileLang.InboundOrderFrmOrderLocationConfirm & vbLf & Task.TskNotes, False, True, True)
                 Dim Locations As VlyLocationsVo1SDO = LocationFrm.ShowDialog()
+                LocationFrm.Dispose()
 
                 'si la operacion es aceptada o fue cancelada
                 If Locations Is Nothing Then
@@ -360,6 +361,7 @@ Public Class RegulatoryCodeFrm
                 ' After items are added, the list reloads from the first row.
                 RefreshLpnItemList(0, lpnCode)
             End If
+            frm.Dispose()
 
         Catch ex As Exception
             'Cerrar la ventana el producto/tarea puede estar bloqueado por otro usuario
@@ -741,6 +743,7 @@ Public Class RegulatoryCodeFrm
 
                 Dim frmLocation = New InputBoxLocationFrm(My.Resources.MobileLang.InboundOrderFrmOrderLocationConfirm & vbLf & Task.TskNotes, False, True, True)
                 Dim locations As VlyLocationsVo1SDO = frmLocation.ShowDialog()
+                frmLocation.Dispose()
 
                 If locations Is Nothing Then Return
 
