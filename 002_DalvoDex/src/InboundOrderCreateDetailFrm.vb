@@ -1102,7 +1102,7 @@ Public Class InboundOrderCreateDetailFrm
 
             If e.KeyCode <> Keys.Back And e.KeyCode <> Keys.Left And e.KeyCode <> Keys.Right Then
                 If TxtFechaFabricacion.Text.Length = 2 Or TxtFechaFabricacion.Text.Length = 5 Or TxtFechaFabricacion.Text.Length = 10 Then
-                    If TxtFechaFabricacion.Text.Length = 2 Or TxtFechaFabricacion.Text.Length = 5 Then
+                    If (TxtFechaFabricacion.Text.Length = 2 Or TxtFechaFabricacion.Text.Length = 5) And Not TxtFechaFabricacion.Text.EndsWith("/") Then
                         TxtFechaFabricacion.Text = TxtFechaFabricacion.Text + "/"
                         TxtFechaFabricacion.Select(TxtFechaFabricacion.Text.Length, 0)
                     End If
@@ -1240,7 +1240,7 @@ Public Class InboundOrderCreateDetailFrm
             boolValidandoFechas = True
             If e.KeyCode <> Keys.Back And e.KeyCode <> Keys.Left And e.KeyCode <> Keys.Right Then
                 If TxtFechaVencimiento.Text.Length = 2 Or TxtFechaVencimiento.Text.Length = 5 Or TxtFechaVencimiento.Text.Length = 10 Then
-                    If TxtFechaVencimiento.Text.Length = 2 Or TxtFechaVencimiento.Text.Length = 5 Then
+                    If (TxtFechaVencimiento.Text.Length = 2 Or TxtFechaVencimiento.Text.Length = 5) And Not TxtFechaVencimiento.Text.EndsWith("/") Then
                         TxtFechaVencimiento.Text = TxtFechaVencimiento.Text + "/"
                         TxtFechaVencimiento.Select(TxtFechaVencimiento.Text.Length, 0)
                     End If

@@ -179,7 +179,7 @@ Partial Public Class InboundOrderLpnCodeFrm
                 ' complete. Backspace and the arrow keys are excluded so that deleting back past a
                 ' slash does not add it again at once.
                 If TxtFechaFabricacion.Text.Length = 2 Or TxtFechaFabricacion.Text.Length = 5 Or TxtFechaFabricacion.Text.Length = 10 Then
-                    If TxtFechaFabricacion.Text.Length = 2 Or TxtFechaFabricacion.Text.Length = 5 Then
+                    If (TxtFechaFabricacion.Text.Length = 2 Or TxtFechaFabricacion.Text.Length = 5) And Not TxtFechaFabricacion.Text.EndsWith("/") Then
                         TxtFechaFabricacion.Text = TxtFechaFabricacion.Text & "/"
                         TxtFechaFabricacion.Select(TxtFechaFabricacion.Text.Length, 0)
                     End If
@@ -258,7 +258,7 @@ Partial Public Class InboundOrderLpnCodeFrm
             boolValidandoFechas = True
             If Not e.KeyCode = Keys.Back And Not e.KeyCode = Keys.Left And Not e.KeyCode = Keys.Right Then
                 If TxtFechaVencimiento.Text.Length = 2 Or TxtFechaVencimiento.Text.Length = 5 Or TxtFechaVencimiento.Text.Length = 10 Then
-                    If TxtFechaVencimiento.Text.Length = 2 Or TxtFechaVencimiento.Text.Length = 5 Then
+                    If (TxtFechaVencimiento.Text.Length = 2 Or TxtFechaVencimiento.Text.Length = 5) And Not TxtFechaVencimiento.Text.EndsWith("/") Then
                         TxtFechaVencimiento.Text = TxtFechaVencimiento.Text & "/"
                         TxtFechaVencimiento.Select(TxtFechaVencimiento.Text.Length, 0)
                     End If

@@ -376,7 +376,7 @@ Public Class InboundOrderLpnItemFrm
             ' After the day and the month are typed, a slash is appended: "05" becomes "05/" and
             ' "05/03" becomes "05/03/". Backspace is skipped so deleting a slash does not put it
             ' straight back.
-            If TxtExpiryDate.Text.Length = 2 Or TxtExpiryDate.Text.Length = 5 Then
+            If (TxtExpiryDate.Text.Length = 2 Or TxtExpiryDate.Text.Length = 5) And Not TxtExpiryDate.Text.EndsWith("/") Then
                 TxtExpiryDate.Text = TxtExpiryDate.Text & "/"
                 ' Moves the caret past the added slash so typing continues at the end.
                 TxtExpiryDate.Select(TxtExpiryDate.Text.Length, 0)
@@ -386,7 +386,7 @@ Public Class InboundOrderLpnItemFrm
 
     Private Sub TxtCreatedDate_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxtCreatedDate.KeyUp
         If Not e.KeyCode = Keys.Back Then
-            If TxtCreatedDate.Text.Length = 2 Or TxtCreatedDate.Text.Length = 5 Then
+            If (TxtCreatedDate.Text.Length = 2 Or TxtCreatedDate.Text.Length = 5) And Not TxtCreatedDate.Text.EndsWith("/") Then
                 TxtCreatedDate.Text = TxtCreatedDate.Text & "/"
                 TxtCreatedDate.Select(TxtCreatedDate.Text.Length, 0)
             End If
