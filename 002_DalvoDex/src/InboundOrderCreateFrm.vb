@@ -429,6 +429,7 @@ Public Class InboundOrderCreateFrm
     ''' a la forma</summary>
     Private Sub mBW_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs)
         Try
+            If e.Error IsNot Nothing Then Throw e.Error
 
             ' Nothing is drawn unless both the LPN and its items came back.
             If Lpn Is Nothing Then Return

@@ -392,6 +392,7 @@ Public Class InboundOrderProviderFrm
     Private Sub mBW_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs)
 
         Try
+            If e.Error IsNot Nothing Then Throw e.Error
             ' A missing LPN or item array ends the refresh quietly with no message.
             If Me.Lpn Is Nothing Then Exit Sub
             If Me.LpnItems Is Nothing Then Exit Sub

@@ -427,6 +427,7 @@ Public Class InboundOrderViewFrm
 
     Private Sub mBW_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs)
         Try
+            If e.Error IsNot Nothing Then Throw e.Error
 
             ' With no LPN or no items, the handler returns without adding panels. The Finally
             ' still resets the cursor.

@@ -201,6 +201,7 @@ Partial Public Class PickingOrderLineWcFrm3
 
     Private Sub mBW_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs)
         Try
+            If e.Error IsNot Nothing Then Throw e.Error
             For Each li As BrireRa.VobPickingTasklinesVo1SDO In CType(PickingTaskLines, System.Collections.Generic.IEnumerable(Of BrireRa.VobPickingTasklinesVo1SDO)).Reverse()
                 AddLine(li)
             Next

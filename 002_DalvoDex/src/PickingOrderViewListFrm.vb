@@ -359,6 +359,7 @@ Public Class PickingOrderViewListFrm
 
     Private Sub mBW_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs)
         Try
+            If e.Error IsNot Nothing Then Throw e.Error
             ' Without an LPN or its items, no panels are built and the detail stays cleared.
             If Lpn Is Nothing Then
                 Return

@@ -470,6 +470,7 @@ Public Class RegulatoryCodeFrm
     Private Sub mBW_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs)
 
         Try
+            If e.Error IsNot Nothing Then Throw e.Error
             ' If no container or no items came back, no panels are added; the Finally block still
             ' restores the cursor. An unknown LPN code is told as an unknown code.
             If Lpn Is Nothing Then
