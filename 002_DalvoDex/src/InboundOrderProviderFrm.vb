@@ -534,9 +534,9 @@ Public Class InboundOrderProviderFrm
                         End If
                     End If
                     If Me.PnlDetail.Controls.Count - 1 = i Then
-                        Atributos = Atributos & Comb.Id & ":" & Comb.Combobox.SelectedValue.ToString.Trim
+                        Atributos = Atributos & Comb.Id & ":" & Convert.ToString(Comb.Combobox.SelectedValue).Trim
                     Else
-                        Atributos = Atributos & Comb.Id & ":" & Comb.Combobox.SelectedValue.ToString.Trim & ","
+                        Atributos = Atributos & Comb.Id & ":" & Convert.ToString(Comb.Combobox.SelectedValue).Trim & ","
                     End If
                 Next
             End If

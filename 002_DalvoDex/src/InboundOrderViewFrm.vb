@@ -647,9 +647,9 @@ Public Class InboundOrderViewFrm
 
                     ' The last control gets no trailing comma, which gives e.g. "3:12,4:7".
                     If limit = X Then
-                        strCamposch = strCamposch & cboListaDinamicaLbl.Id & ":" & cboListaDinamicaLbl.Combobox.SelectedValue.ToString().Trim()
+                        strCamposch = strCamposch & cboListaDinamicaLbl.Id & ":" & Convert.ToString(cboListaDinamicaLbl.Combobox.SelectedValue).Trim()
                     Else
-                        strCamposch = strCamposch & cboListaDinamicaLbl.Id & ":" & cboListaDinamicaLbl.Combobox.SelectedValue.ToString().Trim() & ","
+                        strCamposch = strCamposch & cboListaDinamicaLbl.Id & ":" & Convert.ToString(cboListaDinamicaLbl.Combobox.SelectedValue).Trim() & ","
                     End If
 
                 Next

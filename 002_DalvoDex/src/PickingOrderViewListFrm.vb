@@ -539,9 +539,9 @@ Public Class PickingOrderViewListFrm
                     If (i = Me.PnlDetail.Controls.Count - 1) Then
                         ' Builds "id:value" pairs separated by commas, with no trailing comma. For
                         ' example, "3:A,5:B".
-                        Codigos &= ComboBox.Id & ":" & CType(ComboBox.Combobox.SelectedValue.ToString.Trim, String)
+                        Codigos &= ComboBox.Id & ":" & Convert.ToString(ComboBox.Combobox.SelectedValue).Trim
                     Else
-                        Codigos &= ComboBox.Id & ":" & CType(ComboBox.Combobox.SelectedValue.ToString.Trim, String) & ","
+                        Codigos &= ComboBox.Id & ":" & Convert.ToString(ComboBox.Combobox.SelectedValue).Trim & ","
                     End If
                 Next
             End If
