@@ -463,7 +463,7 @@ Public Class InboundOrderCreateFrm
     End Sub
 
     Private Sub BtnPreviousRangeLpn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        RefreshLpnItemList(CurrentIndex - FetchSize, Lpn.LpnCode)
+        RefreshLpnItemList(Math.Max(FetchStart, CurrentIndex - FetchSize), Lpn.LpnCode)
     End Sub
 
     Private Sub BtnNextRangeLpn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)

@@ -89,7 +89,7 @@ Partial Public Class InboundOrderLpnCodeFrm
 
     Private Sub BtnPreviousRangeLpn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' The step of 5 matches the page size requested in mBW_DoWork.
-        RefreshLpnItemList(CurrentIndex - 5, Lpn.LpnCode, Nothing)
+        RefreshLpnItemList(Math.Max(FetchStart, CurrentIndex - 5), Lpn.LpnCode, Nothing)
     End Sub
 
     Private Sub BtnNextRangeLpn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)

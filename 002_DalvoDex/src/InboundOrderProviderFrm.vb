@@ -422,7 +422,7 @@ Public Class InboundOrderProviderFrm
         Call RefreshLpnItemList(Me.CurrentIndex, Me.Lpn.LpnCode, Nothing)
     End Sub
     Private Sub BtnPreviousRangeLpn_Click(ByVal sender As Object, ByVal e As EventArgs)
-        Call RefreshLpnItemList(Me.CurrentIndex - FetchSize, Me.Lpn.LpnCode, Nothing)
+        Call RefreshLpnItemList(Math.Max(FetchStart, Me.CurrentIndex - FetchSize), Me.Lpn.LpnCode, Nothing)
     End Sub
     Private Sub BtnNextRangeLpn_Click(ByVal sender As Object, ByVal e As EventArgs)
         Call RefreshLpnItemList(Me.CurrentIndex + FetchSize, Me.Lpn.LpnCode, Nothing)

@@ -387,8 +387,7 @@ Public Class PickingOrderCreateBookingFrm
     End Sub
 
     Private Sub BtnPreviousRangeLpn_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        ' The start index is not clamped, so from 0 this asks for a start of -5.
-        Me.RefreshLpnItemList(Me.CurrentIndex - FetchSize, Me.Lpn.LpnCode)
+        Me.RefreshLpnItemList(Math.Max(FetchStart, Me.CurrentIndex - FetchSize), Me.Lpn.LpnCode)
     End Sub
 
     Private Sub BtnNextRangeLpn_Click(ByVal sender As Object, ByVal e As System.EventArgs)
