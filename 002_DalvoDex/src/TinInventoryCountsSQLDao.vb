@@ -52,12 +52,14 @@ Public Class TinInventoryCountsSQLDao
 
             Dim reader As SqlCeDataReader = mSqlCommand.ExecuteReader()
             ' Get data
-            While reader.Read()
-                mList.Add(CTypeSDOValue(reader))
-            End While
-
-            ' Cerrando el Reader
-            reader.Close()
+            Try
+                While reader.Read()
+                    mList.Add(CTypeSDOValue(reader))
+                End While
+            Finally
+                ' Cerrando el Reader
+                reader.Close()
+            End Try
 
             Return mList
         Catch e As Exception

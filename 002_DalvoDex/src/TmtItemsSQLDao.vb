@@ -212,9 +212,10 @@ Public Class TmtItemsSQLDao
         Try
             ' Removes only this owner's items and leaves other owners' rows untouched.
             Dim lsSQL As String = String.Format("DELETE FROM TMT_ITEMS WHERE MAI_OWNER_ID = {0}", OwnerId)
-            Dim cmd As New SqlCeCommand(lsSQL, connection)
-            If transaction IsNot Nothing Then cmd.Transaction = transaction
-            cmd.ExecuteNonQuery()
+            Using cmd As New SqlCeCommand(lsSQL, connection)
+                If transaction IsNot Nothing Then cmd.Transaction = transaction
+                cmd.ExecuteNonQuery()
+            End Using
         Catch ex As Exception
             Debug.WriteLine("Excepcion en 'TmtItemsSQLDao.DeleteAll'" & vbLf & ex.Message)
             Throw ex
