@@ -407,7 +407,7 @@ Public Class InboundOrderFrm
             BtnPreviousRangeLpn.Enabled = CurrentIndex > 0
             ' The literal 5 stands for FetchSize. Next stays enabled while a later page starts
             ' below LpnItemsCount, so 5 < 8 enables it and 10 < 8 does not.
-            BtnNextRangeLpn.Enabled = (CurrentIndex + 5) < LpnItemsCount
+            BtnNextRangeLpn.Enabled = (CurrentIndex + FetchSize) < LpnItemsCount
 
         Catch ex As Exception
             Cursor.Current = Cursors.Default

@@ -15,7 +15,7 @@ Partial Public Class InboundOrderLpnCodeFrm
             Dim Index As Integer = CType(e.Argument, Integer)
             CurrentIndex = Index
             Lpn = ServiceMobile.VinLpnsVo6GetList(ctx.TmtOwner.OwnId, ctx.TmtDepot.DptId, CodeLpn)
-            LpnItems = ServiceMobile.VinLpnItemsVo4GetList(CurrentIndex, 5, ctx.TmtOwner.OwnId, ctx.TmtDepot.DptId, CodeLpn, SkuValue)
+            LpnItems = ServiceMobile.VinLpnItemsVo4GetList(CurrentIndex, FetchSize, ctx.TmtOwner.OwnId, ctx.TmtDepot.DptId, CodeLpn, SkuValue)
             ' The row count uses the same label and SKU filter as the page, so both describe the
             ' same list.
             LpnItemsCount = ServiceMobile.VinLpnItemsVo4RowCount(ctx.TmtOwner.OwnId, ctx.TmtDepot.DptId, CodeLpn, SkuValue)
@@ -88,12 +88,11 @@ Partial Public Class InboundOrderLpnCodeFrm
     End Sub
 
     Private Sub BtnPreviousRangeLpn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        ' The step of 5 matches the page size requested in mBW_DoWork.
-        RefreshLpnItemList(Math.Max(FetchStart, CurrentIndex - 5), Lpn.LpnCode, Nothing)
+        RefreshLpnItemList(Math.Max(FetchStart, CurrentIndex - FetchSize), Lpn.LpnCode, Nothing)
     End Sub
 
     Private Sub BtnNextRangeLpn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        RefreshLpnItemList(CurrentIndex + 5, Lpn.LpnCode, Nothing)
+        RefreshLpnItemList(CurrentIndex + FetchSize, Lpn.LpnCode, Nothing)
     End Sub
 
     Private Sub BtnMoreLpn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)

@@ -418,7 +418,7 @@ Public Class InboundOrderViewFrm
             Lpn = _Definitions.ServiceMobile.VinLpnsVo6GetList(_Definitions.ctx.TmtOwner.OwnId, _Definitions.ctx.TmtDepot.DptId, CodeLpn)
             ' 5 is the page size here, in the Previous/Next LPN handlers and in the completion
             ' handler. Change them together.
-            LpnItems = _Definitions.ServiceMobile.VinLpnItemsVo4GetList(CurrentIndex, 5, _Definitions.ctx.TmtOwner.OwnId, _Definitions.ctx.TmtDepot.DptId, CodeLpn, SkuValue)
+            LpnItems = _Definitions.ServiceMobile.VinLpnItemsVo4GetList(CurrentIndex, FetchSize, _Definitions.ctx.TmtOwner.OwnId, _Definitions.ctx.TmtDepot.DptId, CodeLpn, SkuValue)
             LpnItemsCount = _Definitions.ServiceMobile.VinLpnItemsVo4RowCount(_Definitions.ctx.TmtOwner.OwnId, _Definitions.ctx.TmtDepot.DptId, CodeLpn, SkuValue)
         Catch ex As Exception
             Throw ex
@@ -471,11 +471,11 @@ Public Class InboundOrderViewFrm
     End Sub
 
     Private Sub BtnPreviousRangeLpn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        RefreshLpnItemList(CurrentIndex - 5, Lpn.LpnCode, Nothing)
+        RefreshLpnItemList(CurrentIndex - FetchSize, Lpn.LpnCode, Nothing)
     End Sub
 
     Private Sub BtnNextRangeLpn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        RefreshLpnItemList(CurrentIndex + 5, Lpn.LpnCode, Nothing)
+        RefreshLpnItemList(CurrentIndex + FetchSize, Lpn.LpnCode, Nothing)
     End Sub
 
     Private Sub BtnMoreLpn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)

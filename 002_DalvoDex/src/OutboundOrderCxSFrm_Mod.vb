@@ -360,11 +360,10 @@ Public Class OutboundOrderCxSFrm_Mod
     End Sub
 
     Private Sub BtnPreviousRangeLpn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        ' Pages move in steps of 5, the same as FetchSize.
         If Lpn Is Nothing Then
             Exit Sub
         End If
-        RefreshLpnItemList(CurrentIndex - 5, Lpn.LpnCode, Nothing)
+        RefreshLpnItemList(CurrentIndex - FetchSize, Lpn.LpnCode, Nothing)
 
     End Sub
 
@@ -372,7 +371,7 @@ Public Class OutboundOrderCxSFrm_Mod
         If Lpn Is Nothing Then
             Exit Sub
         End If
-        RefreshLpnItemList(CurrentIndex + 5, Lpn.LpnCode, Nothing)
+        RefreshLpnItemList(CurrentIndex + FetchSize, Lpn.LpnCode, Nothing)
 
     End Sub
 

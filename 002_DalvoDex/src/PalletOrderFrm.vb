@@ -447,7 +447,7 @@ Public Class PalletOrderFrm
             Me.BtnPreviousRangeLpn.Enabled = Me.CurrentIndex > 0
             ' The literal 5 must stay equal to FetchSize. With CurrentIndex 10, a count of 15
             ' disables next and a count of 16 enables it.
-            Me.BtnNextRangeLpn.Enabled = (Me.CurrentIndex + 5) < Me.LpnItemsCount
+            Me.BtnNextRangeLpn.Enabled = (Me.CurrentIndex + FetchSize) < Me.LpnItemsCount
 
             'Lpn Location
             Me.PnlConfirm.Visible = True

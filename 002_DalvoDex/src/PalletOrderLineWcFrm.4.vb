@@ -257,13 +257,13 @@ Partial Public Class PalletOrderLineWcFrm
     End Sub
 
     Private Sub mBW_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs)
-        ' The list is fetched in pages of 5 starting at this offset. It is filtered by Code when
+        ' The list is fetched in pages of FetchSize starting at this offset. It is filtered by Code when
         ' one is set.
         Dim CurrentIndex As Integer = e.Argument
         If Me.Code = Nothing Then
-            Me.PickingTaskLines = ServiceMobile.VobPickingTasklinesVo1ByTask(Me.PickingTask.TpkId, CurrentIndex, 5)
+            Me.PickingTaskLines = ServiceMobile.VobPickingTasklinesVo1ByTask(Me.PickingTask.TpkId, CurrentIndex, FetchSize)
         Else
-            Me.PickingTaskLines = ServiceMobile.VobPickingTasklinesVo1ByTaskCode(Me.PickingTask.TpkId, Me.Code, CurrentIndex, 5)
+            Me.PickingTaskLines = ServiceMobile.VobPickingTasklinesVo1ByTaskCode(Me.PickingTask.TpkId, Me.Code, CurrentIndex, FetchSize)
         End If
         ' The offset is stored only after the fetch returns, so the range buttons step from the
         ' last page loaded. For example, at 10, next range asks for 15 and previous range asks for
@@ -325,11 +325,11 @@ Partial Public Class PalletOrderLineWcFrm
         RefreshPickingList(Me.CurrentIndex)
     End Sub
     Private Sub BtnPreviousRange_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        RefreshPickingList(Me.CurrentIndex - 5)
+        RefreshPickingList(Me.CurrentIndex - FetchSize)
     End Sub
 
     Private Sub BtnNextRange_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        RefreshPickingList(Me.CurrentIndex + 5)
+        RefreshPickingList(Me.CurrentIndex + FetchSize)
     End Sub
 
 End Class

@@ -329,7 +329,7 @@ Public Class PickingOrderCreateBookingFrm
             Me.Lpn = ServiceMobile.VinLpnsVo6GetList(ctx.TmtOwner.OwnId, ctx.TmtDepot.DptId, CodeLpn)
             ' The literal 5 is the page size. It has to match FetchSize, which the previous and
             ' next buttons use as their step.
-            Me.LpnItems = ServiceMobile.VinLpnItemsVo4GetList(CurrentIndex, 5, ctx.TmtOwner.OwnId, ctx.TmtDepot.DptId, CodeLpn, SkuValue)
+            Me.LpnItems = ServiceMobile.VinLpnItemsVo4GetList(CurrentIndex, FetchSize, ctx.TmtOwner.OwnId, ctx.TmtDepot.DptId, CodeLpn, SkuValue)
             Me.LpnItemsCount = ServiceMobile.VinLpnItemsVo4RowCount(ctx.TmtOwner.OwnId, ctx.TmtDepot.DptId, CodeLpn, SkuValue)
 
         Catch ex As Exception

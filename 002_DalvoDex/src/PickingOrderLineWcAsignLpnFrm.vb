@@ -387,9 +387,9 @@ Public Class PickingOrderLineWcAsignLpnFrm
         ' For a String, "= Nothing" is also True for an empty string, so both take the unfiltered
         ' query. Each call fetches at most 5 lines from CurrentIndex.
         If Code = Nothing Then
-            PickingTaskLines = _Definitions.ServiceMobile.VobPickingTasklinesVo1ByTask(PickingTask.TpkId, CurrentIndex, 5)
+            PickingTaskLines = _Definitions.ServiceMobile.VobPickingTasklinesVo1ByTask(PickingTask.TpkId, CurrentIndex, FetchSize)
         Else
-            PickingTaskLines = _Definitions.ServiceMobile.VobPickingTasklinesVo1ByTaskCode(PickingTask.TpkId, Code, CurrentIndex, 5)
+            PickingTaskLines = _Definitions.ServiceMobile.VobPickingTasklinesVo1ByTaskCode(PickingTask.TpkId, Code, CurrentIndex, FetchSize)
         End If
 
         ' The field is written only after the fetch, on the worker, so the completed handler sees
@@ -440,11 +440,11 @@ Public Class PickingOrderLineWcAsignLpnFrm
     End Sub
 
     Private Sub BtnPreviousRange_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        RefreshPickingList(CurrentIndex - 5)
+        RefreshPickingList(CurrentIndex - FetchSize)
     End Sub
 
     Private Sub BtnNextRange_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        RefreshPickingList(CurrentIndex + 5)
+        RefreshPickingList(CurrentIndex + FetchSize)
     End Sub
 
     Private Sub AddLine(ByVal o As VobPickingTasklinesVo1SDO)

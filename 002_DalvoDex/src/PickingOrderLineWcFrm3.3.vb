@@ -213,7 +213,7 @@ Partial Public Class PickingOrderLineWcFrm3
             Dim endRange As Integer = CurrentIndex + Math.Min(5, PickingTaskLines.Count)
             LblRange.Text = String.Format("{0} - {1} de {2}", CurrentIndex + 1, Math.Min(endRange, rowCount), PickingLine.RowCount)
             BtnPreviousRange.Enabled = (CurrentIndex > 0)
-            BtnNextRange.Enabled = (CurrentIndex + 5 < PickingLine.RowCount)
+            BtnNextRange.Enabled = (CurrentIndex + FetchSize < PickingLine.RowCount)
 
         Catch ex As Exception
             Cursor.Current = Cursors.Default
@@ -315,11 +315,11 @@ Partial Public Class PickingOrderLineWcFrm3
     Private Sub BtnPreviousRange_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPreviousRange.Click
         ' Enabled only when CurrentIndex > 0, so while pages step by 5 from 0 the start does not
         ' go below 0.
-        RefreshPickingList(CurrentIndex - 5)
+        RefreshPickingList(CurrentIndex - FetchSize)
     End Sub
 
     Private Sub BtnNextRange_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnNextRange.Click
-        RefreshPickingList(CurrentIndex + 5)
+        RefreshPickingList(CurrentIndex + FetchSize)
     End Sub
 
 End Class
