@@ -1,6 +1,6 @@
 ' Stand-in for the back-end SOAP service DalvodexAMService, which can't be had here.
-' Booking area: outbound orders and lines, strategies, bookings (Reservas, J57) and picks for an
-' order line (Alistamiento, J56). Tables in schema.booking.sql, rows in seed.booking.sql.
+' Booking area: outbound orders and lines, strategies, bookings (Reservas) and picks for an
+' order line (Alistamiento). Tables in schema.booking.sql, rows in seed.booking.sql.
 Imports System.Data
 Imports System.Globalization
 Imports DalvoDex.BrireRa

@@ -31,15 +31,15 @@ INSERT INTO lpns (lpn_id, lpn_code, lpn_owner_id, lpn_depot_id, lpn_state_id, lp
     (80002, 'LPN0080002', 1001, 101, 2, 80001, 'CI'),    -- stock queries (S1-1-1), closed interface
     (80003, 'LPN0080003', 1001, 101, 2, 80002, NULL),
     (80004, 'LPN0080004', 1001, 101, 2, 80008, NULL),    -- on the reception dock
-    (80005, 'LPN0080005', 1001, 101, 2, 80008, 'CI'),    -- PW task 80001 (test J30), closed interface
-    (80006, 'LPN0080006', 1001, 101, 2, 80008, NULL),    -- manual putaway (test J31)
-    (80007, 'LPN0080007', 1001, 101, 2, 80003, NULL),    -- relocate (test J40)
-    (80008, 'LPN0080008', 1001, 101, 2, 80004, NULL),    -- transfer source (test J41)
-    (80009, 'LPN0080009', 1001, 101, 2, 80005, 'CI'),    -- transfer destination (test J41, J75)
+    (80005, 'LPN0080005', 1001, 101, 2, 80008, 'CI'),    -- PW task 80001, closed interface
+    (80006, 'LPN0080006', 1001, 101, 2, 80008, NULL),    -- manual putaway
+    (80007, 'LPN0080007', 1001, 101, 2, 80003, NULL),    -- relocate
+    (80008, 'LPN0080008', 1001, 101, 2, 80004, NULL),    -- transfer source
+    (80009, 'LPN0080009', 1001, 101, 2, 80005, 'CI'),    -- transfer destination, and the LPN query
     (80010, 'LPN0080010', 1001, 101, 1, NULL, NULL),     -- new, not placed (transfer and locate)
-    (80011, 'LPN0080011', 1001, 101, 2, 80006, NULL),    -- relocate selected lines (test J42)
-    (80012, 'LPN0080012', 1001, 101, 2, 80006, NULL),    -- transfer selected lines (test J43)
-    (80013, 'LPN0080013', 1001, 101, 1, 80007, NULL),    -- transfer selected lines destination (test J43)
+    (80011, 'LPN0080011', 1001, 101, 2, 80006, NULL),    -- relocate selected lines
+    (80012, 'LPN0080012', 1001, 101, 2, 80006, NULL),    -- transfer selected lines
+    (80013, 'LPN0080013', 1001, 101, 1, 80007, NULL),    -- transfer selected lines destination
     (80014, 'LPN0080014', 1001, 101, 2, 80008, NULL),    -- PW task 80002, no destination yet
     (80015, 'LPN0080015', 1001, 101, 2, 80008, NULL),    -- PW task 80003 (by hand)
     (80016, 'LPN0080016', 1001, 101, 2, 80008, NULL),    -- manual putaway (by hand)

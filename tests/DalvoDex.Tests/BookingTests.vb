@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports DalvoDex.BrireRa
 
 ''' <summary>
-''' Outbound orders to pick (J56) and booking (J57), through the Functions-menu screens, on the
+''' Outbound orders to pick and booking, through the Functions-menu screens, on the
 ''' booking area's seed rows (orders 1000xx, LPN items 1000xx of depot 101, owner 1001).
 ''' </summary>
 Public Class BookingTests
@@ -35,7 +35,7 @@ Public Class BookingTests
     End Function
 
     <Fact>
-    Public Sub J56_OrdersArePagedAndFilteredAndALineIsPickedByHand()
+    Public Sub OrdersArePagedAndFilteredAndALineIsPickedByHand()
         Dim list As New PickingOrderViewListFrm
         list.Show()
         list.Initialize(New Form)
@@ -85,7 +85,7 @@ Public Class BookingTests
     End Sub
 
     <Fact>
-    Public Sub J56_PickByStrategyFollowsTheStrategyAndUndoPutsTheUnitsBack()
+    Public Sub PickByStrategyFollowsTheStrategyAndUndoPutsTheUnitsBack()
         Dim view As New PickingOrderViewFrm
         view.Initialize(New Form, "100001")
         Dim item As ListViewItem = Line(view, "CA-200")
@@ -123,7 +123,7 @@ Public Class BookingTests
     End Sub
 
     <Fact>
-    Public Sub J56_AManualPickOfAWrongOrMissingLpnItemOrTooManyUnitsIsRefused()
+    Public Sub AManualPickOfAWrongOrMissingLpnItemOrTooManyUnitsIsRefused()
         Dim view As New PickingOrderViewFrm
         view.Initialize(New Form, "100004")
         Dim pick As New PickingOrderCreateBookingFrm
@@ -143,7 +143,7 @@ Public Class BookingTests
     End Sub
 
     <Fact>
-    Public Sub J57_ALineIsBookedByStrategyAndItsSerialsAreViewedAndRemoved()
+    Public Sub ALineIsBookedByStrategyAndItsSerialsAreViewedAndRemoved()
         ' Distribuidora Pacifico in Bogota holds the serial-numbered stock.
         Dim index As New IndexFrm
         index.Login("oper", "1234", New TmtDepotsVLSDO With {.DptId = 201}, New TmtOwnerDepotsVLSDO With {.OwnId = 2001})

@@ -2,7 +2,7 @@ Imports System.Data
 Imports System.Reflection
 Imports DalvoDex.BrireRa
 
-''' <summary>The task list (J10-J15) and the inbound jobs (J20-J23), through the app's screens.</summary>
+''' <summary>The task list and the inbound jobs, through the app's screens.</summary>
 Public Class InboundTests
 
     Public Sub New()

@@ -1,7 +1,7 @@
 Imports System.Reflection
 Imports DalvoDex.BrireRa
 
-''' <summary>The inventory jobs (J60-J63) and the offline counts they rest on, through the app's screens.</summary>
+''' <summary>The inventory jobs and the offline counts they rest on, through the app's screens.</summary>
 Public Class InventoryTests
 
     Public Sub New()

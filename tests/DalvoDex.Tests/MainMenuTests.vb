@@ -1,7 +1,7 @@
 Imports System.Web.Services.Protocols
 Imports DalvoDex.BrireRa
 
-''' <summary>The start, the login and the main menu's own jobs (J01-J08), through the app's screens.</summary>
+''' <summary>The start, the login and the main menu's own jobs, through the app's screens.</summary>
 Public Class MainMenuTests
 
     Public Sub New()

@@ -1,7 +1,7 @@
 Imports DalvoDex.BrireRa
 
 ''' <summary>
-''' Picking, pallet and dispatch tasks started from the task list (J50-J55), on the picking seed
+''' Picking, pallet and dispatch tasks started from the task list, on the picking seed
 ''' rows 9002x, through the screens TasksFrm.StartTask opens.
 ''' </summary>
 Public Class PickingTests
@@ -52,7 +52,7 @@ Public Class PickingTests
     End Function
 
     <Fact>
-    Public Sub J50PalletPickingConfirmsAtTheDestinationAndLeavesThePalletThere()
+    Public Sub PalletPickingConfirmsAtTheDestinationAndLeavesThePalletThere()
         Dim task = StartTask(90021)
         Dim order = ServiceMobile.TobPickingTasksVOCriteriaByKey(task.TskOrderId)
         Assert.Equal("Y", order.TpkPalletComplete)
@@ -109,7 +109,7 @@ Public Class PickingTests
     End Sub
 
     <Fact>
-    Public Sub J51LinePickingSavesEachLineAndTheLastCompletesTheTask()
+    Public Sub LinePickingSavesEachLineAndTheLastCompletesTheTask()
         Dim frm = StartPicking(90022)
         Assert.Equal("LPN0090021", frm.LblLpnValue.Text)
         Assert.Equal("1 " & DalvoDex.My.Resources.MobileLang.TobPickingOfLbl & " 2", frm.LblCurrentLineNav.Text)
@@ -220,7 +220,7 @@ Public Class PickingTests
     End Sub
 
     <Fact>
-    Public Sub J52PalletMoveTakesTheTasksLpnToItsDestination()
+    Public Sub PalletMoveTakesTheTasksLpnToItsDestination()
         Dim task = StartTask(90023)
         Dim frm As New PalletOrderFrm
         frm.Initialize(task, ServiceMobile.TobPalletTasksVOGetBytask(task.TskId))
@@ -265,7 +265,7 @@ Public Class PickingTests
     End Sub
 
     <Fact>
-    Public Sub J53DispatchByLpnShipsTheEditedUnitsAndTheEmptiedLpnLeavesStock()
+    Public Sub DispatchByLpnShipsTheEditedUnitsAndTheEmptiedLpnLeavesStock()
         Dim task = StartTask(90024)
         Dim frm As New OutboundOrderFrm_Mod
         frm.Show()
@@ -303,7 +303,7 @@ Public Class PickingTests
     End Sub
 
     <Fact>
-    Public Sub J54DispatchByBoxCountFinishesOnlyWithMatchingCounts()
+    Public Sub DispatchByBoxCountFinishesOnlyWithMatchingCounts()
         Dim task = StartTask(90025)
         Dim frm As New OutboundOrderCxSFrm_Mod
         frm.Initialize(task)
@@ -328,7 +328,7 @@ Public Class PickingTests
     End Sub
 
     <Fact>
-    Public Sub J55SwapFaultyMaterialPutsGoodUnitsOnTheDispatchLpn()
+    Public Sub SwapFaultyMaterialPutsGoodUnitsOnTheDispatchLpn()
         Dim task = StartTask(90028)
         _OutboundOrderFrm = New OutboundOrderFrm_Mod
         _OutboundOrderFrm.Initialize(task)

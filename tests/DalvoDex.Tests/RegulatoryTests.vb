@@ -3,7 +3,7 @@ Imports System.Web.Services.Protocols
 Imports DalvoDex.BrireRa
 Imports LanveTec
 
-''' <summary>Regulatory work ("Trabajos", J80): Funciones ▸ Trabajos opens RegulatoryCodeFrm.</summary>
+''' <summary>Regulatory work ("Trabajos"): Funciones ▸ Trabajos opens RegulatoryCodeFrm.</summary>
 Public Class RegulatoryTests
 
     Public Sub New()

@@ -3,7 +3,7 @@ Imports Lang = DalvoDex.My.Resources.MobileLang
 Imports DalvoDex.BrireRa
 
 ''' <summary>
-''' Putaway (J30-J31), stock movements (J40-J43) and queries (J70-J75), through the app's screens,
+''' Putaway, stock movements and queries, through the app's screens,
 ''' on the stock area's seed rows (ids 80000-89999), each test on its own LPNs.
 ''' </summary>
 Public Class StockTests
