@@ -50,7 +50,7 @@ Public Class BookingOrderFrm
     ''' <summary>
     ''' Puts paging back on the first page and clears the row estimate.
     ''' </summary>
-    Private Sub ConsultaMaterialFrm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub BookingOrderFrm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'Proceso Picking Masivo
         Try
             bsResultado.DataSource = dsConsulta

@@ -38,7 +38,7 @@ Public Class BookingQueryOrderFrm
         SetResources()
     End Sub
 
-    Private Sub ConsultaMaterialFrm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub BookingQueryOrderFrm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             Me.bsResultado.DataSource = Me.dsConsulta
             'Servicio

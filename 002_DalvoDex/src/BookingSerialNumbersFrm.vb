@@ -23,7 +23,7 @@ Public Class BookingSerialNumbersFrm
     End Sub
 
 
-    Private Sub InboundOrderSerialNumbersFrm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub BookingSerialNumbersFrm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
     End Sub
 

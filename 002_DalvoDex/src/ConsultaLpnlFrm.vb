@@ -32,7 +32,7 @@ Public Class ConsultaLpnlFrm
 
     End Sub
 
-    Private Sub ConsultaMaterialFrm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub ConsultaLpnlFrm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
 
             bsResultado.DataSource = dsConsulta

@@ -35,7 +35,7 @@ Public Class ConsultarUbicacionFrm
         SetResources
     End Sub
 
-   Private Sub ConsultaMaterialFrm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+   Private Sub ConsultarUbicacionFrm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
 
             'se inicializan los valores del grid ya que en el designer no se guardan 

@@ -47,7 +47,7 @@ Public Class FuntionsMenuFrm
     ''' Load runs once per form instance, so hiding and showing this menu again keeps the buttons
     ''' built here.
     ''' </summary>
-    Private Sub FrmMenu_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub FuntionsMenuFrm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Dim marginWidth = 3 ' Margen de cada boton
         Dim heightPadding = 2
         ' Button width and height come from the screen width only. For a display 240 wide with 3
@@ -199,7 +199,7 @@ Public Class FuntionsMenuFrm
     ''' Runs before the buttons' own key handlers because KeyPreview is set on the form. Key codes:
     ''' 37 Left, 38 Up, 39 Right, 40 Down.
     ''' </summary>
-    Private Sub FrmIndex_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub FuntionsMenuFrm_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 
         For Each ctrlA As Control In Me.Controls
             If ctrlA.Focused Then

@@ -808,7 +808,7 @@ Public Class InboundOrderProviderFrm
     End Sub
 
 
-    Private Sub InboundOrderCreateDetailFrm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub InboundOrderProviderFrm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Try
             ' Paging is reset by Initialize before its search, so the paging buttons are set

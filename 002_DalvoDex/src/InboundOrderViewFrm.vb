@@ -960,7 +960,7 @@ Public Class InboundOrderViewFrm
     ''' Load fires on first show. If Initialize ran before that, this resets the count and disables
     ''' both paging buttons after the first Search.
     ''' </summary>
-    Private Sub InboundOrderCreateDetailFrm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub InboundOrderViewFrm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             Skip = 1
             EstimateRowCount = 0

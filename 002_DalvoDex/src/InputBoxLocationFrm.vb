@@ -65,7 +65,7 @@ Partial Public Class InputBoxLocationFrm
         End If
     End Sub
 
-    Private Sub FrmInputBox_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub InputBoxLocationFrm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.WindowState = FormWindowState.Maximized
         TxtInput.Focus()
     End Sub

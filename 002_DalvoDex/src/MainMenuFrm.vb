@@ -48,7 +48,7 @@ Public Class MainMenuFrm
     Public Sub ApplyRole()
     End Sub
 
-    Private Sub FrmMenu_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub MainMenuFrm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim margin As Double = 3
         Dim fontButtons As Font
 
@@ -84,7 +84,7 @@ Public Class MainMenuFrm
         ' created into a local variable would not react to taps or keys.
         BtnTareas = New ImageButton(sizeButtons, locationButton, My.Resources.MobileLang.MainMenuFrmTasksButton, True, fontButtons, "DalvoDex.Task_Enabled.jpg", "DalvoDex.Task_Disabled.jpg")
         ' Tag must stay equal to the button's position in placement order, because Up and Down in
-        ' FrmIndex_KeyDown find neighbours by adding or subtracting columns from it.
+        ' MainMenuFrm_KeyDown find neighbours by adding or subtracting columns from it.
         BtnTareas.Tag = count + 1
         Me.Controls.Add(BtnTareas)
         BtnTareas.Parent = Me
@@ -422,7 +422,7 @@ Public Class MainMenuFrm
     ''' focused button does. Only the first focused control found is handled, then the method
     ''' returns.
     ''' </summary>
-    Private Sub FrmIndex_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub MainMenuFrm_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         For Each ctrl As Control In Me.Controls
             If ctrl.Focused = True Then
                 ctrl.Invalidate()

@@ -26,7 +26,7 @@ Public Class OutboundOrderCxSFrm_Mod
         ClearForm()
         InitBW()
     End Sub
-    Private Sub OutboundOrderFrm_Mod_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub OutboundOrderCxSFrm_Mod_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             bsLpnItems.DataSource = dsConsulta
             DalvodexAMService = New BrireRa.DalvodexAMService()

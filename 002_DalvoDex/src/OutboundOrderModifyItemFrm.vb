@@ -51,7 +51,7 @@ Public Class OutboundOrderModifyItemFrm
 
 #Region " Metodos del Formulario "
 
-    Private Sub OutboundOrderFrm_Mod_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub OutboundOrderModifyItemFrm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             Me.bsLpnItems.DataSource = Me.dsConsulta
         Catch ex As Exception

@@ -68,7 +68,7 @@ Public Class PickSwapLpnItemFrm
         InitBW()
     End Sub
 
-    Private Sub OutboundOrderFrm_Mod_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PickSwapLpnItemFrm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             bsLpnItems.DataSource = dsConsulta
 

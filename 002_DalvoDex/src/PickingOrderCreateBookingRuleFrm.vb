@@ -58,7 +58,7 @@ Public Class PickingOrderCreateBookingRuleFrm
         SetResources()
     End Sub
 
-    Private Sub ConsultaMaterialFrm_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+    Private Sub PickingOrderCreateBookingRuleFrm_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         Try
             bsResultado.DataSource = Me.dsConsulta
 

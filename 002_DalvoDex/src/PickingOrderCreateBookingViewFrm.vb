@@ -49,7 +49,7 @@ Public Class PickingOrderCreateBookingViewFrm
     ''' <summary>
     ''' Skip = 1 selects the first page, with fetchStart 0.
     ''' </summary>
-    Private Sub ConsultaMaterialFrm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub PickingOrderCreateBookingViewFrm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
 
             bsResultado.DataSource = dsConsulta

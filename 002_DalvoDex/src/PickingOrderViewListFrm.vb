@@ -889,7 +889,7 @@ Public Class PickingOrderViewListFrm
         End Try
     End Sub
 
-    Private Sub InboundOrderCreateDetailFrm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PickingOrderViewListFrm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Sets the paging state before the first page is shown; both navigation buttons start
         ' disabled.
         Try

@@ -70,7 +70,7 @@ Public Class QueriesMenuFrm
 
     End Sub
 
-    Private Sub FrmMenu_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub QueriesMenuFrm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
 
         'Private variables reset
         Dim paddingHorizontal As Double = 3
@@ -186,7 +186,7 @@ Public Class QueriesMenuFrm
     ''' This form has KeyPreview set, so arrow keys arrive here before the focused button handles
     ''' them. Only the first focused control is processed, and then the handler returns.
     ''' </summary>
-    Private Sub FrmIndex_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub QueriesMenuFrm_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim auxCtrl As Control
 
         For Each ctrl As Control In Me.Controls

@@ -54,7 +54,7 @@ Public Class RecepcionTareasPorDocumentoFrm
         SetResources()
     End Sub
 
-    Private Sub ConsultaMaterialFrm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub RecepcionTareasPorDocumentoFrm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Try
             Me.bsResultado.DataSource = Me.dsConsulta
             ' Crer una instancia del servico web

@@ -1081,7 +1081,7 @@ Public Class TasksFrm
     End Sub
 
 
-    Private Sub FrmIndex_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyUp
+    Private Sub TasksFrm_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyUp
 
         ' In VB, = binds tighter than And, so each test reads e.Alt And (KeyCode = key).
         ' KeyPreview on the form lets these keys arrive while a child control has focus.

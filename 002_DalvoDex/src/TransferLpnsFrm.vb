@@ -528,7 +528,7 @@ Public Class TransferLpnsFrm
             Debug.WriteLine(ex.Message)
         End Try
     End Sub
-    Private Sub RelocateLpnsFrm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub TransferLpnsFrm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             ' The grid is bound again at load time to the same data set built in the designer.
             bsResultado.DataSource = dsConsulta
