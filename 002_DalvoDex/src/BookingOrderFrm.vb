@@ -295,7 +295,7 @@ Public Class BookingOrderFrm
                 If Not aDatos Is Nothing Then
                     For iCol As Integer = 0 To aDatos(1).Split(strDataSplitChar).Length - 1
 
-                        Dim strColumn As String = aDatos(1).Split(strDataSplitChar)(iCol).ToString
+                        Dim strColumn As String = aDatos(1).Split(strDataSplitChar)(iCol)
                         strNombreColumna = strColumn.Replace(" ", "").Replace("/", "_").Replace("-", "_")
 
                         'Se hace la modificación para ajustar el tamaño de las columnas al contenido

@@ -129,8 +129,8 @@ Public Class ConsultaLpnlFrm
                             ' the code for paging and sorting.
                             If res(j).Split(strDelimitador).Length > 1 Then
                                 lblCodigo.Text = strLpn
-                                lblUbicacion.Text = res(j).Split(strDelimitador)(0).ToString
-                                lblEstado.Text = res(j).Split(strDelimitador)(1).ToString
+                                lblUbicacion.Text = res(j).Split(strDelimitador)(0)
+                                lblEstado.Text = res(j).Split(strDelimitador)(1)
                                 txtCodigo.Text = ""
                             End If
                         Case 1
@@ -162,7 +162,7 @@ Public Class ConsultaLpnlFrm
                     For l As Integer = 0 To res(2).Split(strDelimitador).Length - 1
                         Dim cabecera As String
 
-                        cabecera = res(2).Split(strDelimitador)(l).ToString
+                        cabecera = res(2).Split(strDelimitador)(l)
                         strNombreColumna = cabecera.Replace(" ", "").Replace("/", "_").Replace("-", "_")
 
                         Dim tableColumn As New DataGridTextBoxColumn()

@@ -353,9 +353,9 @@ Public Class ConsultaMaterialFrm_Mod
                     End Select
                     ' Fields of a match: 0 is the id, 1 is the SKU that Search sends to the
                     ' service, 3 is the description.
-                    Me.strSku = Temp(1).Split("|")(1).ToString
-                    Me.lblDescripcion.Text = Temp(1).Split("|")(3).ToString
-                    Me.strId = Temp(1).Split("|")(0).ToString
+                    Me.strSku = Temp(1).Split("|")(1)
+                    Me.lblDescripcion.Text = Temp(1).Split("|")(3)
+                    Me.strId = Temp(1).Split("|")(0)
 
                     Search()
                 Else

@@ -174,7 +174,7 @@ Public Class ConsultarUbicacionFrm
 
 
                     For i As Integer = 0 To countResult(1).Split(delimiterrow).Length - 1
-                        Dim cellText As String = countResult(1).Split(delimiterrow)(i).ToString()
+                        Dim cellText As String = countResult(1).Split(delimiterrow)(i)
 
                         strNombreColumna = cellText.Replace(" ", "").Replace("/", "_").Replace("-", "_")
 

@@ -160,10 +160,10 @@ Public Class CtlQueryLpn
                                 ' code. For example, "15,A-01|Activo|P1" gives id 15, location
                                 ' "A-01", status "Activo" and code "P1". A comma inside those
                                 ' fields would shift the pieces.
-                                _LpnCode = generalArray(1).Split(separator)(2).ToString
+                                _LpnCode = generalArray(1).Split(separator)(2)
                                 lblCodigo.Text = _LpnCode
-                                lblUbicacion.Text = generalArray(1).Split(separator)(0).ToString
-                                lblEstado.Text = generalArray(1).Split(separator)(1).ToString
+                                lblUbicacion.Text = generalArray(1).Split(separator)(0)
+                                lblEstado.Text = generalArray(1).Split(separator)(1)
                                 ' The input box is emptied after a header is loaded, so paging
                                 ' relies on strLpn instead.
                                 txtCodigo.Text = ""
@@ -209,7 +209,7 @@ Public Class CtlQueryLpn
                     Dim strTitutlo As String
                     For x As Integer = 0 To strArrayData(2).Split(separator).Length - 1
 
-                        strTitutlo = strArrayData(2).Split(separator)(x).ToString
+                        strTitutlo = strArrayData(2).Split(separator)(x)
                         ' "No." stays in the table but gets no column style, so the grid does not
                         ' show it.
                         If strTitutlo <> "No." Then

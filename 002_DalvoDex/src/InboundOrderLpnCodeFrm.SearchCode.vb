@@ -136,7 +136,7 @@ Partial Public Class InboundOrderLpnCodeFrm
                                     Me.CmbQualityStates.SelectedValue = QualityStateId
                                 End If
 
-                                MaiSerialNumber = datos(i).Split(SeparadorPrimario)(21).ToString
+                                MaiSerialNumber = datos(i).Split(SeparadorPrimario)(21)
                                 If MaiSerialNumber = "Y" Then
                                     Twa = True
                                     ' For serial-tracked items the quantity cannot be typed. It is
@@ -149,7 +149,7 @@ Partial Public Class InboundOrderLpnCodeFrm
                                     Me.txtAltQty.Text = ""
                                     ' Empty entries and duplicates are dropped, so "A1,,A1,B2"
                                     ' gives two serials and a quantity of 2.
-                                    Dim Lns() As String = datos(i).Split(SeparadorPrimario)(22).ToString.Split(SeparadorSecundario)
+                                    Dim Lns() As String = datos(i).Split(SeparadorPrimario)(22).Split(SeparadorSecundario)
                                     If Lns.Length > 0 Then
                                         For Each SerialNumber As String In Lns
                                             If Not String.IsNullOrEmpty(SerialNumber) Then
@@ -227,7 +227,7 @@ Partial Public Class InboundOrderLpnCodeFrm
                                         Me.CmbQualityStates.SelectedValue = QualityStateId
                                     End If
 
-                                    MaiSerialNumber = datos(i).Split(SeparadorPrimario)(21).ToString
+                                    MaiSerialNumber = datos(i).Split(SeparadorPrimario)(21)
                                     If MaiSerialNumber = "Y" Then
                                         Me.txtInboundQty.ReadOnly = True
                                         Me.lnkCantidad.Visible = True
@@ -235,7 +235,7 @@ Partial Public Class InboundOrderLpnCodeFrm
                                         Me.LblCantidad.Visible = False
                                         Me.txtInboundQty.Text = ""
                                         Me.txtAltQty.Text = ""
-                                        Dim Lns() As String = datos(i).Split(SeparadorPrimario)(22).ToString.Split(SeparadorSecundario)
+                                        Dim Lns() As String = datos(i).Split(SeparadorPrimario)(22).Split(SeparadorSecundario)
                                         If Lns.Length > 0 Then
                                             For Each SerialNumber As String In Lns
                                                 If Not String.IsNullOrEmpty(SerialNumber) Then

@@ -104,7 +104,7 @@ Partial Public Class InventoryTask3Frm
                         End If
 
 
-                        If ITList(I).Split(separador1)(20).ToString = "Y" Then
+                        If ITList(I).Split(separador1)(20) = "Y" Then
                             boolSeleccionarMuchosSeriales = True
                             ' For serial items the quantity is read-only and comes from the serial
                             ' count.
@@ -115,7 +115,7 @@ Partial Public Class InventoryTask3Frm
                             txtQty.Text = ""
                             ' Field 21 is a comma list of serials already recorded. Empty entries
                             ' are skipped, so "A,,B" yields 2 serials and a quantity of 2.
-                            Dim arrSeriale As String() = ITList(I).Split(separador1)(21).ToString.Split(separador3)
+                            Dim arrSeriale As String() = ITList(I).Split(separador1)(21).Split(separador3)
                             If arrSeriale.Length > 0 Then
                                 For Each strserial As String In arrSeriale
                                     If Not String.IsNullOrEmpty(strserial) Then

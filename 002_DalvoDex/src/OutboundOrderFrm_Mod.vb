@@ -290,7 +290,7 @@ Public Class OutboundOrderFrm_Mod
 
                 For i As Integer = 0 To result(2).Split(Separador).Length - 1
 
-                    Dim sNomColumnaActual As String = result(2).Split(Separador)(i).ToString
+                    Dim sNomColumnaActual As String = result(2).Split(Separador)(i)
 
                     ' LpnItemId gets no grid column, so it stays hidden. It remains in the row and
                     ' is still sent by the save.

@@ -325,7 +325,7 @@ Public Class PickingOrderCreateBookingRuleFrm
                         _Definitions.dtOrdenamiento.Rows.Add(numPos, "X", "", 0)
                         numPos = 1
                         For z As Integer = 0 To valores(1).Split(strSeparador).Length - 1
-                            itemHeader = valores(1).Split(strSeparador)(z).ToString
+                            itemHeader = valores(1).Split(strSeparador)(z)
                             Me.strNombreColumna = itemHeader.Replace(" ", "").Replace("/", "_").Replace("-", "_")
                             If itemHeader <> "No." Then
                                 Me.numUnidadBase = 10

@@ -172,7 +172,7 @@ Public Class PickingOrderLineWcAsignLpnFrm
                         Dim numwidth As Integer = 0
                         Dim texto As String = String.Empty
                         For ij As Integer = 0 To Fields(1).Split(cortador).Length - 1
-                            texto = Fields(1).Split(cortador)(ij).ToString
+                            texto = Fields(1).Split(cortador)(ij)
                             textQuery = texto.Replace(" ", "").Replace("/", "_").Replace("-", "_")
                             If texto <> "No." Then
                                 numUnidadBase = 10

@@ -742,7 +742,7 @@ Public Class PickingOrderViewListFrm
                                 ' shorter row throws, and the load stops with the rows read so
                                 ' far. Extra fields are ignored.
                                 nRow.Item(j) = hdrs(i).Split(tmp)(n)
-                                RowColumna(j) = hdrs(i).Split(tmp)(n).ToString.Length
+                                RowColumna(j) = hdrs(i).Split(tmp)(n).Length
                                 j += 1
 
                             Next n

@@ -136,7 +136,7 @@ Public Class PruebasFrm
 
                     For y As Integer = 0 To codigosTinMd(2).Split(DataSplit).Length - 1
 
-                        Dim nextColStr As String = codigosTinMd(2).Split(DataSplit)(y).ToString
+                        Dim nextColStr As String = codigosTinMd(2).Split(DataSplit)(y)
                         ' This must be the same transform as when the columns were added, or the
                         ' mapping finds no column.
                         strNombreColumna = nextColStr.Replace(" ", "").Replace("/", "_").Replace("-", "_")

@@ -497,10 +497,10 @@ Partial Public Class TransactionLpnFrm
       ' description, field 2 the code. For example, "12,A-01|Open|P1" gives id 12, location
       ' "A-01", description "Open" and code "P1". If field 0 has no comma, index 1 throws and the
       ' Catch reports it.
-      strLpnSrcLocation = resultLpnSrc(0).Split("|")(0).ToString.Split(",")(1).ToString
-      strLpsSrcDescription = resultLpnSrc(0).Split("|")(1).ToString
-      strLpnSrcCode = resultLpnSrc(0).Split("|")(2).ToString
-      numLpnSrcId = CInt(resultLpnSrc(0).Split("|")(0).ToString.Split(",")(0).ToString)
+      strLpnSrcLocation = resultLpnSrc(0).Split("|")(0).Split(",")(1)
+      strLpsSrcDescription = resultLpnSrc(0).Split("|")(1)
+      strLpnSrcCode = resultLpnSrc(0).Split("|")(2)
+      numLpnSrcId = CInt(resultLpnSrc(0).Split("|")(0).Split(",")(0))
       TbSource.Text = MobileLang.TransactionLpnTbSrc & " [" & strLpnSrcCode & "]"
       LblLpnStatusSrc.Text = strLpsSrcDescription
       LblLpnLocationSrc.Text = strLpnSrcLocation
@@ -661,10 +661,10 @@ Partial Public Class TransactionLpnFrm
             dsConsultaDst.materiales.AddmaterialesRow(rowMaterial)
         End Select
       Next
-      strLpnDstLocation = resultLpnDst(0).Split("|")(0).ToString.Split(",")(1).ToString
-      strLpsDstDescription = resultLpnDst(0).Split("|")(1).ToString
-      strLpnDstCode = resultLpnDst(0).Split("|")(2).ToString
-      numLpnDstId = CInt(resultLpnDst(0).Split("|")(0).ToString.Split(",")(0).ToString)
+      strLpnDstLocation = resultLpnDst(0).Split("|")(0).Split(",")(1)
+      strLpsDstDescription = resultLpnDst(0).Split("|")(1)
+      strLpnDstCode = resultLpnDst(0).Split("|")(2)
+      numLpnDstId = CInt(resultLpnDst(0).Split("|")(0).Split(",")(0))
       TbDestination.Text = MobileLang.TransactionLpnTbDst & " [" & strLpnDstCode & "]"
       ' The interface button appears only after a destination plate has loaded.
       BtnInterfaceDst.Visible = True
