@@ -361,7 +361,7 @@ Public Class InboundOrderCreateDetailFrm
         Windows.Forms.Cursor.Current = Cursors.WaitCursor
 
         For Each oldPanel As Control In HPanels.Values
-            DisposePanel(oldPanel)
+            Util.DisposeRowPanel(oldPanel)
         Next
         PnlDetail.Controls.Clear()
         HPanels.Clear()
@@ -369,18 +369,6 @@ Public Class InboundOrderCreateDetailFrm
         CodeLpn = LpnCode
         SkuValue = Sku
         mBW.RunWorkerAsync(CurrentIndex)
-    End Sub
-    Private Sub DisposePanel(ByVal ctl As Control)
-        Dim fonts As New List(Of System.Drawing.Font)
-        For Each child As Control In ctl.Controls
-            If child.Name.EndsWith("CodeLblValue") OrElse child.Name.EndsWith("LineLbl") Then fonts.Add(child.Font)
-        Next
-        Dim menu As ContextMenu = ctl.ContextMenu
-        ctl.Dispose()
-        If menu IsNot Nothing Then menu.Dispose()
-        For Each f As System.Drawing.Font In fonts
-            f.Dispose()
-        Next
     End Sub
     ''' <summary>
     ''' The item page and the total row count use the same owner, depot, LPN and Sku filter, so the

@@ -2,7 +2,6 @@ Imports Microsoft.VisualBasic
 Imports System
 Imports System.Windows.Forms
 Imports System.Linq
-Imports System.Collections.Generic
 Imports System.Drawing
 Imports DalvoDex.BrireRa
 ''' <summary>
@@ -343,16 +342,7 @@ Public Class PutawayTaskFrm
 
     Private Sub DisposeRowPanels()
         For Each RowPanel As Panel In Me.HPanels.Values
-            Dim RowMenu As ContextMenu = RowPanel.ContextMenu
-            Dim RowFonts As New List(Of Font)
-            For Each RowControl As Control In RowPanel.Controls
-                If Not RowControl.Font Is RowPanel.Font Then RowFonts.Add(RowControl.Font)
-            Next
-            RowPanel.Dispose()
-            If Not RowMenu Is Nothing Then RowMenu.Dispose()
-            For Each RowFont As Font In RowFonts
-                RowFont.Dispose()
-            Next
+            Util.DisposeRowPanel(RowPanel)
         Next
     End Sub
 

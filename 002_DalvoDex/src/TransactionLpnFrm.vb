@@ -97,16 +97,7 @@ Partial Public Class TransactionLpnFrm
     Next
     Container.Controls.Clear()
     For Each Pnl As Control In Items
-      Dim Menu As ContextMenu = Pnl.ContextMenu
-      Dim Fonts As New ArrayList
-      For Each Child As Control In Pnl.Controls
-        If Child.Name = "ItemInfoCodeLblValue" OrElse Child.Name = "ItemInfoLineLbl" Then Fonts.Add(Child.Font)
-      Next
-      Pnl.Dispose()
-      If Menu IsNot Nothing Then Menu.Dispose()
-      For Each F As Font In Fonts
-        F.Dispose()
-      Next
+      Util.DisposeRowPanel(Pnl)
     Next
   End Sub
   ''' <summary>

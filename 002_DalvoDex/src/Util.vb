@@ -115,6 +115,23 @@ Public Class Util
         End Try
     End Function
 
+    ''' <summary>
+    ''' Disposes a list row panel built in code, with its context menu and the fonts its labels
+    ''' were given (fonts inherited from the panel are left alone). Neither is freed with the panel.
+    ''' </summary>
+    Public Shared Sub DisposeRowPanel(ByVal RowPanel As Control)
+        Dim RowMenu As ContextMenu = RowPanel.ContextMenu
+        Dim RowFonts As New List(Of Font)
+        For Each RowControl As Control In RowPanel.Controls
+            If Not RowControl.Font Is RowPanel.Font Then RowFonts.Add(RowControl.Font)
+        Next
+        RowPanel.Dispose()
+        If Not RowMenu Is Nothing Then RowMenu.Dispose()
+        For Each RowFont As Font In RowFonts
+            RowFont.Dispose()
+        Next
+    End Sub
+
     Public Shared Function UsersInResource(ByVal Resource As String) As Boolean
         Try
             ' Matches against the table's values, not its keys.
