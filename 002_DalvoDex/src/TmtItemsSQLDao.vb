@@ -99,12 +99,8 @@ Public Class TmtItemsSQLDao
             Dim reader As SqlCeDataReader = cmd.ExecuteReader()
             Try
                 If reader.Read() Then
-                    Dim ret As VmtItemsVo5SDO = CTypeSDOValue(reader)
-                    ' The reader is closed on both the found and not-found paths before returning.
-                    reader.Close()
-                    Return ret
+                    Return CTypeSDOValue(reader)
                 End If
-                reader.Close()
                 Return Nothing
             Finally
                 reader.Close()
