@@ -185,7 +185,7 @@ Public Class BookingQueryOrderFrm
         Try
             numColumna = Me.dtgResultado.CurrentCell.ColumnNumber
             ' A column is appended only when its number is not already in the current text.
-            If Not ColumnaOrdenada(numColumna) Or String.IsNullOrEmpty(strOrdenamiento) Then
+            If Not Util.ColumnaOrdenada(strOrdenamiento, numColumna) Or String.IsNullOrEmpty(strOrdenamiento) Then
                 ' A comma is added only when the text already holds a column.
                 If Not String.IsNullOrEmpty(strOrdenamiento) Then strOrdenamiento += ","
                 strOrdenamiento = strOrdenamiento & CStr(numColumna) & " ASC"
@@ -202,7 +202,7 @@ Public Class BookingQueryOrderFrm
     Private Sub btnOrdenDescendente_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
             numColumna = Me.dtgResultado.CurrentCell.ColumnNumber
-            If Not ColumnaOrdenada(numColumna) Or String.IsNullOrEmpty(strOrdenamiento) Then
+            If Not Util.ColumnaOrdenada(strOrdenamiento, numColumna) Or String.IsNullOrEmpty(strOrdenamiento) Then
                 If Not String.IsNullOrEmpty(strOrdenamiento) Then strOrdenamiento += ","
                 strOrdenamiento = strOrdenamiento & CStr(numColumna) & " DESC"
             End If
@@ -214,13 +214,6 @@ Public Class BookingQueryOrderFrm
             System.Windows.Forms.Cursor.Current = Windows.Forms.Cursors.Default
         End Try
     End Sub
-
-    Private Function ColumnaOrdenada(ByVal intColumna As Integer) As Boolean
-        For Each strParte As String In strOrdenamiento.Split(","c)
-            If strParte.Trim().Split(" "c)(0) = CStr(intColumna) Then Return True
-        Next
-        Return False
-    End Function
 
 #End Region
 

@@ -301,7 +301,7 @@ Public Class ConsultarUbicacionFrm
         ' turned off.
         numColumna = dtgResultado.CurrentCell.ColumnNumber
 
-        If ("," & strOrdenamiento).Contains("," & CStr(numColumna) & " ") Then
+        If Util.ColumnaOrdenada(strOrdenamiento, numColumna) Then
             contextMenu1.MenuItems(0).Enabled = False
             contextMenu1.MenuItems(1).Enabled = False
         End If
@@ -368,7 +368,7 @@ Public Class ConsultarUbicacionFrm
 
             numColumna = dtgResultado.CurrentCell.ColumnNumber
 
-            If Not ("," & strOrdenamiento).Contains("," & CStr(numColumna) & " ") Then
+            If Not Util.ColumnaOrdenada(strOrdenamiento, numColumna) Then
 
                 If boolOrdenamiento = True Then
                     strOrdenamiento = strOrdenamiento + ","
@@ -393,7 +393,7 @@ Public Class ConsultarUbicacionFrm
 
             numColumna = dtgResultado.CurrentCell.ColumnNumber
 
-            If Not ("," & strOrdenamiento).Contains("," & CStr(numColumna) & " ") Then
+            If Not Util.ColumnaOrdenada(strOrdenamiento, numColumna) Then
 
                 If boolOrdenamiento = True Then
                     strOrdenamiento = strOrdenamiento + ","

@@ -237,7 +237,7 @@ Public Class CtlQueryLocation
             contextMenu1.MenuItems(2).Enabled = False
         End If
         numColumna = dtgResultado.CurrentCell.ColumnNumber
-        If ("," & strOrdenamiento).Contains("," & CStr(numColumna) & " ") Then
+        If Util.ColumnaOrdenada(strOrdenamiento, numColumna) Then
             contextMenu1.MenuItems(0).Enabled = False
             contextMenu1.MenuItems(1).Enabled = False
         End If
@@ -283,7 +283,7 @@ Public Class CtlQueryLocation
             numColumna = dtgResultado.CurrentCell.ColumnNumber
             ' A column counts as already sorted when its number is a key in strOrdenamiento. In
             ' that case nothing is appended and the search just reruns.
-            If Not ("," & strOrdenamiento).Contains("," & CStr(numColumna) & " ") Then
+            If Not Util.ColumnaOrdenada(strOrdenamiento, numColumna) Then
                 ' boolOrdenamiento reflects whether the last search used a custom order, and it
                 ' decides whether a "," separator goes before the new term.
                 If boolOrdenamiento Then
@@ -303,7 +303,7 @@ Public Class CtlQueryLocation
     Private Sub btnOrdenDescendente_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnOrdenDescendente.Click
         Try
             numColumna = dtgResultado.CurrentCell.ColumnNumber
-            If Not ("," & strOrdenamiento).Contains("," & CStr(numColumna) & " ") Then
+            If Not Util.ColumnaOrdenada(strOrdenamiento, numColumna) Then
                 If boolOrdenamiento Then
                     strOrdenamiento += ","
                 End If

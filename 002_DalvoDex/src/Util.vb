@@ -116,6 +116,16 @@ Public Class Util
     End Function
 
     ''' <summary>
+    ''' True when the sort text ("6 ASC,2 DESC") already holds the column number as a key.
+    ''' </summary>
+    Public Shared Function ColumnaOrdenada(ByVal Ordenamiento As String, ByVal Columna As Integer) As Boolean
+        For Each strParte As String In Ordenamiento.Split(","c)
+            If strParte.Trim().Split(" "c)(0) = CStr(Columna) Then Return True
+        Next
+        Return False
+    End Function
+
+    ''' <summary>
     ''' Disposes a list row panel built in code, with its context menu and the fonts its labels
     ''' were given (fonts inherited from the panel are left alone). Neither is freed with the panel.
     ''' </summary>
