@@ -42,10 +42,10 @@ Module _Update
             Try
                 Dim total As Long = 0
                 Dim i As Int32 = 0
-                Dim multiplier(4) As Int32
-                multiplier(0) = 1000
-                multiplier(1) = 100
-                multiplier(2) = 100
+                Dim multiplier(4) As Long
+                multiplier(0) = 1000000000000000
+                multiplier(1) = 10000000000
+                multiplier(2) = 100000
                 multiplier(3) = 1
 
                 For Each l As String In Version.Split(".")
@@ -143,10 +143,13 @@ Module _Update
                 Using stream As IO.Stream = response.GetResponseStream()
                     Dim buffer(1024) As Byte
                     Dim readBytes As Int32 = stream.Read(buffer, 0, buffer.Length)
-                    If IO.File.Exists(o.path + o.nombre) Then
-                        IO.File.Delete(o.path + o.nombre)
+                    ' Only the file name part of the name in the info file is used, so the file
+                    ' stays in its folder.
+                    Dim localFile As String = o.path + Path.GetFileName(o.nombre)
+                    If IO.File.Exists(localFile) Then
+                        IO.File.Delete(localFile)
                     End If
-                    Dim localStream As New IO.FileStream(o.path + o.nombre, IO.FileMode.CreateNew, IO.FileAccess.ReadWrite, IO.FileShare.ReadWrite)
+                    Dim localStream As New IO.FileStream(localFile, IO.FileMode.CreateNew, IO.FileAccess.ReadWrite, IO.FileShare.ReadWrite)
                     Do While (readBytes > 0)
                         localStream.Write(buffer, 0, readBytes)
                         readBytes = stream.Read(buffer, 0, buffer.Length)

@@ -84,6 +84,15 @@ Public Class MainMenuTests
         update.BtnDownload.PerformClick()
         Assert.Equal(actualizacion.size, New FileInfo(cab).Length)
         update.Close()
+
+        ' A higher minor version is newer whatever the build number.
+        Dim installed As String = _Update.cabVersion
+        _Update.cabVersion = "2.0.5.0"
+        Try
+            Assert.Equal(_Update.TipoUpdate.Pendiente, New _Update.InfoUpdate("Dalvodex2.CAB;2.1.0.0;\Temp\;127").estado)
+        Finally
+            _Update.cabVersion = installed
+        End Try
     End Sub
 
     <Fact>
