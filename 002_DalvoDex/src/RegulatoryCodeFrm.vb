@@ -330,7 +330,7 @@ Public Class RegulatoryCodeFrm
                 Cursor.Current = Cursors.WaitCursor
 
                 ' Here the container id is sent as the text of LpnId, while CerrarLpn sends the
-                ' literal "LPN".
+                ' entered code.
                 ServiceMobile.CloseInboundTaskContainer(ctx.TmtOwner.OwnId, ctx.TmtDepot.DptId, CLng(Task.TskId), CStr(Lpn.LpnId.Value), locType, locRef, ctx.TscUser.UsrName)
 
                 ' The form is cleared only after the service call returns; on an exception the
@@ -753,8 +753,8 @@ Public Class RegulatoryCodeFrm
 
                 Windows.Forms.Cursor.Current = Cursors.WaitCursor
 
-                ' The container is identified by the literal "LPN", not by a scanned LPN id.
-                ServiceMobile.CloseInboundTaskContainer(ctx.TmtOwner.OwnId, ctx.TmtDepot.DptId, Task.TskId, "LPN", locType, locRef, ctx.TscUser.UsrName)
+                ' The container is the one whose code was last entered.
+                ServiceMobile.CloseInboundTaskContainer(ctx.TmtOwner.OwnId, ctx.TmtDepot.DptId, Task.TskId, CodeLpn, locType, locRef, ctx.TscUser.UsrName)
 
                 ClearForm()
 

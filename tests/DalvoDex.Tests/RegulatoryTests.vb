@@ -57,6 +57,17 @@ Public Class RegulatoryTests
         Enter(frm, "CA-200")
         Assert.Equal({True, False, True}, Checks(frm).Select(Function(c) c.Checked))
 
+        Using d = New Dialogs(DialogResult.Yes).OnForm(Of InputBoxLocationFrm)(
+                Sub(f)
+                    f.TxtInput.Text = "GM-01"
+                    PressKey(f.TxtInput)
+                End Sub)
+            frm.MitCerrarLpn.PerformClick()
+            Assert.Equal(1, d.Messages.Count)
+        End Using
+        Dim closed = ServiceMobile.VinLpnsVo6GetList(AndinaOwner, CaliDepot, "LPN0120001")
+        Assert.Equal({"GM-01", "Cerrado"}, {closed.LpnLocation, closed.LpsDescription})
+
         Using d As New Dialogs(DialogResult.Yes)
             frm.MitAtras.PerformClick()
         End Using
