@@ -325,11 +325,11 @@ Partial Public Class PalletOrderLineWcFrm
             ' KeyPress.
             Me.boolSkuValidating = True
             Cursor.Current = Cursors.WaitCursor
-            ' Passes when the owner has at least one item for the entered code. SkuValidated shows
-            ' its own message when none is found.
+            ' Passes when one of the owner's items for the entered code is the line's item.
+            ' SkuValidated shows its own message when none is.
             Dim Items As VmtItemsVo4SDO() = ServiceMobile.VmtItemsVo4GetList(ctx.TmtOwner.OwnId, txtSkuConfirm.Text)
             Cursor.Current = Cursors.Default
-            If Items.Count() = 0 Then
+            If Not Items.Any(Function(i) i.MaiId.Equals(PickingLine.MaiId)) Then
                 MessageBox.Show(My.Resources.MobileLang.TinItemCodeNotFound, My.Resources.MobileLang.AppMsgBoxNotValidAlert, MessageBoxButtons.OK, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1)
                 Return False
             End If
