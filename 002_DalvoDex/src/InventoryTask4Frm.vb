@@ -1044,14 +1044,14 @@ Public Class InventoryTask4Frm
 
             ' validando que al menos se haya ingresado una única entrada en cantidades
             If (String.IsNullOrEmpty(Me.txtQty.Text) And String.IsNullOrEmpty(Me.txtAltQty.Text)) Then
-                If (String.IsNullOrEmpty(Me.txtQtyFrm.Text) And String.IsNullOrEmpty(Me.txtAltQtyFrm.Text)) Then
+                If CurrentViewType = ViewTypes.View OrElse (String.IsNullOrEmpty(Me.txtQtyFrm.Text) And String.IsNullOrEmpty(Me.txtAltQtyFrm.Text)) Then
                     MessageBox.Show("Es necesario ingresar la cantidad", "Alerta", MessageBoxButtons.OK, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1)
                     Me.txtQtyFrm.Focus()
                     Exit Try
                 Else
-                    ' The list-view boxes take precedence, and the form boxes are read only when
-                    ' both list-view boxes are empty. The main quantity is in inbound units and is
-                    ' converted with UomInboundEachValue, e.g. 3 × 12 = 36.
+                    ' The list-view boxes take precedence, and in the form view the form boxes are
+                    ' read when both list-view boxes are empty. The main quantity is in inbound
+                    ' units and is converted with UomInboundEachValue, e.g. 3 × 12 = 36.
                     QtyConfirmed = Util.CTypeDecimal(Me.txtQtyFrm.Text) * UomInboundEachValue
                     isp = Util.CTypeDecimal(Me.txtAltQtyFrm.Text)
                 End If

@@ -54,7 +54,9 @@ Public Class InventoryTests
         frm.cmbFilter.SelectedIndex = 0
         Assert.Equal(2, frm.ListView1.Items.Count)
 
-        ' List view: no quantity is refused; 2 boxes of 24 plus 5 units count 53 of the first row.
+        ' List view: no quantity is refused, even with one left in the form view; 2 boxes of 24
+        ' plus 5 units count 53 of the first row.
+        frm.txtQtyFrm.Text = "7"
         frm.btnChangeView.PerformClick()
         frm.ListView1.Items(0).Selected = True
         Using d As New Dialogs()
