@@ -201,6 +201,7 @@ Public Class OutboundOrderCxSFrm_Mod
 
         ' Cleared first so a failed call never lets the completed handler rebuild an earlier list.
         result = Nothing
+        VobOutboundTaskVo1 = _Definitions.ServiceMobile.findVobOutboundTasksVo1CriteriaByTask(_Definitions.ctx.TmtOwner.OwnId, _Definitions.ctx.TmtDepot.DptId, Task.TskId)
         result = DalvodexAMService.findTinOutboundLpnByCodeVOCriteria(_Definitions.ctx.TmtOwner.OwnId, _Definitions.ctx.TmtDepot.DptId, VobOutboundTaskVo1.TobId, LpnCode, "1 DESC", Skip, Take)
 
 
