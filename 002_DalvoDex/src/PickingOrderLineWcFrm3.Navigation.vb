@@ -183,6 +183,8 @@ Partial Public Class PickingOrderLineWcFrm3
     End Sub
 
     Private Sub RefreshPickingList(ByVal CurrentIndex As Integer)
+        ' A fetch still running keeps its list.
+        If mBW.IsBusy Then Exit Sub
 
         Cursor.Current = Cursors.WaitCursor
 
