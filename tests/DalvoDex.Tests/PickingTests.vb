@@ -92,11 +92,13 @@ Public Class PickingTests
             Assert.Equal({"El LPN ingresado no es correcto"}, d.Messages)
         End Using
         frm.txtLpnConfirm.Text = "LPN0090028"
-        frm.txtSkuConfirm.Text = "NO-SKU"
-        Using d As New Dialogs()
-            frm.MitConfirmar.PerformClick()
-            Assert.Equal("El SKU ingresado no es correcto", d.Messages.Last())
-        End Using
+        For Each sku In {"NO-SKU", "CA-100"}
+            frm.txtSkuConfirm.Text = sku
+            Using d = New Dialogs().OnForm(Of InputBoxLocationFrm)(Sub(f) f.Cancel_Button.PerformClick())
+                frm.MitConfirmar.PerformClick()
+                Assert.Equal("El SKU ingresado no es correcto", d.Messages.Last())
+            End Using
+        Next
         frm.txtSkuConfirm.Text = "CA-200"
         Using d As New Dialogs()
             d.OnForm(Of InputBoxLocationFrm)(ScanLocation("KD-01"))
@@ -112,6 +114,12 @@ Public Class PickingTests
     Public Sub LinePickingSavesEachLineAndTheLastCompletesTheTask()
         Dim frm = StartPicking(90022)
         Assert.Equal("LPN0090021", frm.LblLpnValue.Text)
+        ' A second tap while the lines load leaves the first load to finish.
+        frm.Show()
+        frm.TabControl1.SelectedTab = frm.TabPage2
+        frm.BtnRefresh.PerformClick()
+        frm.BtnRefresh.PerformClick()
+        Pump(Function() frm.PnlDetailLines.Controls.Count > 0)
         Assert.Equal("1 " & DalvoDex.My.Resources.MobileLang.TobPickingOfLbl & " 2", frm.LblCurrentLineNav.Text)
 
         ' 20 units, with the item confirmed by its box bar code.
@@ -310,6 +318,12 @@ Public Class PickingTests
         ' 100 of CA-100 in boxes of 24 and 30 of CA-200 in boxes of 12: 4 + 2 boxes, 2 leftover boxes.
         Assert.Equal("3", frm.lblNumeroOrdenes.Text)
         Assert.Equal("130", frm.lblNumeroUniades.Text)
+        frm.Show()
+        Using New Dialogs()
+            frm.RefreshLpnItemList(0, "LPN0090025")
+            Pump(Function() frm.dsConsulta.Tables("materiales").Rows.Count > 0)
+        End Using
+        Assert.Contains("CA-100", frm.dsConsulta.Tables("materiales").Rows(0).ItemArray)
 
         frm.txtNumeroCajas.Text = "6"
         frm.txtNumeroCajasSaldos.Text = "1"
