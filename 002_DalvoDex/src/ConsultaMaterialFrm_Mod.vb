@@ -303,6 +303,7 @@ Public Class ConsultaMaterialFrm_Mod
 
             If ListView1.Items.Count > 0 Then
                 ListView1.Items.Item(0).Selected = True
+                SkipFrm = 1
             End If
         Catch ex As Exception
 
@@ -541,6 +542,7 @@ Public Class ConsultaMaterialFrm_Mod
                     Next
                     ListView1.Items.Add(myListView).Tag = strLpiId
                 Next
+                SkipFrm = 1
                 pnlEliminarFiltro.Visible = True
             Else
                 pnlEliminarFiltro.Visible = True
@@ -554,7 +556,7 @@ Public Class ConsultaMaterialFrm_Mod
     Private Sub btnEliminarFiltro_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEliminarFiltro.Click
         Try
             txtFiltro.Text = String.Empty
-            If drsFiltro.Length > 0 Then
+            If drsFiltro IsNot Nothing Then
                 drsFiltro = Nothing
                 pnlEliminarFiltro.Visible = False
                 ' Reloading from the whole table brings back every row of the current page.
@@ -794,9 +796,9 @@ Public Class ConsultaMaterialFrm_Mod
 
     Private Sub InitNavegatorFrm()
         Try
-            ' The form count is the number of rows held in the table for the current page, at most
+            ' The form count is the number of rows the list shows for the current page, at most
             ' Take, not the service's total.
-            EstimateRowCountFrm = dsConsulta.materiales.Rows.Count
+            EstimateRowCountFrm = ListView1.Items.Count
             If EstimateRowCountFrm > 0 Then
                 LblRangeFrm.Text = String.Format("{0} de {1}", SkipFrm, EstimateRowCountFrm)
             Else

@@ -83,18 +83,20 @@ Partial Public Class InputBoxLocationFrm
                 If RcpCode = String.Empty Then
                     Exit Sub
                 End If
-                ' Rack codes are ignored when rack positions are not allowed. Any other code is
-                ' looked up as typed.
+                ' Rack codes are ignored when rack positions are not allowed, and any other code
+                ' when neither traffic areas nor platforms are. Otherwise it is looked up as typed.
                 If IsRackPositionCode(RcpCode) Then
                     If AllowRackPosition Then
                         QueryRackPosition(RcpCode)
                     Else
                         TxtInput.Text = String.Empty
                     End If
-                Else
+                ElseIf AllowTrafficArea Or AllowPlatform Then
                     ' LECTURAS DE OTROS CODIGOS (ANALISIS DE ESTADOS, ETC...)
 
                     QueryLoacations(RcpCode)
+                Else
+                    TxtInput.Text = String.Empty
                 End If
 
             End If

@@ -67,8 +67,7 @@ Public Class QueryViewDetailSkuFrm
     End Sub
 
     Public Sub Initialize(ByVal OwnerId As Long, ByVal DepotId As Long, ByVal LpiId As Long, Optional ByVal LpnCode As String = Nothing)
-        ' Errors from the first load are caught here and only written to debug output, so the form
-        ' still opens.
+        ' Errors from the first load are caught here and shown to the user.
         Try
             Me.LblCurrentUser.Text = _Definitions.ctx.TscUser.UsrName
             Me.OwnerId = OwnerId
@@ -79,6 +78,7 @@ Public Class QueryViewDetailSkuFrm
         Catch ex As Exception
             'Register Error
             System.Diagnostics.Debug.WriteLine(ex.Message)
+            MessageBox.Show(ex.Message, My.Resources.MobileLang.AppMsgBoxErrorTitle, MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
         End Try
 
     End Sub

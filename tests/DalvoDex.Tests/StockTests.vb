@@ -421,8 +421,32 @@ Public Class StockTests
         Dim lpns = frm.ListView1.Items.Cast(Of ListViewItem)().Select(Function(r) r.SubItems(4).Text).ToList()
         Assert.Equal(lpns.OrderByDescending(Function(c) c), lpns)
 
+        Dim all As Integer = frm.ListView1.Items.Count
         Scan(frm.txtFiltro, "T-02")
         Assert.Equal({"LPN0080003"}, frm.ListView1.Items.Cast(Of ListViewItem)().Select(Function(r) r.SubItems(4).Text))
+        ' The form tab steps through the filtered rows only.
+        frm.ListView1.Items(0).Selected = True
+        frm.TabControl1.SelectedIndex = 1
+        Assert.False(frm.BtnNextRangeFrm.Enabled)
+        frm.TabControl1.SelectedIndex = 0
+        ' A lot with no rows, then Quitar filtro, brings every row back.
+        Using d As New Dialogs()
+            Scan(frm.txtFiltro, "NO-LOT")
+        End Using
+        frm.btnEliminarFiltro.PerformClick()
+        Assert.Equal(all, frm.ListView1.Items.Count)
+        Assert.False(frm.pnlEliminarFiltro.Visible)
+        ' The last row shown on the form tab, then a filter: the form tab with no row selected
+        ' goes back to the list without an error.
+        frm.ListView1.SelectedItems.Clear()
+        frm.ListView1.Items(all - 1).Selected = True
+        frm.TabControl1.SelectedIndex = 1
+        frm.TabControl1.SelectedIndex = 0
+        Using d As New Dialogs()
+            Scan(frm.txtFiltro, "T-02")
+            frm.TabControl1.SelectedIndex = 1
+            Assert.Empty(d.Messages)
+        End Using
 
         ' A search that finds nothing (no SK-510 on dispatch docks) leaves no old rows.
         Find(Of CheckBox)(frm, "chkUbicacion").Checked = False
@@ -501,6 +525,18 @@ Public Class StockTests
         Assert.False(detail.PnlSerial.Visible)
         detail.MenuItem1.PerformClick()
         frm.Close()
+
+        ' A load that fails is shown, not left behind the previous line.
+        Dim context = ctx
+        ctx = Nothing
+        Try
+            Using d As New Dialogs()
+                detail.Initialize(AndinaOwner, CaliDepot, 80001)
+                Assert.Single(d.Messages)
+            End Using
+        Finally
+            ctx = context
+        End Try
     End Sub
 
     <Fact>
@@ -553,6 +589,12 @@ Public Class StockTests
             d.OnForm(RackLabels("S2-1-2", "(91)1"))
             found.Add(New InputBoxLocationFrm("", True, False, False).ShowDialog())
             d.OnForm(Of InputBoxLocationFrm)(Sub(f) Scan(f.TxtInput, "SR-01"))
+            found.Add(New InputBoxLocationFrm("", True, False, True).ShowDialog())
+            ' A platform is not taken where only rack positions are allowed.
+            d.OnForm(Of InputBoxLocationFrm)(Sub(f)
+                                                 Scan(f.TxtInput, "SR-01")
+                                                 f.Cancel_Button.PerformClick()
+                                             End Sub)
             found.Add(New InputBoxLocationFrm("", True, False, False).ShowDialog())
             d.OnForm(Of InputBoxLocationFrm)(Later(Of InputBoxLocationFrm)(Sub(f)
                                                  Scan(f.TxtInput, "S1-1-1")
@@ -565,6 +607,7 @@ Public Class StockTests
         Assert.Equal({80006L, 80008L}, found.Take(2).Select(Function(l) l.LocReference.Value))
         Assert.Equal("P", found(1).LocType)
         Assert.Null(found(2))
+        Assert.Null(found(3))
     End Sub
 
 #End Region
