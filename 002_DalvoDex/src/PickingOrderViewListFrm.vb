@@ -1031,8 +1031,10 @@ Public Class PickingOrderViewListFrm
                     drOrdenamiento(0).Item("ordenamiento") = "DESC"
                 End If
                 ' orden decides the position of this column in the combined sort. It comes from
-                ' numColumnClick, which Initialize increments and Restaurar resets to 0.
+                ' numColumnClick, which each click and Initialize increment and Restaurar resets
+                ' to 0.
                 drOrdenamiento(0).Item("orden") = numColumnClick
+                numColumnClick += 1
             End If
             strOrdenamiento = String.Empty
             ' Columns with an empty ordenamiento take no part in the sort. The rest are joined in

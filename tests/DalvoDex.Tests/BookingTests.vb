@@ -81,6 +81,14 @@ Public Class BookingTests
         Assert.Equal({"CA-100=12", "CA-300=0"}, lines)
         Assert.Equal({"12", "En proceso"}, {list.ListView1.Items(0).SubItems(8).Text, list.ListView1.Items(0).SubItems(9).Text})
         Assert.Equal("28", FreeUnits("CA-100", "LPN0100002"))
+
+        ' Two header clicks sort by the first column clicked, then by the second.
+        Using New Dialogs()
+            For Each column In {3, 2}
+                GetType(ListView).GetMethod("OnColumnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(list.ListView1, {New ColumnClickEventArgs(column)})
+            Next
+        End Using
+        Assert.Equal("4 ASC,3 ASC", list.lblOrdenamiento.Text)
         list.Close()
     End Sub
 
