@@ -1065,8 +1065,10 @@ Public Class InboundOrderCreateDetailFrm
                 End If
             End If
         Catch ex As Exception
+            boolValidandoFechas = True
             MessageBox.Show("Es necesario ingresar una fecha de fabricación valida", "Alerta", MessageBoxButtons.OK, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1)
             TxtFechaFabricacion.Focus()
+            boolValidandoFechas = False
         End Try
     End Sub
 
@@ -1198,8 +1200,10 @@ Public Class InboundOrderCreateDetailFrm
                 End If
             End If
         Catch ex As Exception
+            boolValidandoFechas = True
             MessageBox.Show("Es necesario ingresar una fecha de vencimiento valida", "Alerta", MessageBoxButtons.OK, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1)
             TxtFechaVencimiento.Focus()
+            boolValidandoFechas = False
         End Try
     End Sub
 

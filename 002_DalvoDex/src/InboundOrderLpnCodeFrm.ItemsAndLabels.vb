@@ -63,8 +63,10 @@ Partial Public Class InboundOrderLpnCodeFrm
                 End If
             End If
         Catch ex As Exception
+            boolValidandoFechas = True
             MessageBox.Show("Es necesario ingresar una fecha de vencimiento valida", "Alerta", MessageBoxButtons.OK, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1)
             Me.TxtFechaVencimiento.Focus()
+            boolValidandoFechas = False
         End Try
     End Sub
 

@@ -435,8 +435,10 @@ Partial Public Class InboundOrderLpnCodeFrm
                 End If
             End If
         Catch ex As Exception
+            boolValidandoFechas = True
             MessageBox.Show("Es necesario ingresar una fecha de fabricación valida", "Alerta", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
             TxtFechaFabricacion.Focus()
+            boolValidandoFechas = False
         End Try
     End Sub
 

@@ -216,8 +216,10 @@ Partial Public Class InventoryTask3Frm
                 End If
             End If
         Catch ex As Exception
+            boolValidandoFechas = True
             MessageBox.Show("Es necesario ingresar una fecha de fabricación valida", "Alerta", MessageBoxButtons.OK, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1)
             TxtFechaFabricacion.Focus()
+            boolValidandoFechas = False
         End Try
     End Sub
 
@@ -272,8 +274,10 @@ Partial Public Class InventoryTask3Frm
                 End If
             End If
         Catch ex As Exception
+            boolValidandoFechas = True
             MessageBox.Show("Es necesario ingresar una fecha de vencimiento valida", "Alerta", MessageBoxButtons.OK, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1)
             TxtFechaVencimiento.Focus()
+            boolValidandoFechas = False
         End Try
     End Sub
 
