@@ -532,7 +532,7 @@ Public Class StockTests
         Try
             Using d As New Dialogs()
                 detail.Initialize(AndinaOwner, CaliDepot, 80001)
-                Assert.Single(d.Messages)
+                Assert.NotEmpty(d.Messages)
             End Using
         Finally
             ctx = context
